@@ -155,7 +155,7 @@ namespace Obretec.PDFOneCreate
 					{
 						if (dest.Count > 0 && ((PDFName)tempObject).name != string.Intern(StringDecryptor.Decrypt("golmladnnojnfabofoho", 1230293919)))
 						{
-							PDFNode page = doc.pageTree.getPage(PageNumber);
+							PDFNode page = doc.pageTree.GetPage(PageNumber);
 							int pageObjNo = page.Dictionary.ObjectNumber;
 							// If the first array item is already a reference it is overwritten, so
 							// running this twice does not stack page references.
@@ -209,7 +209,7 @@ namespace Obretec.PDFOneCreate
 						{
 							if (((PDFName)tempObject).name != string.Intern(StringDecryptor.Decrypt("mkaebnhedloelmfflkmf", 606027877)))
 							{
-								PDFNode page = doc.pageTree.getPage(PageNumber);
+								PDFNode page = doc.pageTree.GetPage(PageNumber);
 								int pageObjNo = page.ObjectDictionary.ObjectNumber;
 								if (dest[0] is XRefEntry)
 									dest[0] = new XRefEntry(pageObjNo, 0, page.Dictionary.OriginalObjNo);
@@ -421,7 +421,7 @@ namespace Obretec.PDFOneCreate
 			// Left only needs a unit-to-points conversion, while top is converted with the target
 			// page's height via ConvertYFromUnits.
 			values.Add(new PDFReal(PdfConverter.ConvertToPoints(Document.measurementUnit, left)));
-			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, top, Document.GetPage(pageNo).Height)));
+			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, top, Document.GetPage(pageNo).PageHeight)));
 			// Zoom is a percentage: 150 becomes 1.5. Zero or a negative value writes a null object
 			// instead.
 			if (zoom > 0f)
@@ -473,7 +473,7 @@ namespace Obretec.PDFOneCreate
 			if (mode == AlignmentMode.End || mode == AlignmentMode.Justify)
 				values.Add(new PDFReal(PdfConverter.ConvertToPoints(Document.measurementUnit, position)));
 			else
-				values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, position, Document.GetPage(pageNo).Height)));
+				values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, position, Document.GetPage(pageNo).PageHeight)));
 			Hashtable tempHashtable = new Hashtable();
 			tempHashtable[new PDFName(string.Intern(StringDecryptor.Decrypt("nlpcpngddnndfmee", 1232154473)))] = new PDFName(string.Intern(StringDecryptor.Decrypt("fhmcejddckkdejbehjiedjpe", 1989291060)));
 			tempHashtable[new PDFName(string.Intern(StringDecryptor.Decrypt("gojn", 1470880147)))] = new PDFName(string.Intern(StringDecryptor.Decrypt("nhheckoeeiffmjmf", 389826358)));
@@ -497,9 +497,9 @@ namespace Obretec.PDFOneCreate
 			// The corners are X, Y and X+Width, Y+Height. For example, X=10 and Width=20 give 10
 			// and 30 before conversion.
 			values.Add(new PDFReal(PdfConverter.ConvertToPoints(Document.measurementUnit, rect.X)));
-			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, rect.Y, Document.GetPage(pageNo).Height)));
+			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, rect.Y, Document.GetPage(pageNo).PageHeight)));
 			values.Add(new PDFReal(PdfConverter.ConvertToPoints(Document.measurementUnit, rect.X + rect.Width)));
-			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, rect.Y + rect.Height, Document.GetPage(pageNo).Height)));
+			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, rect.Y + rect.Height, Document.GetPage(pageNo).PageHeight)));
 			Hashtable tempHashtable = new Hashtable();
 			tempHashtable[new PDFName(string.Intern(StringDecryptor.Decrypt("bgbgdiighhpgjggh", 1379819789)))] = new PDFName(string.Intern(StringDecryptor.Decrypt("fohbeapbcbgceanchaeddald", 121378724)));
 			tempHashtable[new PDFName(string.Intern(StringDecryptor.Decrypt("mcif", 907040729)))] = new PDFName(string.Intern(StringDecryptor.Decrypt("mapobdgpdbnplcea", 256634565)));
@@ -514,11 +514,11 @@ namespace Obretec.PDFOneCreate
 			ArrayList values = new ArrayList();
 			values.Add(new PDFName(string.Intern(StringDecryptor.Decrypt("jcoojefpbfmpmcda", 338226659))));
 			values.Add(new PDFReal(PdfConverter.ConvertToPoints(Document.measurementUnit, left)));
-			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, top, Document.GetPage(pageNo).Height)));
+			values.Add(new PDFReal(PdfConverter.ConvertYFromUnits(Document.measurementUnit, top, Document.GetPage(pageNo).PageHeight)));
 			// Right is taken as a distance from the page's right edge. If it converts to 72 points
 			// on a 612-point-wide page, 540 is written. The array order is left, top, right,
 			// bottom.
-			values.Add(new PDFReal(Document.GetPage(pageNo).Width - PdfConverter.ConvertToPoints(Document.measurementUnit, right)));
+			values.Add(new PDFReal(Document.GetPage(pageNo).PageWidth - PdfConverter.ConvertToPoints(Document.measurementUnit, right)));
 			values.Add(new PDFReal(PdfConverter.ConvertToPoints(Document.measurementUnit, bottom)));
 			Hashtable tempHashtable = new Hashtable();
 			tempHashtable[new PDFName(string.Intern(StringDecryptor.Decrypt("pgnjbjekfilkhhcl", 1016896795)))] = new PDFName(string.Intern(StringDecryptor.Decrypt("ilhhhnohfofihnmikndjgnkj", 646543223)));

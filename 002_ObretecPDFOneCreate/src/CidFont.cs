@@ -17,7 +17,7 @@ namespace Obretec.PDFOneCreate
 		{
 			string hexStr = value.ToString(string.Intern("abc/def/hij/klm/nop/qrs/tuv/wxy/z01/234/567/89A/BCD/EFG/HIJ/KLM/NOP/Q/%!@/#$/%^/&*() /12"),
 				PdfConstants.InvariantCulture);
-			return "0000".Substring(0, 5 - hexStr.Length) + hexStr + string.Intern(StringTables.StringDecryptor.Decrypt("", 1482410385));
+			return "0000".Substring(0, 5 - hexStr.Length) + hexStr + string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1482410385));
 		}
 
 
@@ -187,7 +187,7 @@ namespace Obretec.PDFOneCreate
 				{
 					ch = text[index];
 
-					charAttribs = reader.xb6a6cd2a25cf1d76(ch);
+					charAttribs = reader.GetCmapEntry(ch);
 
 					if(charAttribs == null)
 						continue;
@@ -226,7 +226,7 @@ namespace Obretec.PDFOneCreate
 			if(embedType == PDFFontEmbedType.Default)
 				embedType = PDFFontEmbedType.Subset;
 
-			return reader.x878afbafb98bf640(embedType, usedGlyphs);
+			return reader.CreateFontStream(embedType, usedGlyphs);
 		}
 
 		public override object Clone()

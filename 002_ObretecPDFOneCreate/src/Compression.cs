@@ -2,7 +2,6 @@ using System;
 using System.IO;
 using System.Text;
 using System.Collections;
-using SDK.Properties;
 
 namespace Obretec.PDFOneCreate
 {
@@ -302,10 +301,10 @@ namespace Obretec.PDFOneCreate
                 int byteLength = flag ? 5 : 6;
                 if (flag)
                     writer.Writer.Write(
-                        PdfConverter.StringToBytes(Settings.Default._4b19444a510ca83b));
+                        PdfConverter.StringToBytes(PdfConstants.TrueLiteral));
                 else
                     writer.Writer.Write(
-                        PdfConverter.StringToBytes(Settings.Default._ef59a5d11e864017));
+                        PdfConverter.StringToBytes(PdfConstants.FalseLiteral));
                 return byteLength;
             }
             catch (IOException ioe)
@@ -391,7 +390,7 @@ namespace Obretec.PDFOneCreate
         /// <exception cref="PDFException"></exception>
         public override int Write(PdfWriter writer)
         {
-            var realString = ' ' + number.ToString(Settings.Default._3b16e7d3a89bd0c5, 
+            var realString = ' ' + number.ToString(PdfConstants.NumberFormatPattern, 
                 PdfConstants.InvariantCulture);
             try
             {

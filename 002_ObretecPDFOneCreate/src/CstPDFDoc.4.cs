@@ -77,8 +77,8 @@ namespace Obretec.PDFOneCreate
 			}
 			if(continueLoading)
 			{
-				reader.Security.AuthenticatePassword(password);
-				if(reader.Security.passwordMatch == false)
+				reader.Security.Authenticate(password);
+				if(reader.Security.IsAuthenticated == false)
 				{
                     throw new PDFException(PdfConstants.ResourceStore.GetString("InvalidPassword"));
 				}

@@ -17,19 +17,19 @@ namespace Obretec.PDFOneCreate
 			{	
 				Hashtable catalogTable = catalog.Dict.GetTable();
 				
-				PDFName name = new PDFName(PDFMessages.PDFDOC_DESTS_STRING);
+				PDFName name = new PDFName(PdfConstants.DestsKey);
 				if(catalogTable[name] != null)
 				{	
 					PDFObject evalObj = (PDFObject)catalogTable[name];
 					if(evalObj is PDFName)
 					{
 						if(((PDFName)evalObj).name == 
-							PDFSpace.SPACE_VERSION_1_4_STRING)
+							"1.4")
 						{
 							version = PDFVersion.V1_4;
 						}
 						else if(((PDFName)evalObj).name == 
-							PDFSpace.SPACE_VERSION_1_5_STRING)
+							"1.5")
 						{
 							version = PDFVersion.V1_5;
 						}
@@ -87,7 +87,7 @@ namespace Obretec.PDFOneCreate
 					}
 				}
 
-				name = new PDFName(PDFMessages.PDFDOC_VIEWERPREFERENCES_STRING);
+				name = new PDFName(PdfConstants.ViewerPreferencesKey);
 				if(catalogTable[name] != null)
 				{				
 					PDFObject view = (PDFObject)catalogTable[name];		
@@ -132,7 +132,7 @@ namespace Obretec.PDFOneCreate
 
 					PDFDictionary dict = page.Dictionary;
 					PDFObject pageObj = dict.GetValue(new PDFName(
-						PDFSpace.SPACE_CONTENTS_STRING));
+						PdfConstants.ContentsKey));
 				
 					pageObj = reader.ResolveObject(pageObj);
 
@@ -158,13 +158,13 @@ namespace Obretec.PDFOneCreate
 							}
 							else
 								throw new PDFException(PdfConstants.ResourceStore.GetString(
-									PDFMessages.PDFDOC_INVALID_STREAM_VALUE));
+									"PDFDOC_INVALID_STREAM_VALUE"));
 						}
 					}
 					catch
 					{
 						throw new PDFException(PdfConstants.ResourceStore.GetString(
-							PDFMessages.PDFDOC_PAGE_CONTENTS_ERROR));
+							"PDFDOC_PAGE_CONTENTS_ERROR"));
 					}
 
 					return contents;
@@ -183,7 +183,7 @@ namespace Obretec.PDFOneCreate
 			PDFDictionary dest = dests as PDFDictionary;
 			if(dest == null)
 				throw new PDFException(PdfConstants.ResourceStore.GetString(
-					PDFMessages.PDFDOC_PAGE_INVALID_OBJ_REFERENCE));
+					"PDFDOC_PAGE_INVALID_OBJ_REFERENCE"));
 			
 			if(namedDestinations == null)
 				namedDestinations = new PDFDictionary(new Hashtable());
@@ -198,7 +198,7 @@ namespace Obretec.PDFOneCreate
 			}
 
 			PDFObject newDests = 
-				(PDFObject)dest.dict[new PDFName(PDFSpace.SPACE_DESTS_STRING)];		
+				(PDFObject)dest.dict[new PDFName(PdfConstants.DestsKey)];		
 			
 			if(newDests != null)
 			{			
@@ -225,7 +225,7 @@ namespace Obretec.PDFOneCreate
 
 			if(arr == null)
 				throw new PDFException(PdfConstants.ResourceStore.GetString(
-					PDFMessages.PDFDOC_NAMESSET_NOT_INIT));
+					"PDFDOC_NAMESSET_NOT_INIT"));
 
 			ArrayList obj = arr.Items;
 			try
@@ -242,7 +242,7 @@ namespace Obretec.PDFOneCreate
 						if(dictValue != null)
 						{
 							PDFObject kids = (PDFObject)dictValue.dict[new PDFName(
-								PDFMessages.PDFDOC_KIDS_STRING)];
+								PdfConstants.KidsKey)];
 
 							if(kids != null)
 							{
@@ -251,7 +251,7 @@ namespace Obretec.PDFOneCreate
 							}
 							
 							PDFObject names = (PDFObject)dictValue.dict[new PDFName(
-								PDFMessages.PDFDOC_NAMES_STRING)];
+								PdfConstants.NamesKey)];
 							if(names != null)
 							{					
 								names = reader.ResolveObject(names);
@@ -295,7 +295,7 @@ namespace Obretec.PDFOneCreate
 			catch(Exception e)
 			{					
 				throw new PDFException(PdfConstants.ResourceStore.GetString(
-					PDFMessages.PDFDOC_NAMESSET_NAME_NODE_ERROR) + e.Message );
+					"PDFDOC_NAMESSET_NAME_NODE_ERROR") + e.Message );
 			}				
 		}
 	
@@ -316,26 +316,26 @@ namespace Obretec.PDFOneCreate
 				//parse colour, flags, title, action, destination, "next" 
 				//and "first" entries of the outline node
 				PDFObject colour = reader.ResolveObject(outlineNode.GetValue(
-					new PDFName(PDFMessages.PDFDOC_B_BOUND_STRING))); 					
+					new PDFName("B"))); 					
 
 				PDFObject flags = reader.ResolveObject(outlineNode.GetValue(
-					new PDFName(PDFMessages.PDFDOC_F_STRING)));
+					new PDFName("F")));
 
 				String title = ((PdfString2)reader.ResolveObject(
 					outlineNode.GetValue(new PDFName(
-					PDFMessages.PDFDOC_TITLE_STRING)))).StripMarkers();
+					PdfConstants.TitleKey)))).StripMarkers();
 
 				PDFObject action = outlineNode.GetValue(new PDFName(
-					PDFMessages.PDFDOC_A_STRING));
+					PdfConstants.ActionShortKey));
 
 				PDFObject dest = outlineNode.GetValue(new PDFName(string.Intern(
 					StringDecoder.StringDecryptor.Decrypt("", 822603860))));
 
 				PDFObject next = outlineNode.GetValue(
-					new PDFName(PDFMessages.PDFDOC_NEXT_STRING));				
+					new PDFName(PdfConstants.NextKey));				
 
 				PDFObject first = outlineNode.GetValue(
-					new PDFName(PDFMessages.PDFDOC_FIRST_STRING));
+					new PDFName(PdfConstants.FirstKey));
 
 				Bookmark bookmark = new Bookmark(title);
 
@@ -374,12 +374,12 @@ namespace Obretec.PDFOneCreate
 							break;
 
 						PDFObject actD = actDict.GetValue(new PDFName(
-							PDFMessages.PDFDOC_DEST_PAGE_NAME));
+							PdfConstants.DestKey));
 						actD = GetDestArray(reader.ResolveObject(actD));
 
 						if(actD != null)
 							actDict.dict[new PDFName(
-								PDFMessages.PDFDOC_DEST_PAGE_NAME)] = actD;
+								PdfConstants.DestKey)] = actD;
 
 						bookmark.AddDictionary(actDict);
 						action = actDict.GetValue(Bookmark.NextKey);
@@ -428,7 +428,7 @@ namespace Obretec.PDFOneCreate
 			catch
 			{
 				throw new PDFException(PdfConstants.ResourceStore.GetString(
-					PDFMessages.PDFDOC_BOOKMARK_COLLECTION_ERROR));
+					"PDFDOC_BOOKMARK_COLLECTION_ERROR"));
 			}
 		}
 	}

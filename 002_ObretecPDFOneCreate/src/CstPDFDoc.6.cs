@@ -27,7 +27,7 @@ namespace Obretec.PDFOneCreate
         {
           destArray = value as PDFArray;
           if (destArray == null)
-            throw new PDFException(PdfConstants.StringResources.GetString(PDFException.InvalidDestObject));
+            throw new PDFException(PdfConstants.ResourceStore.GetString(PDFException.InvalidDestObject));
         }
       }
       if (destArray != null)
@@ -165,7 +165,7 @@ namespace Obretec.PDFOneCreate
           newObjNo = (int)map[oldObjNo];
       }
       else
-        throw new PDFException(PdfConstants.StringResources.GetString(Obretec.PDFOneCreate.PDFException.DocObjMapNull));
+        throw new PDFException(PdfConstants.ResourceStore.GetString(Obretec.PDFOneCreate.PDFException.DocObjMapNull));
 
       if (newObjNo == 0)
       {

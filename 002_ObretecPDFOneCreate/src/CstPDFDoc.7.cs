@@ -25,8 +25,8 @@ namespace Obretec.PDFOneCreate
 				PDFDictionary dict = obj as PDFDictionary;
 				if(dict != null)
 				{
-					PDFName type = (PDFName)(dict.GetValue(new PDFName(Strings.Type)));
-					if(type != null && type.name == string.Intern(Strings.Page))
+					PDFName type = (PDFName)(dict.GetValue(new PDFName(PdfConstants.TypeKey)));
+					if(type != null && type.name == string.Intern(PdfConstants.PageValue))
 						return;
 				}
 				AddToUnknownObjPool(this, obj.OriginalObjNo);
@@ -74,7 +74,7 @@ namespace Obretec.PDFOneCreate
 				catalog = new PDFCatalog(new PDFDictionary(new Hashtable()));
 			Hashtable dict = catalog.Dict.dict;
 
-			dict[new PDFName(Strings.Type)] = new PDFName(Strings.Catalog);
+			dict[new PDFName(PdfConstants.TypeKey)] = new PDFName(PdfConstants.CatalogValue);
 			if(reader != null && reader.RootCatalog != null)
 			{
 				if(reader.RootCatalog is XRefEntry)
@@ -83,18 +83,18 @@ namespace Obretec.PDFOneCreate
 				if(rcDict != null)
 				{
 					PDFObject name = null;
-					name = (PDFObject)rcDict.dict[new PDFName(Strings.Names)];
+					name = (PDFObject)rcDict.dict[new PDFName(PdfConstants.NamesKey)];
 					if(name != null)
 					{
 						if(name.ObjectNumber != 0)
-							dict[new PDFName(Strings.Names)] = new XRefEntry(GetNewObjNo(this, name.OriginalObjNo), 0, name.OriginalObjNo);
+							dict[new PDFName(PdfConstants.NamesKey)] = new XRefEntry(GetNewObjNo(this, name.OriginalObjNo), 0, name.OriginalObjNo);
 					}
 
-					name = (PDFObject)rcDict.dict[new PDFName(Strings.ViewerPreferences)];
+					name = (PDFObject)rcDict.dict[new PDFName(PdfConstants.ViewerPreferencesKey)];
 					if(name != null)
 					{
 						UpdateIndirectRefs(this, name);
-						dict[new PDFName(Strings.ViewerPreferences)] = name;
+						dict[new PDFName(PdfConstants.ViewerPreferencesKey)] = name;
 					}
 
 					name = (PDFObject)rcDict.dict[new PDFName(string.Intern(StringDecryptor.Decrypt("", 346794760)))];
@@ -126,24 +126,24 @@ namespace Obretec.PDFOneCreate
 					}
 				}
 			}
-			dict[new PDFName(Strings.Pages)] = new XRefEntry(pageTree.Node.Dict.ObjectNumber, 0, pageTree.Node.Dict.OriginalObjNo);
+			dict[new PDFName(PdfConstants.PagesKey)] = new XRefEntry(pageTree.Node.Dictionary.ObjectNumber, 0, pageTree.Node.Dictionary.OriginalObjNo);
 			if(bookmarkTree != null && bookmarkTree.Node.GetChild(0) != null)
 			{
-				dict[new PDFName(Strings.Outlines)] = 
-					new XRefEntry(bookmarkTree.Node.Dict.ObjectNumber, 0, bookmarkTree.Node.Dict.OriginalObjNo);
+				dict[new PDFName(PdfConstants.OutlinesKey)] = 
+					new XRefEntry(bookmarkTree.Node.Dictionary.ObjectNumber, 0, bookmarkTree.Node.Dictionary.OriginalObjNo);
 			}
 			else
 			{
-				dict.Remove(new PDFName(Strings.Outlines));
+				dict.Remove(new PDFName(PdfConstants.OutlinesKey));
 			}
 			catalog.ObjectNumber = GetNewObjNo(this, catalog.OriginalObjNo);
 		}
 		internal void SetTrailerDict()
 		{
 			Hashtable trailerHash = new Hashtable(3);
-			trailerHash.Add(new PDFName(Strings.Root),
+			trailerHash.Add(new PDFName(PdfConstants.RootKey),
 				new XRefEntry(catalog.ObjectNumber, 0, catalog.OriginalObjNo));
-			trailerHash.Add(new PDFName(Strings.Info),
+			trailerHash.Add(new PDFName(PdfConstants.InfoKey),
 				new XRefEntry(docInfo.dict.ObjectNumber, 0, DocInfo.dict.OriginalObjNo));			
 			this.trailerDict = new PDFDictionary(trailerHash);
 		}
@@ -152,12 +152,12 @@ namespace Obretec.PDFOneCreate
 			this.crossReferenceTable = new XRefTable(this.offsetArray, this.generations, this.entryUsageArray,this.trailerDict);
 			if(this.security.Enabled)
 			{
-				this.trailerDict.dict[new PDFName(Strings.Encrypt)] = 
+				this.trailerDict.dict[new PDFName(PdfConstants.EncryptKey)] = 
 					new XRefEntry(this.encryptDict.ObjectNumber, 0, this.encryptDict.OriginalObjNo);
 				ArrayList md5Arr = new ArrayList();
 				md5Arr.Add(new PdfString2(PdfConverter.BytesToNumberList(this.writer.EncryptionState.FileId), true));
 				md5Arr.Add(new PdfString2(PdfConverter.BytesToNumberList(this.writer.EncryptionState.FileId), true));
-				this.trailerDict.dict[new PDFName(Strings.ID)] = new PDFArray(md5Arr);
+				this.trailerDict.dict[new PDFName(PdfConstants.IdKey)] = new PDFArray(md5Arr);
 			}
 			this.crossReferenceTable.Trailer = this.trailerDict;
 		}
@@ -176,7 +176,7 @@ namespace Obretec.PDFOneCreate
 			}
 			if(this.originDocEncrypted && !this.writer.EncryptionState.IsOwner && securityChanged)
 			{
-				throw new PDFException(PdfConstants.ResourceStore.GetString(Strings.SecurityRequiredMessage));
+				throw new PDFException(PdfConstants.ResourceStore.GetString("SecurityRequiredMessage"));
 			}
 			if(!this.security.Enabled)
 				return;
@@ -189,25 +189,25 @@ namespace Obretec.PDFOneCreate
 				this.writer.IsEncrypted = true;
 			}
 			Hashtable encryptHash = new Hashtable();
-			encryptHash[new PDFName(Strings.Filter)] = new PDFName(Strings.Standard);
+			encryptHash[new PDFName(PdfConstants.FilterKey)] = new PDFName(PdfConstants.StandardSecurityHandler);
 			if(this.writer.EncryptionState.EncryptionLevel == PDFEncryptionLevel.Level128Bit)
 			{
-				encryptHash[new PDFName(Strings.V)] = new PDFInteger(2);
-				encryptHash[new PDFName(Strings.R)] = new PDFInteger(3);
-				encryptHash[new PDFName(Strings.Length)] = new PDFInteger(128);
+				encryptHash[new PDFName("V")] = new PDFInteger(2);
+				encryptHash[new PDFName("R")] = new PDFInteger(3);
+				encryptHash[new PDFName(PdfConstants.LengthKey)] = new PDFInteger(128);
 			}
 			else
 			{
-				encryptHash[new PDFName(Strings.V)] = new PDFInteger(1);
-				encryptHash[new PDFName(Strings.R)] = new PDFInteger(2);
+				encryptHash[new PDFName("V")] = new PDFInteger(1);
+				encryptHash[new PDFName("R")] = new PDFInteger(2);
 			}
-			encryptHash[new PDFName(Strings.O)] = 
+			encryptHash[new PDFName(PdfConstants.OwnerKey)] = 
 				new PdfString2(PdfConverter.BytesToNumberList
 				(this.writer.EncryptionState.OwnerKey), true);
-			encryptHash[new PDFName(Strings.U)] = 
+			encryptHash[new PDFName(PdfConstants.UserPasswordKey)] = 
 				new PdfString2(PdfConverter.BytesToNumberList
 				(this.writer.EncryptionState.UserKey), true);
-			encryptHash[new PDFName(Strings.P)] =
+			encryptHash[new PDFName("P")] =
 				new PDFNumber((int)this.writer.EncryptionState.PermissionBits);
 			this.encryptDict = new PDFDictionary(encryptHash);
 			this.encryptDict.ObjectNumber = objectRun++;
@@ -219,7 +219,7 @@ namespace Obretec.PDFOneCreate
 			if(this.bookmarkTree == null)
 				return;
 			this.bookmarkTree.SetObjNum(this.bookmarkTree.Node);
-			if((int)version > (int)PDFVersion.PDF14)
+			if((int)version > (int)PDFVersion.V1_4)
 			{
 				this.outlineStream = new ObjectStreamBuilder();
 				this.outlineStream.SourceStream.ObjectNumber = this.objectRun++;

@@ -3,7 +3,7 @@
  * the catalog, fonts, fields and trailer. It then writes the header and each object in a fixed
  * order. bytesWritten is the running file position shared by every writer: AddToCrossRefTable
  * records it as an object's offset just before that object is written, and each write then adds
- * its byte count. Up to PDFVersion.v14 the file ends with a classic table; later versions also
+ * its byte count. Up to PDFVersion.V1_4 the file ends with a classic table; later versions also
  * write object streams and end with a binary cross-reference stream. Objects borrowed from other
  * documents are copied last.
  */
@@ -267,7 +267,7 @@ namespace Obretec.PDFOneCreate
 
 			// Up to v14 the outline is written directly; later versions pass outlineStream to the
 			// bookmark tree.
-			if (version <= PDFVersion.v14)
+			if (version <= PDFVersion.V1_4)
 				bookmarkTree.Write();
 			else                                                                                                   
 				bookmarkTree.Write(outlineStream);                         
@@ -363,10 +363,10 @@ namespace Obretec.PDFOneCreate
 
 			// Only versions above v14 use a cross-reference stream and object streams, so their
 			// maps exist only then.
-			if (version > PDFVersion.v14)
+			if (version > PDFVersion.V1_4)
 				crossRefStream = new XRefStream();
 
-			if (version > PDFVersion.v14)
+			if (version > PDFVersion.V1_4)
 			{
 				objStreamId = new Hashtable();
 				objStreamPos = new Hashtable();
@@ -410,7 +410,7 @@ namespace Obretec.PDFOneCreate
 			// Write the bookmarks
 			WriteBookmarks();
 
-			if (version > PDFVersion.v14)
+			if (version > PDFVersion.V1_4)
 				WriteObjectStreams();
 
 			WriteUnknownObjPool();
@@ -419,13 +419,13 @@ namespace Obretec.PDFOneCreate
 			writer.IsEncrypted = false;
 			// Stores objectRun, one past the highest object number used so far, as an integer
 			// under this trailer key.
-			crossReferenceTable.Trailer.dict[new PDFName(string.Intern(StringTable.StringDecoder2.Decrypt("mioepjffnkmffjdg", 1110724153)))] = new PDFInteger(objectRun);
+			crossReferenceTable.Trailer.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("mioepjffnkmffjdg", 1110724153)))] = new PDFInteger(objectRun);
 
 			// The cross-reference stream takes the next free object number.
-			if (version > PDFVersion.v14)
+			if (version > PDFVersion.V1_4)
 				crossRefStream.ObjectNumber = objectRun++;
 
-			if (version <= PDFVersion.v14)
+			if (version <= PDFVersion.V1_4)
 			{
 				writer.WriteXref(this.crossReferenceTable, this.bytesWritten);
 			}

@@ -76,7 +76,7 @@ namespace Obretec.PDFOneCreate
                     PageHeight - BorderTop - BottomMargin - FooterGap - BorderLeft;
 
                 string content = string.Concat(" ",
-                    StringTable.StringDecoder2.Decrypt("", 1362846772),
+                    StringDecoder.StringDecryptor.Decrypt("", 1362846772),
                     " ",
                     left.ToString("0.0000", PdfConstants.InvariantCulture),
                     " ",
@@ -99,12 +99,12 @@ namespace Obretec.PDFOneCreate
             PDFObject xObjects =
                 (PDFObject)
                 NameTable[
-                    new PDFName(StringTable.StringDecoder2.Decrypt("MIL00JD3Bly4OElM", 1339834361))];
+                    new PDFName(StringDecoder.StringDecryptor.Decrypt("MIL00JD3Bly4OElM", 1339834361))];
             if (xObjects != null)
             {
                 if (xObjects is XRefEntry)
                 {
-                    xObjects = Document.reader.Dereference(xObjects);
+                    xObjects = Document.reader.ResolveObject(xObjects);
                 }
 
                 if (((PDFDictionary)xObjects).dict[new PDFName(resourceName)] != null)

@@ -446,21 +446,21 @@ namespace Obretec.PDFOneCreate
 						// With wrapping, Y moves down one font size per extra line; for example,
 						// three lines at size 12 add 24. X becomes the last line's width when
 						// there are several lines and is added to otherwise.
-						TextCursorY += (lines.Count - 1) * font.sizeInPoints;
+						cursorPosY += (lines.Count - 1) * font.sizeInPoints;
 						if (lines.Count > 1)
-							TextCursorX = font.TextWidth((string) lines[lines.Count - 1]);
+							cursorPosX = font.TextWidth((string) lines[lines.Count - 1]);
 						else
-							TextCursorX += font.TextWidth((string) lines[lines.Count - 1]);
+							cursorPosX += font.TextWidth((string) lines[lines.Count - 1]);
 					}
 					else
 					{
 						// Without wrapping, X advances by the first line's width. Reaching
 						// PageWidth sends it back to 0 and down one font size.
-						TextCursorX += font.TextWidth((string) lines[0]);
-						if (TextCursorX >= PageWidth)
+						cursorPosX += font.TextWidth((string) lines[0]);
+						if (cursorPosX >= PageWidth)
 						{
-							TextCursorX = 0;
-							TextCursorY += font.sizeInPoints;
+							cursorPosX = 0;
+							cursorPosY += font.sizeInPoints;
 						}
 					}
 				}
@@ -469,10 +469,10 @@ namespace Obretec.PDFOneCreate
 					// Non-Left alignments move Y down by every line drawn and reset X to the
 					// rectangle's left edge in points.
 					if (textFormatter.Wrap)
-						TextCursorY += lines.Count * font.sizeInPoints;
+						cursorPosY += lines.Count * font.sizeInPoints;
 					else
-						TextCursorY += font.sizeInPoints;
-					TextCursorX = PdfConverter.ConvertToPoints(measurementUnit, rectRectangle.X);
+						cursorPosY += font.sizeInPoints;
+					cursorPosX = PdfConverter.ConvertToPoints(measurementUnit, rectRectangle.X);
 				}
 
 				// The rotation matrix is placed in front of the underline paths so they turn with

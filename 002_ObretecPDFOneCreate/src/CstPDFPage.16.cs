@@ -18,7 +18,7 @@ namespace Obretec.PDFOneCreate {
 			IEnumerator res = dict.Keys.GetEnumerator();
 			while ( res.MoveNext() ) {
 				pgKey = ( PDFObject )res.Current;
-				pgValue = Document.reader.GetDictionaryObject( ( PDFObject )dict[ pgKey ] );
+				pgValue = Document.reader.ResolveObject( ( PDFObject )dict[ pgKey ] );
 				if ( pgValue is NullObject ) {
 					continue;
 				}

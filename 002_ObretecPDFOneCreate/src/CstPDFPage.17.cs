@@ -25,7 +25,7 @@ namespace Obretec.PDFOneCreate
 				PDFStream startStream = CreateTextStream(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1163491753)));
 				startStream.ObjectNumber = outputPDFDoc.GetNewObjNo(outputPDFDoc, 0);
 				outputPDFDoc.AddToCrossRefTable(outputPDFDoc.bytesWritten, startStream.ObjectNumber);
-				outputPDFDoc.bytesWritten += outputPDFDoc.writer.Write(startStream);
+				outputPDFDoc.bytesWritten += outputPDFDoc.writer.WriteObject(startStream);
 				ContentRefs.Add(new XRefEntry(startStream.ObjectNumber, 0, 0));
 
 				for (int i = 0; i < PageObjects.Count; i++)
@@ -33,19 +33,19 @@ namespace Obretec.PDFOneCreate
 					int objNo = ((PDFObject)PageObjects[i]).OriginalObjNo;
 					PDFObject pageObj = (PDFObject)PageObjects[i];
 					if (Document.reader != null)
-						pageObj = Document.reader.Resolve(pageObj);
+						pageObj = Document.reader.ResolveObject(pageObj);
 
 					pageObj.ObjectNumber = outputPDFDoc.GetNewObjNo(Document, objNo);
 					outputPDFDoc.AddToCrossRefTable(outputPDFDoc.bytesWritten, pageObj.ObjectNumber);
 					outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, pageObj, false);
-					outputPDFDoc.bytesWritten += outputPDFDoc.writer.Write(pageObj);
+					outputPDFDoc.bytesWritten += outputPDFDoc.writer.WriteObject(pageObj);
 					ContentRefs.Add(new XRefEntry(pageObj.ObjectNumber, 0, pageObj.OriginalObjNo));
 				}
 
 				PDFStream endStream = CreateTextStream(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1581175435)));
 				endStream.ObjectNumber = outputPDFDoc.GetNewObjNo(outputPDFDoc, 0);
 				outputPDFDoc.AddToCrossRefTable(outputPDFDoc.bytesWritten, endStream.ObjectNumber);
-				outputPDFDoc.bytesWritten += outputPDFDoc.writer.Write(endStream);
+				outputPDFDoc.bytesWritten += outputPDFDoc.writer.WriteObject(endStream);
 				ContentRefs.Add(new XRefEntry(endStream.ObjectNumber, 0, 0));
 			}
 
@@ -67,7 +67,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1700085687)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 622686804)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1124278534)))] = resource;
@@ -76,7 +76,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1769615596)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1429134379)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1208137392)))] = resource;
@@ -85,7 +85,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 977502125)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1947478524)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 951459086)))] = resource;
@@ -94,7 +94,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1762085686)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 142564321)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1149416279)))] = resource;
@@ -103,7 +103,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1490639320)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1419452829)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1345930730)))] = resource;
@@ -112,7 +112,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1380318059)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 23395075)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1416436863)))] = resource;
@@ -121,7 +121,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 360004855)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 30794842)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					PDFArray resourceArray = resource as PDFArray;
 					if (resourceArray != null)
 					{
@@ -145,7 +145,7 @@ namespace Obretec.PDFOneCreate
 				if (NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 796164497)))] != null)
 				{
 					PDFObject resource = (PDFObject)NameTable[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 837405601)))];
-					resource = Document.reader.Resolve(resource).Clone();
+					resource = Document.reader.ResolveObject(resource).Clone();
 					if (resource is PDFDictionary)
 						outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, resource, true);
 					ResourceDictionary.dict[new PDFName(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 522170769)))] = resource;
@@ -221,7 +221,7 @@ namespace Obretec.PDFOneCreate
 
 			outputPDFDoc.AddToCrossRefTable(outputPDFDoc.bytesWritten, ResourceDictionary.ObjectNumber);
 			outputPDFDoc.generations.Add(Dictionary.GenerationNumber);
-			outputPDFDoc.bytesWritten += outputPDFDoc.writer.Write(ResourceDictionary);
+			outputPDFDoc.bytesWritten += outputPDFDoc.writer.WriteObject(ResourceDictionary);
 
 			// rotate the page content around the page center
 			StringBuilder content_stream_str = new StringBuilder();
@@ -305,14 +305,14 @@ namespace Obretec.PDFOneCreate
 					}
 
 					outputPDFDoc.UpdateIndirectRefs((CstPDFDoc)Document, obj, false);
-					outputPDFDoc.bytesWritten += outputPDFDoc.writer.Write(obj);
+					outputPDFDoc.bytesWritten += outputPDFDoc.writer.WriteObject(obj);
 				}
 			}
 
 			// write the page dictionary
 			outputPDFDoc.AddToCrossRefTable(outputPDFDoc.bytesWritten, Dictionary.ObjectNumber);
 			outputPDFDoc.generations.Add(Dictionary.GenerationNumber);
-			outputPDFDoc.bytesWritten += outputPDFDoc.writer.Write(Dictionary);
+			outputPDFDoc.bytesWritten += outputPDFDoc.writer.WriteObject(Dictionary);
 		}
 	}
 }

@@ -13,33 +13,6 @@ namespace Obretec.PDFOneCreate
 	/// </summary>	
 	public abstract partial class CstPDFPage : PDFNode
 	{
-        // Page measurements
-        internal float PageWidth;  
-        internal float PageHeight; 
-        internal float OffsetX;	
-        internal float OffsetY;	    
-        internal float MarginLeft;	
-        internal float RightMargin;
-        internal float BorderTop;  
-        internal float BottomMargin;
-        internal float BorderLeft;  
-        
-        // Page content
-        internal SolidBrush FillBrush;
-        internal Pen StrokePen;
-        private PDFMeasurementUnit Unit;
-
-        internal bool IsClipped = false;
-
-        internal PDFStream ContentStream;
-        internal ToggleState Style;
-
-        /// <summary>
-        /// Gets or sets a default pen, used to draw the line,rectangle or ellipse contour.
-        /// </summary>
-        /// <returns> A default Pen object.</returns>
-        public Pen Pen { get; set; }
-        
         /// <summary>
         /// Draws the specified image. Image is scaled if its too big to fit in the available space.       
         /// </summary>
@@ -51,7 +24,7 @@ namespace Obretec.PDFOneCreate
             RectangleF rec = ToPageRectangle(rectF);
 
             if (rec.Width != 0 && rec.Height != 0)
-                WriteContent(image, rec, false, new RectangleF(), Rotation.Degrees90, Unit, 0, false, center, ContentStream.Stream);
+                WriteContent(image, rec, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, false, center, ContentStream.Stream);
         }
 
         /// <summary>
@@ -65,7 +38,7 @@ namespace Obretec.PDFOneCreate
             RectangleF rec = ToPageRectangle(rectF);
 
             if (rec.Width != 0 && rec.Height != 0)
-                WriteBitmapContent(image, rec, false, new RectangleF(), Rotation.Degrees90, Unit, 0, false, center, ContentStream.Stream);
+                WriteBitmapContent(image, rec, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, false, center, ContentStream.Stream);
         }
 
         /// <summary>
@@ -80,7 +53,7 @@ namespace Obretec.PDFOneCreate
             RectangleF rec = ToPageRectangle(rectF);            
 
             if (rec.Width != 0 && rec.Height != 0) 
-                WriteContent(image, rec, false, new RectangleF(), Rotation.Degrees90, Unit, 0, stretch, center, ContentStream.Stream);
+                WriteContent(image, rec, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, stretch, center, ContentStream.Stream);
         }
 
          /// <summary>
@@ -95,7 +68,7 @@ namespace Obretec.PDFOneCreate
             RectangleF rec = ToPageRectangle(rectF);
 
             if (rec.Width != 0 && rec.Height != 0)
-                WriteBitmapContent(image, rec, false, new RectangleF(), Rotation.Degrees90, Unit, 0, stretch, center, ContentStream.Stream);
+                WriteBitmapContent(image, rec, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, stretch, center, ContentStream.Stream);
         }
 
         /// <summary>
@@ -122,7 +95,7 @@ namespace Obretec.PDFOneCreate
                 
                 if(rec.Width != 0 && rec.Height != 0)
                 {
-                    WriteContent(image, rec, false, new RectangleF(), Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
+                    WriteContent(image, rec, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
                 }                                            
             }            
             catch(Exception ex)
@@ -151,7 +124,7 @@ namespace Obretec.PDFOneCreate
                 
                 if(rec.Width != 0 && rec.Height != 0)
                 {
-                    WriteBitmapContent(image, rec, false, new RectangleF(), Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
+                    WriteBitmapContent(image, rec, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
                 }                               
             }
             catch (Exception ex)
@@ -170,7 +143,7 @@ namespace Obretec.PDFOneCreate
             RectangleF Conv_R0_1 = ToPageRectangle(rect);
             
             if (Conv_R0_1.Width != 0 && Conv_R0_1.Height != 0)
-                WriteContent(image, Conv_R0_1, false, new RectangleF(), Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
+                WriteContent(image, Conv_R0_1, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
         }
                 
         /// <summary>
@@ -183,7 +156,7 @@ namespace Obretec.PDFOneCreate
             RectangleF Conv_R0_1 = ToPageRectangle(rect);
 
             if (Conv_R0_1.Width != 0 && Conv_R0_1.Height != 0)
-                WriteBitmapContent(image, Conv_R0_1, false, new RectangleF(), Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
+                WriteBitmapContent(image, Conv_R0_1, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
         }
                                 
         /// <summary>
@@ -196,7 +169,7 @@ namespace Obretec.PDFOneCreate
             RectangleF aRect = ToPageRectangle(rectF);
 
             if (aRect.Width != 0 && aRect.Height != 0)
-                WriteContent(image, aRect, false, new RectangleF(), Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
+                WriteContent(image, aRect, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
         }
         
         /// <summary>
@@ -209,7 +182,7 @@ namespace Obretec.PDFOneCreate
             RectangleF aRect = ToPageRectangle(rectF);
             
             if (aRect.Width != 0 && aRect.Height != 0)
-                WriteBitmapContent(image, aRect, false, new RectangleF(), Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
+                WriteBitmapContent(image, aRect, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, Unit, 0, true, false, ContentStream.Stream);
         }
                 
         /// <summary>
@@ -223,7 +196,7 @@ namespace Obretec.PDFOneCreate
             RectangleF Conv_R0_1 = ToPageRectangleInUnit(rect, measurementUnit);
             
             if (Conv_R0_1.Width != 0 && Conv_R0_1.Height != 0)
-                WriteContent(image, Conv_R0_1, false, new RectangleF(), Rotation.Degrees90, measurementUnit, 0, true, false, ContentStream.Stream);
+                WriteContent(image, Conv_R0_1, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, measurementUnit, 0, true, false, ContentStream.Stream);
         }
 
         /// <summary>
@@ -237,7 +210,7 @@ namespace Obretec.PDFOneCreate
             RectangleF Conv_R0_1 = ToPageRectangleInUnit(rect, measurementUnit);
             
             if (Conv_R0_1.Width != 0 && Conv_R0_1.Height != 0)
-                WriteBitmapContent(image, Conv_R0_1, false, new RectangleF(), Rotation.Degrees90, measurementUnit, 0, true, false, ContentStream.Stream);
+                WriteBitmapContent(image, Conv_R0_1, false, new RectangleF(), Obretec.PDFOneCreate.Rotation.Degrees90, measurementUnit, 0, true, false, ContentStream.Stream);
         }
         
         /// <summary>

@@ -97,11 +97,14 @@ namespace Obretec.PDFOneCreate
         int nameCounter;
 
         internal ArrayList TransparencyList;
+        internal ArrayList TransparencyGroups;
         internal static Hashtable ObjectMap;
         internal static Hashtable NameMap;
         internal static ArrayList inheritedKeys;
         internal ArrayList tabSequence;
         internal ToggleState Style;
+        internal bool start;
+        internal const string constGsStroke = "S";
 
         bool langSet;
         #endregion

@@ -312,7 +312,8 @@ namespace Obretec.PDFOneCreate
 	internal enum ToggleState
 	{
 		Off = 0,
-		On = 1
+		On = 1,
+		Gray = 2
 	}
 
 	[Flags]
@@ -489,7 +490,12 @@ namespace Obretec.PDFOneCreate
         /// <summary>
         /// All the font objects will be embedded in the PDF.
         /// </summary>
-        Full = 2
+        Full = 2,
+
+        /// <summary>
+        /// The font's own choice: subset for CID fonts.
+        /// </summary>
+        Default = 3
     }
 
     /// <summary>

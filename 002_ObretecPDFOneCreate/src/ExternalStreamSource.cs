@@ -204,7 +204,7 @@ namespace Obretec.PDFOneCreate
                 PDFObject value;
                 if (original.reader != null)
                 {
-                    value = original.reader.ToDirectObject(((PDFObject)filespecDict.dict[entry.Key]));
+                    value = original.reader.ResolveObject(((PDFObject)filespecDict.dict[entry.Key]));
                 }
                 else
                 {
@@ -224,7 +224,7 @@ namespace Obretec.PDFOneCreate
                         {
                             if (original.reader != null)
                             {
-                                PDFObject EFObj = original.reader.ToDirectObject((PDFObject)valueDict.dict[new PDFName(String.Intern("EF"))]);
+                                PDFObject EFObj = original.reader.ResolveObject((PDFObject)valueDict.dict[new PDFName(String.Intern("EF"))]);
                                 PDFStream stream = EFObj as PDFStream;
                                 if ( stream != null )
                                     this.Stream = stream;

@@ -553,7 +553,7 @@ namespace Obretec.PDFOneCreate
 					continue;
 				}
 
-				targetDocument.pageTree.GetPageNode(destinationPageNumber);
+				targetDocument.pageTree.GetPage(destinationPageNumber);
 
 				if (objColor.Items.Contains(new PDFName(StringDecoder.StringDecryptor.Decrypt("gncfenjfcnag", 1798263422))))
 				{
@@ -625,7 +625,7 @@ namespace Obretec.PDFOneCreate
 				else
 				{
 					System.Collections.ArrayList arrayListDest = arrDest.GetItems();
-					PDFNode node = targetDocument.pageTree.GetPageNode(destinationPageNumber);
+					PDFNode node = targetDocument.pageTree.GetPage(destinationPageNumber);
 					int refNo = node.Dictionary.ObjectNumber;
 					// An existing leading reference is replaced. Otherwise a reference is inserted
 					// at the front, so the array grows by one item.

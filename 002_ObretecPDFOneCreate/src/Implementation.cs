@@ -198,7 +198,7 @@ namespace Obretec.PDFOneCreate
 		{
 			try
 			{
-                String version = PDFEngine.HEADER_VERSION + (int)ver + PDFEngine.HEADER_BINARY;
+                String version = PdfConstants.PdfHeaderPrefix + (int)ver + PdfConstants.BinaryHeaderMarker;
 				Writer.Write(PdfConverter.StringToBytes(version));
 				return version.Length;
 			}
@@ -221,13 +221,13 @@ namespace Obretec.PDFOneCreate
 
 			try
 			{
-				String objIntro = onObject.ObjectNumber.ToString(CultureInfo.InvariantCulture) + PDFEngine.SEPARATOR_SPACE 
-					+ 0.ToString(CultureInfo.InvariantCulture) + PDFEngine.SEPARATOR_SPACE + PDFEngine.KEYWORD_OBJ + PDFEngine.SEPARATOR_SPACE;
+				String objIntro = onObject.ObjectNumber.ToString(CultureInfo.InvariantCulture) + PdfConstants.SpaceChar 
+					+ 0.ToString(CultureInfo.InvariantCulture) + PdfConstants.SpaceChar + PdfConstants.ObjectKeyword + PdfConstants.SpaceChar;
 				Writer.Write(PdfConverter.StringToBytes(objIntro));
 			
 				startPos += objIntro.Length;
 				startPos += onObject.Write((PdfWriter)this);
-				String objFinish = PDFEngine.SEPARATOR_SPACE + PDFEngine.KEYWORD_ENDOBJ;
+				String objFinish = PdfConstants.SpaceChar + PdfConstants.EndObjectKeyword;
 				Writer.Write(PdfConverter.StringToBytes(objFinish));
 				startPos += objFinish.Length;
 			}
@@ -256,8 +256,8 @@ namespace Obretec.PDFOneCreate
 		{
 			int position = WriteObject(onObject);
 			String offset = 
-				PDFEngine.KEYWORD_STARTXREF + PDFEngine.ENDLINE + 
-				startCrossReference.ToString(CultureInfo.InvariantCulture) + PDFEngine.ENDLINE + PDFEngine.FILE_END + PDFEngine.ENDLINE;
+				PdfConstants.StartXRefKeyword + PdfConstants.LineBreak + 
+				startCrossReference.ToString(CultureInfo.InvariantCulture) + PdfConstants.LineBreak + PdfConstants.EndOfFileMarker + PdfConstants.LineBreak;
 			file.Write(PdfConverter.StringToBytes(offset));
 			return position;
 		}
@@ -373,12 +373,12 @@ namespace Obretec.PDFOneCreate
 
             try
             {
-                file.Write(PdfConverter.StringToBytes(PDFEngine.KEYWORD_XREF));
+                file.Write(PdfConverter.StringToBytes(PdfConstants.XRefKeyword + PdfConstants.LineBreak));
                 number = (int)this.offset.Count;
 
                 number1 = number.ToString(CultureInfo.InvariantCulture);
                 writer.LastObjectNumber = offset.Count;
-                file.Write(PdfConverter.StringToBytes("0" + ' ' + number1 + PDFEngine.ENDLINE));
+                file.Write(PdfConverter.StringToBytes("0" + ' ' + number1 + PdfConstants.LineBreak));
                 bytesWritten += number1.Length + 4;
                 while (start < number)
                 {
@@ -396,7 +396,7 @@ namespace Obretec.PDFOneCreate
                         file.Write(PdfConverter.StringToBytes(theNumber + ' '));
 
                         if (start > 1)
-                            theNumber =  PDFEngine.VALIDATOR_00000;
+                            theNumber =  "00000";
                         else
                             theNumber = ((int)generation[start]).ToString(CultureInfo.InvariantCulture);
 
@@ -424,17 +424,17 @@ namespace Obretec.PDFOneCreate
                         {
                             file.Write((byte) 'n');
                         }
-                        file.Write(PdfConverter.StringToBytes(PDFEngine.ENDLINE));
+                        file.Write(PdfConverter.StringToBytes(PdfConstants.LineBreak));
                         bytesWritten += 20;
                     }
                     start++;
                 }
 
-                file.Write(PdfConverter.StringToBytes("trailer" + PDFEngine.ENDLINE));
+                file.Write(PdfConverter.StringToBytes("trailer" + PdfConstants.LineBreak));
                 bytesWritten += 9;
                 bytesWritten += trailerDict.Write(writer);
-                fileEnd = PDFEngine.KEYWORD_STARTXREF + PDFEngine.ENDLINE +
-                    startCrossReference.ToString(CultureInfo.InvariantCulture) + PDFEngine.ENDLINE + PDFEngine.FILE_END + PDFEngine.ENDLINE;
+                fileEnd = PdfConstants.StartXRefKeyword + PdfConstants.LineBreak +
+                    startCrossReference.ToString(CultureInfo.InvariantCulture) + PdfConstants.LineBreak + PdfConstants.EndOfFileMarker + PdfConstants.LineBreak;
                 file.Write(PdfConverter.StringToBytes(fileEnd));
             }
             catch (IOException ex)

@@ -198,7 +198,7 @@ namespace Obretec.PDFOneCreate
         /// </summary>
         private static string Decode(string data, int key)
         {
-            return string.Intern(StringTables.StringDecryptor.Decrypt(data, key));
+            return string.Intern(StringDecoder.StringDecryptor.Decrypt(data, key));
         }
 
         /// <summary>

@@ -159,7 +159,7 @@ namespace Obretec.PDFOneCreate
 				return 0;
 			else
 				if(trueTypeFont)
-				return ttFont.fontUtil.GetWidth(s, 
+				return (float) ttFont.fontUtil.GetWidth(s, 
 					PDFMeasurementUnit.Points, includeEndSpaces);
 			else
 				return (float) type1Font.GetWidth(s,

@@ -92,7 +92,7 @@ namespace Obretec.PDFOneCreate
                         streamBuffer = new byte[stream.Length];
                         stream.Position = 0;
                         stream.Read(streamBuffer, 0, (int)stream.Length);
-                        streamBuffer = writer.EncryptionState.x499179fab97c5058(
+                        streamBuffer = writer.EncryptionState.EncryptObject(
                             streamBuffer, writer.LastObjectNumber, 0);
 
                         stream.Position = 0;

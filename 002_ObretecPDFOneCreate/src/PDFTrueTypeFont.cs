@@ -154,7 +154,7 @@ namespace Obretec.PDFOneCreate
                 descendantFonts.dict[new PDFName(String.Intern("FontDescriptor"))] = new XRefEntry(fontDescriptor.ObjectNumber, 0, fontDescriptor.OriginalObjNo);
             }
 
-            if (embedType != PDFFontEmbedType.noEmbed)
+            if (embedType != PDFFontEmbedType.None)
             {
                 embeddedStream = fontUtil.GetEmbeddedFontFile(embedType);
                 embeddedStream.ObjectNumber = pdfDocument.objectRun++;
@@ -165,28 +165,28 @@ namespace Obretec.PDFOneCreate
         internal override void WriteObjects(PDFDocument pdfDocument)
         {
             pdfDocument.AddToCrossRefTable(pdfDocument.bytesWritten, FontDictionary.ObjectNumber);
-            pdfDocument.bytesWritten += pdfDocument.writer.WritePDFDictOrStreamObj(FontDictionary);
+            pdfDocument.bytesWritten += pdfDocument.writer.WriteObject(FontDictionary);
 
             pdfDocument.AddToCrossRefTable(pdfDocument.bytesWritten, fontDescriptor.ObjectNumber);
-            pdfDocument.bytesWritten += pdfDocument.writer.WritePDFDictOrStreamObj(fontDescriptor);
+            pdfDocument.bytesWritten += pdfDocument.writer.WriteObject(fontDescriptor);
 
             if (toUnicode != null)
             {
                 toUnicode.StreamDict.dict[new PDFName(String.Intern("Length"))] = new PDFNumber(toUnicode.Stream.Length);
                 pdfDocument.AddToCrossRefTable(pdfDocument.bytesWritten, toUnicode.ObjectNumber);
-                pdfDocument.bytesWritten += pdfDocument.writer.WritePDFDictOrStreamObj(toUnicode);
+                pdfDocument.bytesWritten += pdfDocument.writer.WriteObject(toUnicode);
             }
             if (descendantFonts != null)
             {
                 pdfDocument.AddToCrossRefTable(pdfDocument.bytesWritten, descendantFonts.ObjectNumber);
-                pdfDocument.bytesWritten += pdfDocument.writer.WritePDFDictOrStreamObj(descendantFonts);
+                pdfDocument.bytesWritten += pdfDocument.writer.WriteObject(descendantFonts);
             }
             if (embeddedStream != null)
             {
                 embeddedStream.StreamDict.dict[new PDFName(String.Intern("Length1"))] = new PDFNumber(embeddedStream.Stream.Length);
                 embeddedStream.StreamDict.dict[new PDFName(String.Intern("Length"))] = new PDFNumber(embeddedStream.Stream.Length);
                 pdfDocument.AddToCrossRefTable(pdfDocument.bytesWritten, embeddedStream.ObjectNumber);
-                pdfDocument.bytesWritten += pdfDocument.writer.WritePDFDictOrStreamObj(embeddedStream);
+                pdfDocument.bytesWritten += pdfDocument.writer.WriteObject(embeddedStream);
             }
         }
     }

@@ -45,7 +45,7 @@ namespace Obretec.PDFOneCreate
                 0, Parent.Dictionary.OriginalObjNo);
 
             Dictionary.dict[new PDFName(StringDecoder.StringDecryptor.Decrypt(@"", 1122004179))] = 
-                new PDFInteger(document.pageTree.xd44988f225497f3a(this));
+                new PDFInteger(document.pageTree.CountPages(this));
 
             Dictionary.dict[new PDFName(StringDecoder.StringDecryptor.Decrypt(@"", 1578078278))] = 
             new PDFArray(kidsReference);

@@ -270,6 +270,10 @@ namespace Obretec.PDFOneCreate
                 return result.ToString();
             }
 
+            // Gray is the luminance of the colour, from 0 (black) to 1 (white).
+            if (style == ToggleState.Gray)
+                return ((0.299 * color.R + 0.587 * color.G + 0.114 * color.B) / 0xFF).ToString(PdfConstants.NumberFormatPattern, PdfConstants.InvariantCulture);
+
             // CMYK is derived by inverting each channel and pulling out the common part as black.
             // For (255,128,0) this gives c=0, m=127, y=255, k=0. The result is then c=0, m≈0.498,
             // y=1, k=0.

@@ -2,7 +2,7 @@
  * Serializes PDF string values. Text or raw bytes are turned into big-endian UTF-16 with a
  * byte-order mark, encrypted through the writer's EncryptionState when the writer is encrypted,
  * escaped byte by byte, and written between parentheses or angle brackets. Write is the single
- * output path and calls EncodeUtf16, EncryptData and EscapeBytes in that order, so encryption
+ * output path and calls EncodeUtf16, EncryptObject and EscapeBytes in that order, so encryption
  * always comes before escaping. UnescapeBytes and DecodeUtf16 work in the reverse direction on
  * bytes read from a PDF source. In literal mode Write stores the encrypted and escaped bytes back
  * into the inherited Bytes property, which the byte-array constructor also sets.
@@ -276,7 +276,7 @@ namespace Obretec.PDFOneCreate
                 if (writer.EncryptionState != null && writer.IsEncrypted)
                 {
                     buf = Encoding.BigEndianUnicode.GetBytes(s);
-                    buf = writer.EncryptionState.EncryptData(buf, writer.LastObjectNumber, 0);
+                    buf = writer.EncryptionState.EncryptObject(buf, writer.LastObjectNumber, 0);
                     s = PdfConverter.BytesToNumberList(buf);
                     buf = PdfConverter.StringToBytes(s);
                 }
@@ -309,10 +309,10 @@ namespace Obretec.PDFOneCreate
                 output.Write((byte)'(');
 
                 // Encryption runs before escaping, so any parenthesis or backslash bytes produced
-                // by EncryptData are escaped afterwards. Both results replace Bytes, so after this
+                // by EncryptObject are escaped afterwards. Both results replace Bytes, so after this
                 // call Bytes holds the encrypted and escaped form.
                 if (writer.EncryptionState != null && writer.IsEncrypted)
-                    Bytes = writer.EncryptionState.EncryptData(Bytes, writer.LastObjectNumber, 0);
+                    Bytes = writer.EncryptionState.EncryptObject(Bytes, writer.LastObjectNumber, 0);
 
                 Bytes = EscapeBytes(Bytes);
                 output.Write(Bytes);

@@ -616,12 +616,12 @@ namespace Obretec.PDFOneCreate
 						if (!isUnicode)
 						{
 							e = System.Text.Encoding.ASCII.GetBytes(ssb.ToString());
-							e = writer.EncryptionState.x499179fab97c5058(e, writer.LastObjectNumber, 0); 
+							e = writer.EncryptionState.EncryptObject(e, writer.LastObjectNumber, 0); 
 						}
 						else
 						{
 							f = System.Text.Encoding.BigEndianUnicode.GetBytes(ssb.ToString());
-							f = writer.EncryptionState.x499179fab97c5058(f, writer.LastObjectNumber, 0); 
+							f = writer.EncryptionState.EncryptObject(f, writer.LastObjectNumber, 0); 
 							ssb = new StringBuilder(System.Text.Encoding.BigEndianUnicode.GetString(f)); 
 						}
 					}

@@ -52,7 +52,7 @@ namespace Obretec.PDFOneCreate
 		public int WriteObject(PDFDocument doc)
 		{
 			doc.AddToCrossRefTable(doc.bytesWritten,stateDictionary.ObjectNumber);
-			return doc.writer.WriteIndirectPDFObject(stateDictionary);
+			return doc.writer.WriteObject(stateDictionary);
 		}
 	}
 

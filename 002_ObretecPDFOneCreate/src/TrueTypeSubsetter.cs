@@ -160,7 +160,7 @@ namespace Obretec.PDFOneCreate {
         private void CollectCompositeGlyphs() {
             long[] glyfEntry = (long[]) tableDirectory[TrueTypeFontReader.GlyfTag];
             if (glyfEntry == null) {
-                throw new PDFException(PdfConstants.ResourceStore.GetString(string.Intern(StringTable.StringDecoder2.Decrypt("", 1727413076))));
+                throw new PDFException(PdfConstants.ResourceStore.GetString(string.Intern(StringDecoder.StringDecryptor.Decrypt("", 1727413076))));
             }
             glyfOffset = glyfEntry[0x0];
             for (int index = 0; index < glyphIds.Count; index++) {
