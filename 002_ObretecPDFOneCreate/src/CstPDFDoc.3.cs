@@ -357,6 +357,11 @@ namespace Obretec.PDFOneCreate
 			Finalise(outStream);
 			if(emailAfterSave)
 			{
+				// The saved file goes out as an attachment, so the file Save(string) opened is closed (and flushed) first.
+				if(FileName.Length != 0)
+				{
+					outStream.Close();
+				}
 				SendMails();
 			}
 			return bytesWritten;

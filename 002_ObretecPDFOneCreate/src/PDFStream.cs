@@ -80,8 +80,8 @@ namespace Obretec.PDFOneCreate
 
             try
             {
-                myWriter.Write(PdfConverter.StringToBytes(System.String.Intern(@"stream\x0a")));
-                length += 10;
+                myWriter.Write(PdfConverter.StringToBytes(System.String.Intern("stream\n")));
+                length += 7;
                 length += (int) stream.Length;
                 stream.Position = 0;
 
@@ -106,7 +106,7 @@ namespace Obretec.PDFOneCreate
                 }
 
                 stream.Position = 0;
-                myWriter.Write(PdfConverter.StringToBytes(System.String.Intern(@"\x0aendstream\x0a")));
+                myWriter.Write(PdfConverter.StringToBytes(System.String.Intern("\nendstream\n")));
             }
             catch (IOException e)
             {

@@ -1,7 +1,10 @@
 using System;
 using System.IO;
+using System.Net;
+using System.Net.Sockets;
 using System.Resources;
 using System.Text;
+using System.Threading;
 using Obretec.PDFOneCreate;
 using Xunit;
 
@@ -55,6 +58,116 @@ public class LibraryTests
         MemoryStream back = new MemoryStream();
         PdfStreamCompressor.DecompressStream(packed, back);
         Assert.Equal(plain.ToArray(), back.ToArray());
+    }
+
+    [Fact]
+    public void PagesAreAddedAndCounted()
+    {
+        PDFDocument doc = TestDocument.Create();
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
+        Assert.Equal(2, doc.GetPageCount());
+        Assert.Equal(1, doc.CurrentPageNo);
+    }
+
+    // The library writes the string of a text object itself; the operators and the font
+    // resource name around it are hidden strings and come out as their encrypted text.
+    [Fact]
+    public void TextInStandardFontGoesToPageContent()
+    {
+        PDFDocument doc = TestDocument.Create();
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
+        doc.WriteText("Hello", new PDFFont(StdType1Font.Helvetica, 12), 1, 1);
+        string content = Encoding.ASCII.GetString(doc.GetPage(1).ContentStream.Stream.ToArray());
+        Assert.Contains("(Hello)", content);
+        Assert.Contains("Helvetica", content);
+    }
+
+    // Only the plain parts of the file are asserted (header, xref table, trailer, startxref,
+    // %%EOF): names and keys hidden behind StringDecryptor come out as their encrypted text.
+    // A page with text drawn on it stops at CstPDFPage.17.cs:211, where the hidden font
+    // resource name equals the hidden ProcSet name (both come out as "").
+    [Fact]
+    public void DocumentSavesToFile()
+    {
+        string file = Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".pdf");
+        PDFDocument doc = TestDocument.Create();
+        doc.Version = PDFVersion.V1_4;
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
+        doc.Save(file);
+
+        string pdf = Encoding.ASCII.GetString(File.ReadAllBytes(file));
+        File.Delete(file);
+        Assert.StartsWith("%PDF-1.4", pdf);
+        Assert.Contains("xref\r\n0 ", pdf);
+        Assert.Contains("trailer\r\n", pdf);
+        Assert.EndsWith("startxref\r\n" + pdf.IndexOf("xref\r\n0 ") + "\r\n%%EOF\r\n", pdf);
+    }
+
+    // A tiny SMTP sink on a free local port collects the message Save sends when EmailAfterSave
+    // is set. The body is set because Mono's SmtpClient fails on a message with attachments and
+    // no body.
+    [Fact]
+    public void EmailAfterSaveDeliversTheFile()
+    {
+        TcpListener listener = new TcpListener(IPAddress.Loopback, 0);
+        listener.Start();
+        string received = null;
+        Thread sink = new Thread(() => received = ReceiveOneMail(listener));
+        sink.Start();
+
+        string file = Path.Combine(Path.GetTempPath(), Guid.NewGuid() + ".pdf");
+        PDFDocument doc = TestDocument.Create();
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
+        doc.EmailAfterSave = true;
+        doc.Email.From = "shop@example.com";
+        doc.Email.To = "owner@example.com";
+        doc.Email.Subject = "Estimate";
+        doc.Email.Body = "Attached.";
+        doc.Email.Host = "127.0.0.1";
+        doc.Email.Port = ((IPEndPoint)listener.LocalEndpoint).Port;
+        doc.Save(file);
+        sink.Join(10000);
+        listener.Stop();
+        byte[] saved = File.ReadAllBytes(file);
+        File.Delete(file);
+
+        Assert.Contains("Subject: Estimate", received);
+        string attachment = received.Substring(received.IndexOf("filename=" + Path.GetFileName(file)));
+        attachment = attachment.Substring(attachment.IndexOf('\n'), attachment.IndexOf("--") - attachment.IndexOf('\n'));
+        Assert.Equal(saved, Convert.FromBase64String(attachment.Replace("\r", "").Replace("\n", "")));
+        // The default version 1.5 ends in a cross-reference stream, framed by plain keywords.
+        Assert.Contains(">>stream\n", Encoding.ASCII.GetString(saved));
+    }
+
+    static string ReceiveOneMail(TcpListener listener)
+    {
+        using (TcpClient client = listener.AcceptTcpClient())
+        {
+            StreamReader input = new StreamReader(client.GetStream(), Encoding.ASCII);
+            StreamWriter output = new StreamWriter(client.GetStream(), Encoding.ASCII) { AutoFlush = true, NewLine = "\r\n" };
+            StringBuilder data = new StringBuilder();
+            output.WriteLine("220 localhost");
+            string line;
+            while ((line = input.ReadLine()) != null)
+            {
+                if (line.StartsWith("DATA"))
+                {
+                    output.WriteLine("354 go ahead");
+                    while ((line = input.ReadLine()) != null && line != ".")
+                        data.AppendLine(line);
+                    output.WriteLine("250 OK");
+                }
+                else if (line.StartsWith("QUIT"))
+                {
+                    output.WriteLine("221 bye");
+                    break;
+                }
+                else
+                    output.WriteLine("250 OK");
+            }
+            return data.ToString();
+        }
     }
 
     static string Hex(byte[] b)
