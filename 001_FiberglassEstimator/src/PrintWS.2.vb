@@ -50,7 +50,7 @@ Partial Public Class PrintWS
             ' The centered block starts at the top margin, and each line that is printed advances
             ' y by one lineHeight, so empty settings leave no blank row.
             y = topMargin
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             ' Centering puts the text at half the report width minus half the text width; for
             ' example leftMargin 36, rptWidth 540 and a 100-point name give x = 36 + 270 - 50 =
             ' 256.
@@ -60,14 +60,14 @@ Partial Public Class PrintWS
         End If
         lineText = Trim(My.Settings.ADDRESS_1)
         If lineText <> "" Then
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
         End If
         lineText = Trim(My.Settings.ADDRESS_2)
         If lineText <> "" Then
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
@@ -77,7 +77,7 @@ Partial Public Class PrintWS
         ' nothing to print.
         lineText = Trim(My.Settings.CITY) & ", " & My.Settings.STATE & "  " & My.Settings.ZIP_CODE
         If lineText <> ",   " Then
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
@@ -87,7 +87,7 @@ Partial Public Class PrintWS
             ' The label is added only after the emptiness test, so a blank PHONE prints no stray
             ' label; FAX and TAX_ID follow the same pattern.
             lineText = "Phone " & lineText
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
@@ -95,14 +95,14 @@ Partial Public Class PrintWS
         lineText = My.Settings.FAX
         If lineText <> "" Then
             lineText = "Fax " & lineText
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
         End If
         lineText = My.Settings.WEBSITE
         If lineText <> "" Then
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
@@ -110,7 +110,7 @@ Partial Public Class PrintWS
         lineText = My.Settings.TAX_ID
         If lineText <> "" Then
             lineText = "Tax ID " & lineText
-            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - textWidth / 2
             page.WriteText(lineText, fontHelv_Bold, x, y)
             y += lineHeight
@@ -132,7 +132,7 @@ Partial Public Class PrintWS
         ' The "##0" pattern prints the number without padding, e.g. 7 as "7" and 12 as "12"; with
         ' no supplement the text starts with two spaces that count in its measured width.
         lineText = lineText & "  Page: " & Format(pageNbr, "##0")
-        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
         ' The measured width is subtracted from the right edge, so the text ends exactly at
         ' leftMargin + rptWidth.
         x = leftMargin + rptWidth - textWidth
@@ -142,7 +142,7 @@ Partial Public Class PrintWS
         ' the date lands one row lower than when the number is printed.
         If wsEstNumber IsNot Nothing Then
             lineText = "Estimate Number: " & wsEstNumber
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth - textWidth
             page.WriteText(lineText, fontHelv_9, x, y)
         Else
@@ -152,7 +152,7 @@ Partial Public Class PrintWS
         ' ToShortDateString follows the current culture, so the printed date format depends on the
         ' machine's regional settings.
         lineText = "Date: " & EstimateDate.ToShortDateString
-        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
         x = leftMargin + rptWidth - textWidth
         page.WriteText(lineText, fontHelv_9, x, y)
         ' The inspection site and email rows appear only when they have values; when either is
@@ -160,7 +160,7 @@ Partial Public Class PrintWS
         If wsCustInspection <> "" Then
             y += lineHeight
             lineText = "Inspection Site: " & wsCustInspection
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth - textWidth
             page.WriteText(lineText, fontHelv_9, x, y)
         End If
@@ -168,13 +168,13 @@ Partial Public Class PrintWS
         ' This row is always printed, even when CONTACT_NAME is empty, in which case only the
         ' label appears.
         lineText = "Damage Assessed By: " & My.Settings.CONTACT_NAME
-        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
         x = leftMargin + rptWidth - textWidth
         page.WriteText(lineText, fontHelv_9, x, y)
         If My.Settings.EMAIL <> "" Then
             y += lineHeight
             lineText = "Email: " & My.Settings.EMAIL
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth - textWidth
             page.WriteText(lineText, fontHelv_9, x, y)
         End If
@@ -183,7 +183,7 @@ Partial Public Class PrintWS
         If wsInvNumber IsNot Nothing Then
             y += lineHeight
             lineText = "Invoice Number: " & wsInvNumber
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth - textWidth
             page.WriteText(lineText, fontHelv_9, x, y)
         Else
@@ -203,7 +203,7 @@ Partial Public Class PrintWS
             Case Else
                 lineText = ""
         End Select
-        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+        textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
         x = leftMargin + rptWidth - textWidth
         page.WriteText(lineText, fontHelv_9, x, y)
         ' The divider sits at a fixed 9.5 line heights below the top margin, whatever the columns
@@ -236,7 +236,7 @@ Partial Public Class PrintWS
         x = leftMargin + rptWidth / 2 - (indent * 2)
         page.WriteText(lineText, fontHelv_Bold_Undl, x, y)
         lineText = "Comments/Additional Info."
-        textWidth = fontHelv_Bold_Undl.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+        textWidth = fontHelv_Bold_Undl.GetTextWidth(lineText, PDFMeasurementUnit.Points)
         x = leftMargin + (rptWidth - textWidth)
         page.WriteText(lineText, fontHelv_Bold_Undl, x, y)
 
@@ -262,11 +262,11 @@ Partial Public Class PrintWS
             ' commentX, still ends within the right edge. A single-word comment skips the loop and
             ' is written by the statements after it.
             For j = 1 To (UBound(splitSentence))
-                If fontHelv_8.GetTextWidth(lineText & " " & splitSentence(j), PDFMeasurementUnit.Point) + commentX > leftMargin + rptWidth Then
+                If fontHelv_8.GetTextWidth(lineText & " " & splitSentence(j), PDFMeasurementUnit.Points) + commentX > leftMargin + rptWidth Then
                     ' The full line is written right-aligned, so it starts to the right of
                     ' commentX by the unused width; commentX is then reset for measuring the next
                     ' line.
-                    commentX = leftMargin + rptWidth - fontHelv_8.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+                    commentX = leftMargin + rptWidth - fontHelv_8.GetTextWidth(lineText, PDFMeasurementUnit.Points)
                     page.WriteText(lineText, fontHelv_8, commentX, commentY)
                     commentX = leftMargin + (indent * 20)
                     ' Comment lines use the 8-point font and are spaced two units tighter than
@@ -280,7 +280,7 @@ Partial Public Class PrintWS
                     lineText = lineText & " " & splitSentence(j)
                 End If
             Next
-            commentX = leftMargin + rptWidth - fontHelv_8.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            commentX = leftMargin + rptWidth - fontHelv_8.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             page.WriteText(lineText, fontHelv_8, commentX, commentY)
         End If
         ' The customer's name takes the first data row, and the address rows follow from the next
@@ -339,7 +339,7 @@ Partial Public Class PrintWS
             ' Each item row right-aligns its label against the column boundary and left-aligns its
             ' value from it, on the row held in customerY, so absent fields leave no gap.
             lineText = "Year: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustYear
@@ -349,7 +349,7 @@ Partial Public Class PrintWS
         End If
         If wsCustMake <> "" Then
             lineText = "Make: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustMake
@@ -359,7 +359,7 @@ Partial Public Class PrintWS
         End If
         If wsCustModel <> "" Then
             lineText = "Model: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustModel
@@ -369,7 +369,7 @@ Partial Public Class PrintWS
         End If
         If wsCustColor <> "" Then
             lineText = "Color: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustColor
@@ -379,7 +379,7 @@ Partial Public Class PrintWS
         End If
         If wsCustMileage <> "" Then
             lineText = "Mileage/Hours: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustMileage
@@ -389,7 +389,7 @@ Partial Public Class PrintWS
         End If
         If wsCustCondition <> "" Then
             lineText = "Condition: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustCondition
@@ -399,7 +399,7 @@ Partial Public Class PrintWS
         End If
         If wsCustIDNum <> "" Then
             lineText = "Hull #/VIN: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustIDNum
@@ -411,7 +411,7 @@ Partial Public Class PrintWS
         ' its email row.
         If wsCustMCLicense <> "" Then
             lineText = "Reg/Lic: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + rptWidth / 2 - (indent * 2 + textWidth)
             page.WriteText(lineText, fontHelv_9, x, customerY)
             lineText = wsCustMCLicense & "  " & wsCustMCLicenseState
@@ -453,7 +453,7 @@ Partial Public Class PrintWS
             ' Labels are right-aligned, so their trailing space separates them from the value:
             ' "Name: " ends exactly where the company name begins.
             lineText = "Name: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsCompany
@@ -463,7 +463,7 @@ Partial Public Class PrintWS
         End If
         If wsInsPolicy <> "" Then
             lineText = "Policy #: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsPolicy
@@ -473,7 +473,7 @@ Partial Public Class PrintWS
         End If
         If wsInsClaimNum <> "" Then
             lineText = "Claim #: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsClaimNum
@@ -483,7 +483,7 @@ Partial Public Class PrintWS
         End If
         If wsInsFileNbr <> "" Then
             lineText = "File #: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsFileNbr
@@ -493,7 +493,7 @@ Partial Public Class PrintWS
         End If
         If wsInsDateOfLoss <> "" Then
             lineText = "Date of Loss: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsDateOfLoss
@@ -503,7 +503,7 @@ Partial Public Class PrintWS
         End If
         If wsInsTypeOfLoss <> "" Then
             lineText = "Type of Loss: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsTypeOfLoss
@@ -513,7 +513,7 @@ Partial Public Class PrintWS
         End If
         If wsInsAgent <> "" Then
             lineText = "Agent: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsAgent
@@ -523,7 +523,7 @@ Partial Public Class PrintWS
         End If
         If wsInsAPhone <> "" Then
             lineText = "Phone: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsAPhone
@@ -533,7 +533,7 @@ Partial Public Class PrintWS
         End If
         If wsInsAFax <> "" Then
             lineText = "Fax: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsAFax
@@ -543,7 +543,7 @@ Partial Public Class PrintWS
         End If
         If wsInsAEmail <> "" Then
             lineText = "Email: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsAEmail
@@ -553,7 +553,7 @@ Partial Public Class PrintWS
         End If
         If wsInsClaimRep <> "" Then
             lineText = "Claim Rep: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsClaimRep
@@ -565,7 +565,7 @@ Partial Public Class PrintWS
         ' labels, distinguished only by the name row they follow.
         If wsInsCRPhone <> "" Then
             lineText = "Phone: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsCRPhone
@@ -575,7 +575,7 @@ Partial Public Class PrintWS
         End If
         If wsInsCRFax <> "" Then
             lineText = "Fax: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsCRFax
@@ -586,7 +586,7 @@ Partial Public Class PrintWS
         ' The last insurance row does not advance insY.
         If wsInsCREmail <> "" Then
             lineText = "Email: "
-            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Point)
+            textWidth = fontHelv_9.GetTextWidth(lineText, PDFMeasurementUnit.Points)
             x = leftMargin + (indent * 3) - textWidth
             page.WriteText(lineText, fontHelv_9, x, insY)
             lineText = wsInsCREmail

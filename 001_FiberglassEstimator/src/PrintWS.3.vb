@@ -1,18 +1,5 @@
 Partial Public Class PrintWS
 
-    Dim fontHelv_Bold
-    Dim fontHelv_Bold_Undl
-    Dim fontHelv_Bold_8
-
-    Dim pageHeight As Single
-    ''' <summary>
-    ''' pageNbr is changed only by PrintOptionsHeadingCont, which adds one for each follow-on page.
-    ''' </summary>
-    Dim pageNbr As Integer
-
-    Dim topMargin As Integer          'top margin of report body
-    Dim indent As Integer             'space between columns
-
     Public Sub PrintLaborHeading()
 
         lineText = "Labor Description"

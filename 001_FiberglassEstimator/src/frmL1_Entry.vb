@@ -61,7 +61,7 @@ Public Class frmL1_Entry
         End If
         ' In repair-only mode the screen is view only: the main window's Open, New and Save items
         ' and every action button here are disabled, leaving only the back link.
-        If globVar.cCustRepairOnly = "Y" Then
+        If GlobalVar.cCustRepairOnly = "Y" Then
             mdiMain.SaveAsToolStripMenuItem.Enabled = False
             mdiMain.SaveToolStripButton.Enabled = False
             mdiMain.SaveToolStripMenuItem.Enabled = False
@@ -132,7 +132,7 @@ Public Class frmL1_Entry
     ''' </summary>
     Private Sub lnklblL1_Entry_Back_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblL1_Entry_Back.LinkClicked
         'lnklblL1_Entry_Back: go to main menu foreground.
-        If globVar.cCustRepairOnly = "Y" Then
+        If GlobalVar.cCustRepairOnly = "Y" Then
             ' Restores the Open and New items that Load turned off; the Save items are left
             ' disabled.
             mdiMain.OpenByFinalEstimatePaidInvoiceToolStripMenuItem.Enabled = True
@@ -238,7 +238,7 @@ Public Class frmL1_Entry
     Private Sub dgrdL1_CustProfile_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgrdL1_CustProfile.SelectionChanged
         'dgrdL1_CustProfile SelectionChanged: examine selected rows to determine whether
         '   to enable the Select button.
-        If globVar.cCustRepairOnly = "Y" Then Exit Sub
+        If GlobalVar.cCustRepairOnly = "Y" Then Exit Sub
         Dim iSelectedRowCount As Integer
 
         ' Determine the number of rows selected. 

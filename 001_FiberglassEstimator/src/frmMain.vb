@@ -341,7 +341,7 @@ Public Class frmMain
         SerialNumber = ds1.Tables.Item("settings").Rows(0).Item("SerialNumber")
         ' SerialNumber, Version and ExpDate are shared values. ExpDate starts as the install date
         ' and is turned into the expiry date below.
-        Version = ds1.Tables.Item("settings").Rows(0).Item("Version")
+        GlobalVar.Version = ds1.Tables.Item("settings").Rows(0).Item("Version")
         ExpDate = ds1.Tables.Item("settings").Rows(0).Item("InstallDate")
 
         Dim timediff As TimeSpan
