@@ -54,4 +54,45 @@ Public Module TestEnv
         main.Close()
         Application.DoEvents()
     End Sub
+
+    ''' <summary>
+    ''' Runs action while a timer answers each modal window it opens (message boxes, input boxes,
+    ''' dialogs) with the next of answers: a String goes into the window's first text box and the
+    ''' window closes with OK; a DialogResult closes it with that result; once the answers run out,
+    ''' windows close with Cancel. Returns the titles of the windows answered, so that no dialog
+    ''' waits for a person.
+    ''' </summary>
+    Public Function AnswerDialogs(ByVal action As Action, ByVal ParamArray answers() As Object) As List(Of String)
+        Dim titles As New List(Of String)
+        Dim answerer As New Timer With {.Interval = 100}
+        AddHandler answerer.Tick, Sub()
+                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                          If f.Modal AndAlso f.Visible Then
+                                              Dim answer As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
+                                              titles.Add(f.Text)
+                                              If TypeOf answer Is String Then
+                                                  FindTextBox(f).Text = CStr(answer)
+                                                  answer = DialogResult.OK
+                                              End If
+                                              f.DialogResult = CType(answer, DialogResult)
+                                          End If
+                                      Next
+                                  End Sub
+        answerer.Start()
+        Try
+            action()
+        Finally
+            answerer.Dispose()
+        End Try
+        Return titles
+    End Function
+
+    Private Function FindTextBox(ByVal parent As Control) As TextBoxBase
+        For Each c As Control In parent.Controls
+            If TypeOf c Is TextBoxBase Then Return CType(c, TextBoxBase)
+            Dim inner As TextBoxBase = FindTextBox(c)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
 End Module
