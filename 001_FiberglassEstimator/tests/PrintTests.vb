@@ -28,27 +28,6 @@ Public Class PrintTests
         If Directory.Exists(estimateDir) Then Directory.Delete(estimateDir, True)
     End Sub
 
-    ''' <summary>
-    ''' Runs action while a timer closes every modal window it opens (the program's message boxes),
-    ''' and returns their titles, so that no dialog waits for a person.
-    ''' </summary>
-    Private Shared Function CloseMessageBoxes(ByVal action As Action) As List(Of String)
-        Dim titles As New List(Of String)
-        Dim closer As New Timer With {.Interval = 100}
-        AddHandler closer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                        If f.Modal Then titles.Add(f.Text) : f.Close()
-                                    Next
-                                End Sub
-        closer.Start()
-        Try
-            action()
-        Finally
-            closer.Dispose()
-        End Try
-        Return titles
-    End Function
-
     <Theory>
     <InlineData("btnMenu_Worksheet")>
     <InlineData("btnMenu_Warranty_WS")>
@@ -59,7 +38,7 @@ Public Class PrintTests
         menu.Show()
         Dim button As Button = CType(menu.Controls.Find(buttonName, True)(0), Button)
 
-        Dim titles = CloseMessageBoxes(Sub() button.PerformClick())
+        Dim titles = TestEnv.AnswerDialogs(Sub() button.PerformClick())
 
         Assert.Equal(New String() {"PDF document error"}, titles)
         Assert.Empty(Directory.GetFiles(estimateDir, "*.pdf"))
