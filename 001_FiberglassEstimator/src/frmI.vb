@@ -150,10 +150,12 @@ Public Class frmI
                 End If
 
                 ArrayWsRow(2) = wsDesc(wsNdx)
-                ' E lines always show the low pair whatever wsUseHigh holds; F lines show the
-                ' override pair plus wsF1SqFt in the read-only Quantity column.
+                ' E lines always show the low pair whatever wsUseHigh holds, and no quantity (not
+                ' an earlier F line's); F lines show the override pair plus wsF1SqFt in the
+                ' read-only Quantity column.
                 If Mid(wsRecType(wsNdx), 1, 1) = "E" Then
                     ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
+                    ArrayWsRow(4) = ""
                     ArrayWsRow(5) = wsMatLow(wsNdx)
                 Else
                     ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
@@ -282,6 +284,9 @@ Public Class frmI
                 ' Only a value change that follows a passed validation is marked for write-back.
                 Cell_Updated = True
                 Cell_Validated = False
+                ' Mono raises CellValidated before the edited value is committed, so the
+                ' write-back runs here too; where CellValidated comes last it then finds nothing.
+                dgWorkSheet_CellValidated(sender, e)
             End If
         End If
     End Sub
