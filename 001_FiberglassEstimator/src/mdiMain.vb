@@ -80,8 +80,10 @@ Public Class mdiMain
 
         ' A new estimate is always placed directly in My Documents, e.g. identifier "Smith" gives
         ' ...\Documents\Smith.fre. FREFileName is the path that save_estimate writes to and that
-        ' the index row below records.
-        GlobalVar.FREFileName = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & EstimateNotSaved & ".fre"
+        ' the index row below records. Path.Combine joins with the system's separator, so the
+        ' recorded path matches the one the open dialog returns (under Mono a "\" join did not,
+        ' and opening by file found neither number).
+        GlobalVar.FREFileName = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, EstimateNotSaved & ".fre")
         Dim path_to_file As String = GlobalVar.FREFileName
 
         Dim file_exists As Boolean
