@@ -25,26 +25,26 @@ Public Class EstimateFileTests
     ''' TestEnv.AnswerDialogs for the windows it cannot fill: a String goes into the file name box of
     ''' Mono's open/save dialog (a ComboBox, no text box) and Open/Save is clicked; an Integer picks
     ''' that row of a list dialog (dlgInvNbr, dlgFinal, dlgEstNbr) before its OK; a DialogResult
-    ''' closes the window with it, and Cancel once the answers run out.
+    ''' closes the window with it, and Cancel once the answers run out. One window per tick, the
+    ''' topmost: a window closed under a message box it opened (the print preview's) hangs Mono.
     ''' </summary>
-    Private Shared Function Answer(ByVal action As Action, ByVal ParamArray answers() As Object) As List(Of String)
+    Friend Shared Function Answer(ByVal action As Action, ByVal ParamArray answers() As Object) As List(Of String)
         Dim titles As New List(Of String)
         Dim answerer As New Timer With {.Interval = 100}
         AddHandler answerer.Tick, Sub()
-                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                          If Not (f.Modal AndAlso f.Visible) Then Continue For
-                                          Dim a As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
-                                          titles.Add(f.Text)
-                                          If TypeOf a Is Integer Then
-                                              f.Controls.OfType(Of ListBox).First().SelectedIndex = CInt(a)
-                                              CType(f.AcceptButton, Button).PerformClick()
-                                          ElseIf TypeOf a Is String Then
-                                              f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(a)
-                                              f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                                          Else
-                                              f.DialogResult = CType(a, DialogResult)
-                                          End If
-                                      Next
+                                      Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Modal AndAlso w.Visible)
+                                      If f Is Nothing Then Return
+                                      Dim a As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
+                                      titles.Add(f.Text)
+                                      If TypeOf a Is Integer Then
+                                          f.Controls.OfType(Of ListBox).First().SelectedIndex = CInt(a)
+                                          CType(f.AcceptButton, Button).PerformClick()
+                                      ElseIf TypeOf a Is String Then
+                                          f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(a)
+                                          f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                      Else
+                                          f.DialogResult = CType(a, DialogResult)
+                                      End If
                                   End Sub
         answerer.Start()
         Try
@@ -149,17 +149,17 @@ Public Class EstimateFileTests
     End Sub
 
     ''' <summary>
-    ''' With no index file the list dialog says so and closes as cancelled from its Load (an OK
-    ''' given to it does not count): nothing opens.
+    ''' With no index file the list dialog says so and closes itself as cancelled from its Load
+    ''' (an OK would be given to it if it stayed): nothing opens.
     ''' </summary>
     <Theory>
-    <InlineData(1, "List Invoice Numbers")>
-    <InlineData(2, "List Final Estimates/Paid Invoices")>
-    <InlineData(3, "List Estimate Numbers")>
-    Public Sub OpenByNumberWithoutIndexOpensNothing(ByVal command As Integer, ByVal dialog As String)
+    <InlineData(1)>
+    <InlineData(2)>
+    <InlineData(3)>
+    Public Sub OpenByNumberWithoutIndexOpensNothing(ByVal command As Integer)
         Dim titles = Answer(AddressOf {main.OpenToolStripMenuItem, main.OpenInvoiceToolStripMenuItem, main.OpenByFinalEstimatePaidInvoiceToolStripMenuItem, main.OpenEstimateToolStripMenuItem}(command).PerformClick, DialogResult.OK, DialogResult.OK)
 
-        Assert.Equal({dialog, "Open estimate error"}, titles)
+        Assert.Equal({"Open estimate error"}, titles)
         Assert.Null(GlobalVar.FREFileName)
         Assert.Equal("frmMain", main.ActiveMdiChild.Name)
     End Sub
