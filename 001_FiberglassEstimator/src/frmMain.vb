@@ -27,7 +27,8 @@ Public Class frmMain
             CompanyName = My.Settings.COMPANY_NAME
         Catch ex As System.Configuration.ConfigurationErrorsException
             'Settings file is corrupt
-            Dim sFileName As String = CType(ex.InnerException, System.Configuration.ConfigurationErrorsException).Filename
+            ' Mono throws the file's own exception, with no inner one, so that one names the file.
+            Dim sFileName As String = CType(If(ex.InnerException, ex), System.Configuration.ConfigurationErrorsException).Filename
             ' Yes deletes the broken settings file and leaves a repair.settings marker in the
             ' backup folder, so the next start restores values from mysettings.bkp. No ends the
             ' process and leaves the file in place for manual repair.
