@@ -83,8 +83,7 @@ Public Class mdiMain
         ' the index row below records. Path.Combine joins with the system's separator, so the
         ' recorded path matches the one the open dialog returns (under Mono a "\" join did not,
         ' and opening by file found neither number).
-        GlobalVar.FREFileName = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, EstimateNotSaved & ".fre")
-        Dim path_to_file As String = GlobalVar.FREFileName
+        Dim path_to_file As String = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, EstimateNotSaved & ".fre")
 
         Dim file_exists As Boolean
         file_exists = File.Exists(path_to_file)
@@ -97,6 +96,9 @@ Public Class mdiMain
                 Exit Sub
             End If
         End If
+        ' Taken only now: set before the question, a declined overwrite left the open estimate
+        ' saving into the declined file.
+        GlobalVar.FREFileName = path_to_file
         ' wsSub is the index of the next free record slot and wsSubPhoto the index of the last
         ' photo. -1 means no photos, so save_estimate's photo loop (0 To -1) writes nothing. Save
         ' stays disabled here; the commands are re-enabled only when an existing estimate is

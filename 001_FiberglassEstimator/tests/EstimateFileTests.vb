@@ -92,6 +92,20 @@ Public Class EstimateFileTests
     End Sub
 
     ''' <summary>
+    ''' Declining to overwrite an existing file leaves the open estimate on its own file, so a later
+    ''' Save cannot write it into the declined one.
+    ''' </summary>
+    <Fact>
+    Public Sub NewEstimateDeclinedOverwriteKeepsTheOpenFile()
+        TestEnv.AnswerDialogs(AddressOf main.NewToolStripMenuItem.PerformClick, "Jones")
+        File.WriteAllText(Path.Combine(docs, "Smith.fre"), "kept")
+        Dim titles = TestEnv.AnswerDialogs(AddressOf main.NewToolStripMenuItem.PerformClick, "Smith", DialogResult.No)
+
+        Assert.Equal({"File Name", "New estimate error"}, titles)
+        Assert.Equal(Path.Combine(docs, "Jones.fre"), GlobalVar.FREFileName)
+    End Sub
+
+    ''' <summary>
     ''' Writes an XML index as frmK1_Entry does: one row tying number to the open estimate's file.
     ''' </summary>
     Private Sub WriteIndex(ByVal file As String, ByVal table As String, ByVal number As String)
