@@ -61,6 +61,13 @@ Public Class EstimateFileTests
         End Get
     End Property
 
+    ''' <summary>
+    ''' File > Open, Open by Invoice Number, Open by Finalized Estimate, Open by Estimate Number.
+    ''' </summary>
+    Private Function OpenCommand(ByVal index As Integer) As ToolStripMenuItem
+        Return {main.OpenToolStripMenuItem, main.OpenInvoiceToolStripMenuItem, main.OpenByFinalEstimatePaidInvoiceToolStripMenuItem, main.OpenEstimateToolStripMenuItem}(index)
+    End Function
+
     <Fact>
     Public Sub NewEstimateTakesTheNextNumberAndShowsTheMenu()
         GlobalVar.wsCustName = "Old"
@@ -124,7 +131,7 @@ Public Class EstimateFileTests
     ''' back and frmMenu shows.
     ''' </summary>
     <Theory>
-    <InlineData(0, "/Smith.fre")>
+    <InlineData(0, "Smith.fre")>
     <InlineData(1, 0)>
     <InlineData(2, 0)>
     <InlineData(3, 0)>
@@ -139,7 +146,7 @@ Public Class EstimateFileTests
         File.WriteAllText(Path.Combine(docs, "RFacility_Profile.fre"), "R1|Dock Yard|2 Pier||Port|ME|04000|556|557|Bo|L9|dock@example.com|" & vbCrLf)
         GlobalVar.wsCustNum = Nothing : GlobalVar.wsRFacNum = Nothing : GlobalVar.wsEstNumber = Nothing : GlobalVar.wsInvNumber = Nothing
 
-        Dim titles = Answer(AddressOf {main.OpenToolStripMenuItem, main.OpenInvoiceToolStripMenuItem, main.OpenByFinalEstimatePaidInvoiceToolStripMenuItem, main.OpenEstimateToolStripMenuItem}(command).PerformClick, If(TypeOf pick Is String, docs & pick, pick))
+        Dim titles = Answer(AddressOf OpenCommand(command).PerformClick, If(TypeOf pick Is String, Path.Combine(docs, CStr(pick)), pick))
 
         Assert.Single(titles)
         Assert.Equal("frmMenu", main.ActiveMdiChild.Name)
@@ -171,7 +178,7 @@ Public Class EstimateFileTests
     <InlineData(2)>
     <InlineData(3)>
     Public Sub OpenByNumberWithoutIndexOpensNothing(ByVal command As Integer)
-        Dim titles = Answer(AddressOf {main.OpenToolStripMenuItem, main.OpenInvoiceToolStripMenuItem, main.OpenByFinalEstimatePaidInvoiceToolStripMenuItem, main.OpenEstimateToolStripMenuItem}(command).PerformClick, DialogResult.OK, DialogResult.OK)
+        Dim titles = Answer(AddressOf OpenCommand(command).PerformClick, DialogResult.OK, DialogResult.OK)
 
         Assert.Equal({"Open estimate error"}, titles)
         Assert.Null(GlobalVar.FREFileName)
