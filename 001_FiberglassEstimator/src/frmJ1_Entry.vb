@@ -34,8 +34,9 @@ Public Class frmJ1_Entry
         txtJ1_Entry_TAX_ID.Text = My.Settings.TAX_ID
         cboxJ1_Entry_Cust_Auth.Checked = CBool(My.Settings.CUST_AUTH)
         ' LOGO holds a file path rather than image data. The picture box loads from that path, and
-        ' the Remove button appears only while a path is stored.
-        If My.Settings.LOGO IsNot Nothing Then
+        ' the Remove button appears only while a path is stored; the default is an empty
+        ' string, not Nothing, so the test is for text.
+        If My.Settings.LOGO <> "" Then
             pbJ1_Entry_Logo.ImageLocation = My.Settings.LOGO
             btnJ1_Entry_Remove.Enabled = True
             btnJ1_Entry_Remove.Visible = True

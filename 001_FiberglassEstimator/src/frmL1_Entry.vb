@@ -50,8 +50,10 @@ Public Class frmL1_Entry
             While oRead.Peek <> -1
                 sLine = oRead.ReadLine()
                 ' Fields come in grid column order with the customer number first; lines written
-                ' by save_cust_profile end in '|', so Split also yields an empty last field.
+                ' by save_cust_profile end in '|', so Split also yields an empty last field, which
+                ' is dropped here: Mono's Rows.Add throws on more values than columns.
                 sAryString = Split(sLine, "|")
+                ReDim Preserve sAryString(Me.dgrdL1_CustProfile.Columns.Count - 1)
                 Me.dgrdL1_CustProfile.Rows.Add(sAryString)
                 ' CInt throws on a first field it cannot convert, such as an empty string, so
                 ' every line needs a numeric customer number.

@@ -58,6 +58,9 @@ Public Class frmR1_Entry
             While sr.Peek <> -1
                 Line = sr.ReadLine
                 pField = Split(Line, "|")
+                ' Lines written by save_rfac_profile end in "|"; the empty field after it is dropped,
+                ' as Mono's Rows.Add throws on more values than columns.
+                ReDim Preserve pField(dgrdR1_RFacProfile.Columns.Count - 1)
                 dgrdR1_RFacProfile.Rows.Add(pField)
                 ' Keeps the largest number seen so that new rows are numbered above every loaded
                 ' one.
