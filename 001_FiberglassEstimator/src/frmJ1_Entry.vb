@@ -161,6 +161,8 @@ Public Class frmJ1_Entry
     Private Sub btnJ1_Entry_Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnJ1_Entry_Remove.Click
         My.Settings.LOGO = Nothing
         pbJ1_Entry_Logo.ImageLocation = Nothing
+        ' Mono's PictureBox keeps showing a loaded image when ImageLocation is cleared.
+        pbJ1_Entry_Logo.Image = Nothing
         btnJ1_Entry_Remove.Enabled = False
         btnJ1_Entry_Remove.Visible = False
         My.Settings.Save()

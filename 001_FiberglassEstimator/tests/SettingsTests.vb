@@ -74,6 +74,7 @@ Public Class SettingsTests
             Settings.Reload()
             Assert.Equal("", Settings.LOGO & "")
             Assert.False(j1.btnJ1_Entry_Remove.Visible)
+            Assert.Null(j1.pbJ1_Entry_Logo.Image)
         Finally
             ProfileTests.CloseProgram(main)
         End Try
