@@ -101,7 +101,7 @@ Public Class EstimateInfoTests
             k1 = EstimateInfo(main)
             Assert.False(k1.btnK1_Entry_Submit.Enabled)
             Assert.Empty(Answer(Sub() k1.btnK1_Entry_Supplement.PerformClick()))
-            Assert.Equal({docs & "\Hull 7 S01.fre", "01", "A01", "1002"},
+            Assert.Equal({IO.Path.Combine(docs, "Hull 7 S01.fre"), "01", "A01", "1002"},
                          {GlobalVar.FREFileName, GlobalVar.wsSupplement, GlobalVar.wsRecType(0), GlobalVar.wsEstNumber})
             Assert.Contains("<FileName>" & GlobalVar.FREFileName & "</FileName>", File.ReadAllText(Path.Combine(docs, "fibrgest_estimate.xml")))
             Assert.IsType(Of frmMenu)(main.ActiveMdiChild)
