@@ -21,40 +21,6 @@ Public Class EstimateFileTests
         TestEnv.Close(main)
     End Sub
 
-    ''' <summary>
-    ''' TestEnv.AnswerDialogs for the windows it cannot fill: a String goes into the file name box of
-    ''' Mono's open/save dialog (a ComboBox, no text box) and Open/Save is clicked; an Integer picks
-    ''' that row of a list dialog (dlgInvNbr, dlgFinal, dlgEstNbr) before its OK; a DialogResult
-    ''' closes the window with it, and Cancel once the answers run out. One window per tick, the
-    ''' topmost: a window closed under a message box it opened (the print preview's) hangs Mono.
-    ''' </summary>
-    Friend Shared Function Answer(ByVal action As Action, ByVal ParamArray answers() As Object) As List(Of String)
-        Dim titles As New List(Of String)
-        Dim answerer As New Timer With {.Interval = 100}
-        AddHandler answerer.Tick, Sub()
-                                      Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Modal AndAlso w.Visible)
-                                      If f Is Nothing Then Return
-                                      Dim a As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
-                                      titles.Add(f.Text)
-                                      If TypeOf a Is Integer Then
-                                          f.Controls.OfType(Of ListBox).First().SelectedIndex = CInt(a)
-                                          CType(f.AcceptButton, Button).PerformClick()
-                                      ElseIf TypeOf a Is String Then
-                                          f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(a)
-                                          f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                                      Else
-                                          f.DialogResult = CType(a, DialogResult)
-                                      End If
-                                  End Sub
-        answerer.Start()
-        Try
-            action()
-        Finally
-            answerer.Dispose()
-        End Try
-        Return titles
-    End Function
-
     Private ReadOnly Property MainForm As frmMain
         Get
             Return main.MdiChildren.OfType(Of frmMain).First()
@@ -146,7 +112,7 @@ Public Class EstimateFileTests
         File.WriteAllText(Path.Combine(docs, "RFacility_Profile.fre"), "R1|Dock Yard|2 Pier||Port|ME|04000|556|557|Bo|L9|dock@example.com|" & vbCrLf)
         GlobalVar.wsCustNum = Nothing : GlobalVar.wsRFacNum = Nothing : GlobalVar.wsEstNumber = Nothing : GlobalVar.wsInvNumber = Nothing
 
-        Dim titles = Answer(AddressOf OpenCommand(command).PerformClick, If(TypeOf pick Is String, Path.Combine(docs, CStr(pick)), pick))
+        Dim titles = TestEnv.AnswerDialogs(AddressOf OpenCommand(command).PerformClick, If(TypeOf pick Is String, Path.Combine(docs, CStr(pick)), pick))
 
         Assert.Single(titles)
         Assert.Equal("frmMenu", main.ActiveMdiChild.Name)
@@ -162,7 +128,7 @@ Public Class EstimateFileTests
     <InlineData("RFacility_Profile.fre")>
     Public Sub OpenFileRefusesTheProfileFiles(ByVal profile As String)
         File.WriteAllText(Path.Combine(docs, profile), "C1|Ann|" & vbCrLf)
-        Dim titles = Answer(AddressOf MainForm.btnMain_Open.PerformClick, Path.Combine(docs, profile), DialogResult.OK)
+        Dim titles = TestEnv.AnswerDialogs(AddressOf MainForm.btnMain_Open.PerformClick, Path.Combine(docs, profile), DialogResult.OK)
 
         Assert.Equal({"Open", "Error"}, titles)
         Assert.Null(GlobalVar.FREFileName)
@@ -178,7 +144,7 @@ Public Class EstimateFileTests
     <InlineData(2)>
     <InlineData(3)>
     Public Sub OpenByNumberWithoutIndexOpensNothing(ByVal command As Integer)
-        Dim titles = Answer(AddressOf OpenCommand(command).PerformClick, DialogResult.OK, DialogResult.OK)
+        Dim titles = TestEnv.AnswerDialogs(AddressOf OpenCommand(command).PerformClick, DialogResult.OK, DialogResult.OK)
 
         Assert.Equal({"Open estimate error"}, titles)
         Assert.Null(GlobalVar.FREFileName)
@@ -204,7 +170,7 @@ Public Class EstimateFileTests
         GlobalVar.FileChanged = True
         main.SaveToolStripMenuItem.Enabled = True : main.SaveAsToolStripMenuItem.Enabled = True
         main.SaveToolStripMenuItem.PerformClick()
-        Dim titles = Answer(AddressOf main.SaveAsToolStripMenuItem.PerformClick, Path.Combine(docs, "Jones.fre"))
+        Dim titles = TestEnv.AnswerDialogs(AddressOf main.SaveAsToolStripMenuItem.PerformClick, Path.Combine(docs, "Jones.fre"))
 
         Assert.Equal({"Save As"}, titles)
         Assert.False(GlobalVar.FileChanged)

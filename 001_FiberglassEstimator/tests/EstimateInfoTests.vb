@@ -7,33 +7,6 @@ Imports System.IO
 ''' </summary>
 Public Class EstimateInfoTests
 
-    Private Shared ReadOnly handled As New HashSet(Of Form)
-
-    ''' <summary>
-    ''' Runs action while a timer hands each modal window it opens, once, to the next of steps (or
-    ''' closes it with Cancel once they run out); a step can nest its own Answer for a window it
-    ''' opens. Returns the titles of the windows seen.
-    ''' </summary>
-    Private Shared Function Answer(ByVal action As Action, ByVal ParamArray steps() As Action(Of Form)) As List(Of String)
-        Dim titles As New List(Of String)
-        Dim answerer As New Timer With {.Interval = 100}
-        AddHandler answerer.Tick, Sub()
-                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                          If f.Modal AndAlso f.Visible AndAlso handled.Add(f) Then
-                                              titles.Add(f.Text)
-                                              If titles.Count <= steps.Length Then steps(titles.Count - 1)(f) Else f.DialogResult = DialogResult.Cancel
-                                          End If
-                                      Next
-                                  End Sub
-        answerer.Start()
-        Try
-            action()
-        Finally
-            answerer.Dispose()
-        End Try
-        Return titles
-    End Function
-
     ''' <summary>A dialog step: types text into the named box, leaves it (so it is validated) and presses OK.</summary>
     Private Shared Function Typed(ByVal box As String, ByVal text As String) As Action(Of Form)
         Return Sub(f)
@@ -60,47 +33,44 @@ Public Class EstimateInfoTests
         File.WriteAllText(photo, "")
         Try
             Dim k1 As frmK1_Entry = EstimateInfo(main)
-            Answer(Sub() k1.btnK1_Entry_Vehicle.PerformClick(), Typed("txtE1_Make", "Bayliner"))
-            Answer(Sub() k1.btnK1_Entry_Insurance.PerformClick(), Typed("txtE2_Insurance_Co", "Harbor Mutual"))
-            Answer(Sub() k1.btnK1_Entry_Adjustments.PerformClick(), Typed("txtE3_Deductible", "500"))
-            Answer(Sub() k1.btnK1_evaluation.PerformClick(), Typed("txtV1_Evaluation", "Cracked" & Environment.NewLine & "transom"))
+            TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_Vehicle.PerformClick(), Typed("txtE1_Make", "Bayliner"))
+            TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_Insurance.PerformClick(), Typed("txtE2_Insurance_Co", "Harbor Mutual"))
+            TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_Adjustments.PerformClick(), Typed("txtE3_Deductible", "500"))
+            TestEnv.AnswerDialogs(Sub() k1.btnK1_evaluation.PerformClick(), Typed("txtV1_Evaluation", "Cracked" & Environment.NewLine & "transom"))
             ' Add opens the file dialog: the path goes into its file name box and Open is pressed.
-            Answer(Sub() k1.btnK1_Entry_AddPhoto.PerformClick(), Sub(f)
+            TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_AddPhoto.PerformClick(), New Action(Of Form)(Sub(f)
                                                                      Dim d As dlgP1 = CType(f, dlgP1)
-                                                                     Answer(Sub() d.btnP1_Add.PerformClick(), Sub(ofd)
-                                                                                                                   ofd.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "").Text = photo
-                                                                                                                   ofd.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                                                                                                               End Sub)
+                                                                     TestEnv.AnswerDialogs(Sub() d.btnP1_Add.PerformClick(), photo)
                                                                      d.lstbxP1_FilePath.SelectedIndex = 0
                                                                      d.btnP1_Comments.PerformClick()
                                                                      d.txtP1_Comment.Text = "stern"
                                                                      d.btnP1_OK_Comment.PerformClick()
                                                                      d.OK_Button.PerformClick()
-                                                                 End Sub)
+                                                                 End Sub))
             Assert.Equal({"Bayliner", "Harbor Mutual", "500.00", "Cracked~transom", photo, "stern"},
                          {GlobalVar.wsCustMake, GlobalVar.wsInsCompany, GlobalVar.wsEstDeductible, GlobalVar.wsEvaluation, GlobalVar.wsPhotoFilePath(0), GlobalVar.wsPhotoComment(0)})
 
             ' Finalizing needs an invoice number: refused without one, nothing recorded.
             k1.chkbxK1_Entry_Finalize.Checked = True
-            Assert.Equal({"Finalize Estimate Error"}, Answer(Sub() k1.btnK1_Entry_Submit.PerformClick()))
+            Assert.Equal({"Finalize Estimate Error"}, TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_Submit.PerformClick()))
             Assert.Equal("A01", GlobalVar.wsRecType(0))
             k1.chkbxK1_Entry_Assgn_Invoice.Checked = True
             k1.chkbxK1_Entry_Finalize.Checked = True
-            Assert.Empty(Answer(Sub() k1.btnK1_Entry_Submit.PerformClick()))
+            Assert.Empty(TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_Submit.PerformClick()))
             Assert.Equal({"A99", "1", "2"}, {GlobalVar.wsRecType(0), GlobalVar.wsInvNumber, Global.FiberglassEstimator.My.MySettings.Default.NEXT_INVOICE_NUMBER})
             For Each index As String In {"fibrgest_invoice.xml", "fibrgest_final.xml"}
                 Dim ds As New DataSet()
                 ds.ReadXml(Path.Combine(docs, index))
                 Assert.Equal({"1", GlobalVar.FREFileName}, ds.Tables(0).Rows(0).ItemArray)
             Next
-            Assert.Empty(Answer(Sub() main.SaveToolStripMenuItem.PerformClick()))
+            Assert.Empty(TestEnv.AnswerDialogs(Sub() main.SaveToolStripMenuItem.PerformClick()))
             Assert.Contains("P01|" & photo & "|stern|", File.ReadAllLines(GlobalVar.FREFileName))
             Assert.StartsWith("A99|Hull 7||Bayliner|", File.ReadAllText(GlobalVar.FREFileName))
 
             ' Estimate Info now opens locked (A99); the supplement starts unlocked under the next name.
             k1 = EstimateInfo(main)
             Assert.False(k1.btnK1_Entry_Submit.Enabled)
-            Assert.Empty(Answer(Sub() k1.btnK1_Entry_Supplement.PerformClick()))
+            Assert.Empty(TestEnv.AnswerDialogs(Sub() k1.btnK1_Entry_Supplement.PerformClick()))
             Assert.Equal({IO.Path.Combine(docs, "Hull 7 S01.fre"), "01", "A01", "1002"},
                          {GlobalVar.FREFileName, GlobalVar.wsSupplement, GlobalVar.wsRecType(0), GlobalVar.wsEstNumber})
             Assert.Contains("<FileName>" & GlobalVar.FREFileName & "</FileName>", File.ReadAllText(Path.Combine(docs, "fibrgest_estimate.xml")))

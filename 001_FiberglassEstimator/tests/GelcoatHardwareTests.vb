@@ -13,8 +13,6 @@ Public Class GelcoatHardwareTests
     Friend Shared Function NewEstimate() As mdiMain
         TestEnv.Fresh()
         Dim main As mdiMain = TestEnv.Start()
-        ' The program's folder (documentation\Hardware.rtf), not the test host's.
-        GlobalVar.appl_path = IO.Path.GetDirectoryName(New Uri(GetType(mdiMain).Assembly.CodeBase).LocalPath)
         TestEnv.AnswerDialogs(Sub() main.NewToolStripMenuItem.PerformClick(), "Smith")
         Return main
     End Function

@@ -124,7 +124,7 @@ Public Class MainMenuTests
     ''' </summary>
     <Fact>
     Public Sub PrintFormPreviewDrawsTheActiveForm()
-        Dim titles = EstimateFileTests.Answer(AddressOf main.PrintFormPreviewToolStripMenuItem.PerformClick, DialogResult.OK, DialogResult.Cancel, DialogResult.OK)
+        Dim titles = TestEnv.AnswerDialogs(AddressOf main.PrintFormPreviewToolStripMenuItem.PerformClick, DialogResult.OK, DialogResult.Cancel, DialogResult.OK)
         Assert.Equal({"Error", "", "Error"}, titles)
 
         Dim page As New Bitmap(2000, 2000)

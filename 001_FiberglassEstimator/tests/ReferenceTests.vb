@@ -48,8 +48,6 @@ Public Class ReferenceTests
         main = TestEnv.Start()
         Dim m As mdiMain = main
         TestEnv.AnswerDialogs(Sub() m.NewToolStripMenuItem.PerformClick(), "Hull 7")
-        ' The program's folder, as Application.StartupPath is when the program itself runs.
-        GlobalVar.appl_path = IO.Path.GetDirectoryName(New Uri(GetType(mdiMain).Assembly.CodeBase).LocalPath)
         Return CType(main.ActiveMdiChild, frmMenu)
     End Function
 

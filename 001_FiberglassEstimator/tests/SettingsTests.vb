@@ -13,26 +13,6 @@ Public Class SettingsTests
         End Get
     End Property
 
-    ''' <summary>
-    ''' Runs action while a timer hands each modal window it opens to answer, which fills it in and
-    ''' clicks its own button (TestEnv.AnswerDialogs closes a window without running its OK handler,
-    ''' and Mono's file dialog has no text box).
-    ''' </summary>
-    Private Shared Sub Answer(ByVal action As Action, ByVal answer As Action(Of Form))
-        Dim answerer As New Timer With {.Interval = 100}
-        AddHandler answerer.Tick, Sub()
-                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                          If f.Modal AndAlso f.Visible Then answer(f)
-                                      Next
-                                  End Sub
-        answerer.Start()
-        Try
-            action()
-        Finally
-            answerer.Dispose()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub CompanyProfileIsSavedAndShownAgainWithLogoAndAdditionalInformation()
         Dim main As mdiMain = ProfileTests.StartProgram()
@@ -45,16 +25,12 @@ Public Class SettingsTests
             Dim j1 As frmJ1_Entry = ProfileTests.Child(Of frmJ1_Entry)(main)
             Assert.False(j1.btnJ1_Entry_Remove.Visible)
             ' The file dialog: the path typed into its file name box, then Open.
-            Answer(Sub() j1.btnJ1_Entry_Logo.PerformClick(),
-                   Sub(f)
-                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = logo
-                       CType(f.AcceptButton, Button).PerformClick()
-                   End Sub)
-            Answer(Sub() j1.btnJ1_Entry_Disclaimer.PerformClick(),
-                   Sub(f)
-                       CType(f, dlgV1).txtV1_Evaluation.Text = "Line 1" & Environment.NewLine & "Line 2"
-                       CType(f, dlgV1).OK_Button.PerformClick()
-                   End Sub)
+            TestEnv.AnswerDialogs(Sub() j1.btnJ1_Entry_Logo.PerformClick(), logo)
+            TestEnv.AnswerDialogs(Sub() j1.btnJ1_Entry_Disclaimer.PerformClick(),
+                   New Action(Of Form)(Sub(f)
+                                           CType(f, dlgV1).txtV1_Evaluation.Text = "Line 1" & Environment.NewLine & "Line 2"
+                                           CType(f, dlgV1).OK_Button.PerformClick()
+                                       End Sub))
             j1.txtJ1_Entry_Company_Name.Text = "Harbor Marine"
             j1.txtJ1_Entry_EstNbr.Text = "0500"
             j1.cboxJ1_Entry_Cust_Auth.Checked = False

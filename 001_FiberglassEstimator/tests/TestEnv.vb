@@ -37,11 +37,14 @@ Public Module TestEnv
 
     ''' <summary>
     ''' Starts the program as My.Application does: shows the mdiMain default instance, whose Load
-    ''' shows frmMain.
+    ''' shows frmMain. mdiMain_Load takes appl_path from Application.StartupPath, the test host's
+    ''' folder here, so it is then pointed at the program's folder (documentation\Hardware.rtf), as
+    ''' it is when the program itself runs.
     ''' </summary>
     Public Function Start() As mdiMain
         Dim main As mdiMain = Global.FiberglassEstimator.My.MyProject.Forms.mdiMain
         main.Show()
+        GlobalVar.appl_path = Path.GetDirectoryName(New Uri(GetType(mdiMain).Assembly.CodeBase).LocalPath)
         Application.DoEvents()
         Return main
     End Function
@@ -56,27 +59,39 @@ Public Module TestEnv
     End Sub
 
     ''' <summary>
-    ''' Runs action while a timer answers each modal window it opens (message boxes, input boxes,
-    ''' dialogs) with the next of answers: a String goes into the window's first text box and the
-    ''' window closes with OK; a DialogResult closes it with that result; once the answers run out,
-    ''' windows close with Cancel. Returns the titles of the windows answered, so that no dialog
-    ''' waits for a person.
+    ''' Runs action while a timer answers each modal window it opens, once, with the next of
+    ''' answers: a String goes into the window's first text box and the window closes with OK, or,
+    ''' in Mono's open/save dialog (no text box), into its file name box before Open/Save is
+    ''' clicked; an Integer picks that row of a list dialog (dlgInvNbr, dlgFinal, dlgEstNbr) before
+    ''' its OK; a DialogResult closes the window with that result; an Action(Of Form) is handed the
+    ''' window to fill in and close itself. Once the answers run out, windows close with Cancel.
+    ''' One window per tick, the topmost: a window closed under a message box it opened (the print
+    ''' preview's) hangs Mono. Returns the titles of the windows answered, so that no dialog waits
+    ''' for a person.
     ''' </summary>
     Public Function AnswerDialogs(ByVal action As Action, ByVal ParamArray answers() As Object) As List(Of String)
         Dim titles As New List(Of String)
+        Dim handled As New HashSet(Of Form)
         Dim answerer As New Timer With {.Interval = 100}
         AddHandler answerer.Tick, Sub()
-                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                          If f.Modal AndAlso f.Visible Then
-                                              Dim answer As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
-                                              titles.Add(f.Text)
-                                              If TypeOf answer Is String Then
-                                                  FindTextBox(f).Text = CStr(answer)
-                                                  answer = DialogResult.OK
-                                              End If
-                                              f.DialogResult = CType(answer, DialogResult)
-                                          End If
-                                      Next
+                                      Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Modal AndAlso w.Visible)
+                                      If f Is Nothing OrElse Not handled.Add(f) Then Return
+                                      Dim answer As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
+                                      titles.Add(f.Text)
+                                      If TypeOf answer Is Action(Of Form) Then
+                                          CType(answer, Action(Of Form))(f)
+                                      ElseIf TypeOf answer Is Integer Then
+                                          f.Controls.OfType(Of ListBox).First().SelectedIndex = CInt(answer)
+                                          CType(f.AcceptButton, Button).PerformClick()
+                                      ElseIf TypeOf answer Is String AndAlso FindTextBox(f) Is Nothing Then
+                                          f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = CStr(answer)
+                                          f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                                      ElseIf TypeOf answer Is String Then
+                                          FindTextBox(f).Text = CStr(answer)
+                                          f.DialogResult = DialogResult.OK
+                                      Else
+                                          f.DialogResult = CType(answer, DialogResult)
+                                      End If
                                   End Sub
         answerer.Start()
         Try
