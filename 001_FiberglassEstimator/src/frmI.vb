@@ -150,13 +150,21 @@ Public Class frmI
                 End If
 
                 ArrayWsRow(2) = wsDesc(wsNdx)
-                ' E lines always show the low pair whatever wsUseHigh holds, and no quantity (not
-                ' an earlier F line's); F lines show the override pair plus wsF1SqFt in the
-                ' read-only Quantity column.
+                ' E lines show the pair wsUseHigh picks, as above, and no quantity (not an earlier
+                ' F line's); F lines show the override pair plus wsF1SqFt in the read-only
+                ' Quantity column.
                 If Mid(wsRecType(wsNdx), 1, 1) = "E" Then
-                    ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
                     ArrayWsRow(4) = ""
-                    ArrayWsRow(5) = wsMatLow(wsNdx)
+                    If wsUseHigh(wsNdx) = "O" Then
+                        ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
+                        ArrayWsRow(5) = wsMatOvr(wsNdx)
+                    ElseIf wsUseHigh(wsNdx) = "H" Then
+                        ArrayWsRow(3) = wsLbrHrsHigh(wsNdx)
+                        ArrayWsRow(5) = wsMatHigh(wsNdx)
+                    Else
+                        ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
+                        ArrayWsRow(5) = wsMatLow(wsNdx)
+                    End If
                 Else
                     ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
                     ArrayWsRow(4) = wsF1SqFt(wsNdx)

@@ -423,6 +423,14 @@ Public Class frmK1_Entry
         wsEstDiscountDesc = Nothing
         wsEstBetterment = Nothing
         wsEstBettermentDesc = Nothing
+        wsEstBetterment2 = Nothing
+        wsEstBettermentDesc2 = Nothing
+        wsEstBetterment3 = Nothing
+        wsEstBettermentDesc3 = Nothing
+        wsEstBetterment4 = Nothing
+        wsEstBettermentDesc4 = Nothing
+        wsEstBetterment5 = Nothing
+        wsEstBettermentDesc5 = Nothing
         wsEstMiscChrg = Nothing
         wsEstMiscChrgDesc = Nothing
         wsInvNumber = Nothing

@@ -27,15 +27,16 @@ Public Class frmMain
             CompanyName = My.Settings.COMPANY_NAME
         Catch ex As System.Configuration.ConfigurationErrorsException
             'Settings file is corrupt
-            ' Mono throws the file's own exception, with no inner one, so that one names the file.
-            Dim sFileName As String = CType(If(ex.InnerException, ex), System.Configuration.ConfigurationErrorsException).Filename
+            ' The inner exception names the file where it is a ConfigurationErrorsException; under
+            ' Mono it is the XML error or none, and the exception itself names the file.
+            Dim sFileName As String = If(TryCast(ex.InnerException, System.Configuration.ConfigurationErrorsException), ex).Filename
             ' Yes deletes the broken settings file and leaves a repair.settings marker in the
             ' backup folder, so the next start restores values from mysettings.bkp. No ends the
             ' process and leaves the file in place for manual repair.
             If MessageBox.Show("Fibrgest has detected that your user settings file has become corrupted. This may be due to a crash or improper exiting of the program. Fibrgest must reset your user settings in order to continue." + Environment.NewLine + "Click Yes to reset your user settings and continue." + Environment.NewLine + _
                             "Click No if you wish to attempt manual repair or to rescue information before proceeding.", "Corrupt user settings", MessageBoxButtons.YesNo, MessageBoxIcon.Error) = Windows.Forms.DialogResult.Yes Then
-                ' The inner exception carries the path of the settings file that failed to load,
-                ' and that file is the one deleted.
+                ' sFileName is the path of the settings file that failed to load, and that file
+                ' is the one deleted.
                 IO.File.Delete(sFileName)
                 MessageBox.Show("Fibrgest needs to close to prepare for the rebuilding of the user settings.  Please start the program again to restore the user settings", "Closing", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' The file is opened for output and closed at once, so it is empty; only its
@@ -364,12 +365,6 @@ Public Class frmMain
             Dim result1 As DialogResult
             ' Expired: the user may open the renewal page in the browser, but either way
             ' AppExpired is set and mdiMain's new and open commands are disabled.
-            result1 = MessageBox.Show("Fiberglass Repair Estimator license has expired.  Would you like to purchase or renew license?", "Expired License", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
-            If result1 = Windows.Forms.DialogResult.Yes Then
-                Process.Start("http://www.harborcrestworks.example/cost.html")
-            Else
-                MessageBox.Show("Fiberglass Repair Estimator license has expired." + Chr(13) + Chr(10) + "You must purchase or renew the license to continue using the program." + Chr(13) + Chr(10) + "For ordering information contact orders@harborcrestworks.example" + Chr(13) + Chr(10) + "or call (555) 010-0199", "Expired license error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End If
             ' Every button handler on this form checks this flag first, so it also blocks the
             ' profile buttons, which have no menu command disabled here.
             AppExpired = True
@@ -380,6 +375,12 @@ Public Class frmMain
             mdiMain.OpenInvoiceToolStripMenuItem.Enabled = False
             mdiMain.OpenToolStripButton.Enabled = False
             mdiMain.OpenToolStripMenuItem.Enabled = False
+            result1 = MessageBox.Show("Fiberglass Repair Estimator license has expired.  Would you like to purchase or renew license?", "Expired License", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+            If result1 = Windows.Forms.DialogResult.Yes Then
+                Process.Start("http://www.harborcrestworks.example/cost.html")
+            Else
+                MessageBox.Show("Fiberglass Repair Estimator license has expired." + Chr(13) + Chr(10) + "You must purchase or renew the license to continue using the program." + Chr(13) + Chr(10) + "For ordering information contact orders@harborcrestworks.example" + Chr(13) + Chr(10) + "or call (555) 010-0199", "Expired license error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
             ' Leaving here skips syncing the close-program option at the end of Load.
             Exit Sub
         ElseIf timediff.Days < 20 Then

@@ -52,4 +52,24 @@ Public Class EditEstimateTests
             GelcoatHardwareTests.Finish(main)
         End Try
     End Sub
+
+    ''' <summary>A vinyl stripe line entered with overridden hours and material lists those figures.</summary>
+    <Fact>
+    Public Sub StripeLineListsItsOverride()
+        Dim main As mdiMain = GelcoatHardwareTests.NewEstimate()
+        Try
+            Dim e1 As Form = GelcoatHardwareTests.Open(main, "btnMenu_Vinyl_Stripes", "")
+            GelcoatHardwareTests.TypeIn(e1, "txtE1_Entry_1", "3")
+            GelcoatHardwareTests.TypeIn(e1, "txtE1_Entry_Ovr_Hrs", "4")
+            GelcoatHardwareTests.TypeIn(e1, "txtE1_Entry_Ovr_Mat", "60")
+            GelcoatHardwareTests.Find(e1, "txtE1_Entry_Desc").Text = "Stripe"
+            CType(GelcoatHardwareTests.Find(e1, "btnE1_Entry_Add"), Button).PerformClick()
+
+            Dim grid As DataGridView = CType(GelcoatHardwareTests.Open(main, "btnMenu_Remove", ""), frmI).dgWorkSheet
+            Dim stripe As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(2).Value) = "Stripe")
+            Assert.Equal({"4.00", "", "60.00"}, {stripe.Cells(3).Value, stripe.Cells(4).Value, stripe.Cells(5).Value})
+        Finally
+            GelcoatHardwareTests.Finish(main)
+        End Try
+    End Sub
 End Class

@@ -79,4 +79,23 @@ Public Class EstimateInfoTests
             TestEnv.Close(main)
         End Try
     End Sub
+
+    ''' <summary>The supplement starts without the estimate's betterments, the first as the other four.</summary>
+    <Fact>
+    Public Sub SupplementClearsEveryBetterment()
+        Dim main As mdiMain = Nothing
+        ReferenceTests.StartWithEstimate(main)
+        Try
+            ' As the cost adjustments dialog leaves them.
+            GlobalVar.wsEstBetterment = "50.00"
+            GlobalVar.wsEstBettermentDesc = "Rails"
+            GlobalVar.wsEstBetterment2 = "75.00"
+            GlobalVar.wsEstBettermentDesc2 = "Cleats"
+            Assert.Empty(TestEnv.AnswerDialogs(Sub() EstimateInfo(main).btnK1_Entry_Supplement.PerformClick()))
+            Assert.Equal("01", GlobalVar.wsSupplement)
+            Assert.All({GlobalVar.wsEstBetterment, GlobalVar.wsEstBettermentDesc, GlobalVar.wsEstBetterment2, GlobalVar.wsEstBettermentDesc2}, AddressOf Assert.Null)
+        Finally
+            TestEnv.Close(main)
+        End Try
+    End Sub
 End Class
