@@ -36,6 +36,23 @@ Public Class frmI
     End Sub
 
     ''' <summary>
+    ''' wsUseHigh picks which figures of record wsNdx go into the Labor (3) and Material (5)
+    ''' columns: "O" shows the override pair, "H" the high pair, and anything else the low pair.
+    ''' </summary>
+    Private Sub Show_Hours_And_Material(ByVal ArrayWsRow() As String, ByVal wsNdx As Integer)
+        If wsUseHigh(wsNdx) = "O" Then
+            ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
+            ArrayWsRow(5) = wsMatOvr(wsNdx)
+        ElseIf wsUseHigh(wsNdx) = "H" Then
+            ArrayWsRow(3) = wsLbrHrsHigh(wsNdx)
+            ArrayWsRow(5) = wsMatHigh(wsNdx)
+        Else
+            ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
+            ArrayWsRow(5) = wsMatLow(wsNdx)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Each six-element row array fills grid columns 0 to 5; the Delete checkbox in column 6 is
     ''' left unset. Three passes over records 0 to wsSub - 1 place each record under its section
     ''' heading, e.g. a "C2" record at index 4 goes under Repair with column 0 = 4.
@@ -71,18 +88,7 @@ Public Class frmI
                 ArrayWsRow(0) = wsNdx
                 ArrayWsRow(1) = ""
                 ArrayWsRow(2) = wsDesc(wsNdx)
-                ' wsUseHigh picks which figures are shown: "O" shows the override pair, "H" the
-                ' high pair, and anything else the low pair.
-                If wsUseHigh(wsNdx) = "O" Then
-                    ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
-                    ArrayWsRow(5) = wsMatOvr(wsNdx)
-                ElseIf wsUseHigh(wsNdx) = "H" Then
-                    ArrayWsRow(3) = wsLbrHrsHigh(wsNdx)
-                    ArrayWsRow(5) = wsMatHigh(wsNdx)
-                Else
-                    ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
-                    ArrayWsRow(5) = wsMatLow(wsNdx)
-                End If
+                Show_Hours_And_Material(ArrayWsRow, wsNdx)
 
                 ' Column 4 (Quantity) stays empty here because the heading row cleared it and this
                 ' loop never sets it.
@@ -110,16 +116,7 @@ Public Class frmI
                 ArrayWsRow(0) = wsNdx
                 ArrayWsRow(1) = ""
                 ArrayWsRow(2) = wsDesc(wsNdx)
-                If wsUseHigh(wsNdx) = "O" Then
-                    ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
-                    ArrayWsRow(5) = wsMatOvr(wsNdx)
-                ElseIf wsUseHigh(wsNdx) = "H" Then
-                    ArrayWsRow(3) = wsLbrHrsHigh(wsNdx)
-                    ArrayWsRow(5) = wsMatHigh(wsNdx)
-                Else
-                    ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
-                    ArrayWsRow(5) = wsMatLow(wsNdx)
-                End If
+                Show_Hours_And_Material(ArrayWsRow, wsNdx)
                 dgWorkSheet.Rows.Add(ArrayWsRow)
             End If
         Next wsNdx
@@ -155,16 +152,7 @@ Public Class frmI
                 ' Quantity column.
                 If Mid(wsRecType(wsNdx), 1, 1) = "E" Then
                     ArrayWsRow(4) = ""
-                    If wsUseHigh(wsNdx) = "O" Then
-                        ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
-                        ArrayWsRow(5) = wsMatOvr(wsNdx)
-                    ElseIf wsUseHigh(wsNdx) = "H" Then
-                        ArrayWsRow(3) = wsLbrHrsHigh(wsNdx)
-                        ArrayWsRow(5) = wsMatHigh(wsNdx)
-                    Else
-                        ArrayWsRow(3) = wsLbrHrsLow(wsNdx)
-                        ArrayWsRow(5) = wsMatLow(wsNdx)
-                    End If
+                    Show_Hours_And_Material(ArrayWsRow, wsNdx)
                 Else
                     ArrayWsRow(3) = wsLbrHrsOvr(wsNdx)
                     ArrayWsRow(4) = wsF1SqFt(wsNdx)
