@@ -71,7 +71,9 @@ Public Module TestEnv
     ''' </summary>
     Public Function AnswerDialogs(ByVal action As Action, ByVal ParamArray answers() As Object) As List(Of String)
         Dim titles As New List(Of String)
-        Dim handled As New HashSet(Of Form)
+        ' Windows already open are not the action's: a call made from an Action(Of Form) must not
+        ' answer the dialog it was handed before the one it opens shows.
+        Dim handled As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim answerer As New Timer With {.Interval = 100}
         AddHandler answerer.Tick, Sub()
                                       Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Modal AndAlso w.Visible)
