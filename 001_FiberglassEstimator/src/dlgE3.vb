@@ -101,15 +101,15 @@ Public Class dlgE3
     End Sub
 
     ''' <summary>
-    ''' Runs when focus leaves the box. An empty box is accepted as is, a lone "." is refused, and
+    ''' Runs when focus leaves the box. An empty box is accepted as is, text that is not a number is refused, and
     ''' anything else is normalised to two decimals.
     ''' </summary>
     Private Sub txtE3_Misc_Chrg_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Misc_Chrg.Validating
         If txtE3_Misc_Chrg.Text <> "" Then
-            If txtE3_Misc_Chrg.Text = "." Then
+            If Not Decimal.TryParse(txtE3_Misc_Chrg.Text, 0D) Then
                 ' Cancelling keeps focus in the box until a usable amount is typed or the box is
-                ' emptied. A lone "." is the only text the KeyPress filter lets through that
-                ' cannot be read as a number.
+                ' emptied. A lone "." or pasted text passes the KeyPress filter but cannot be
+                ' read as a number.
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Other Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -144,7 +144,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Sublet_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Sublet.Validating
         If txtE3_Sublet.Text <> "" Then
-            If txtE3_Sublet.Text = "." Then
+            If Not Decimal.TryParse(txtE3_Sublet.Text, 0D) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Sublet Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -175,7 +175,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Deductible_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Deductible.Validating
         If txtE3_Deductible.Text <> "" Then
-            If txtE3_Deductible.Text = "." Then
+            If Not Decimal.TryParse(txtE3_Deductible.Text, 0D) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Deductible Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -206,7 +206,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Betterment_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Betterment.Validating
         If txtE3_Betterment.Text <> "" Then
-            If txtE3_Betterment.Text = "." Then
+            If Not Decimal.TryParse(txtE3_Betterment.Text, 0D) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Betterment Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -267,7 +267,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Discount_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Discount.Validating
         If txtE3_Discount.Text <> "" Then
-            If txtE3_Discount.Text = "." Then
+            If Not Decimal.TryParse(txtE3_Discount.Text, 0D) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Discount Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -329,10 +329,11 @@ Public Class dlgE3
 
     ''' <summary>
     ''' CheckedChanged is raised both when this button becomes checked and when it is cleared, so
-    ''' slot 0 is loaded into the boxes on either change. Setting the comment text raises its
+    ''' slot 0 is loaded into the boxes only when it becomes checked. Setting the comment text raises its
     ''' TextChanged handler, which writes it to the checked slot.
     ''' </summary>
     Private Sub rbE3_1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbE3_1.CheckedChanged
+        If Not rbE3_1.Checked Then Exit Sub
         txtE3_Betterment.Text = Betterment(0)
         txtE3_Betterment_Comment.Text = Betterment_Comment(0)
         ' Focusing and selecting the whole amount means the next keystroke replaces it rather than
@@ -346,6 +347,7 @@ Public Class dlgE3
     ''' Same slot switch as rbE3_1, for slot 1.
     ''' </summary>
     Private Sub rbE3_2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbE3_2.CheckedChanged
+        If Not rbE3_2.Checked Then Exit Sub
         txtE3_Betterment.Text = Betterment(1)
         txtE3_Betterment_Comment.Text = Betterment_Comment(1)
         txtE3_Betterment.Focus()
@@ -357,6 +359,7 @@ Public Class dlgE3
     ''' Same slot switch as rbE3_1, for slot 2.
     ''' </summary>
     Private Sub rbE3_3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbE3_3.CheckedChanged
+        If Not rbE3_3.Checked Then Exit Sub
         txtE3_Betterment.Text = Betterment(2)
         txtE3_Betterment_Comment.Text = Betterment_Comment(2)
         txtE3_Betterment.Focus()
@@ -368,6 +371,7 @@ Public Class dlgE3
     ''' Same slot switch as rbE3_1, for slot 3.
     ''' </summary>
     Private Sub rbE3_4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbE3_4.CheckedChanged
+        If Not rbE3_4.Checked Then Exit Sub
         txtE3_Betterment.Text = Betterment(3)
         txtE3_Betterment_Comment.Text = Betterment_Comment(3)
         txtE3_Betterment.Focus()
@@ -379,6 +383,7 @@ Public Class dlgE3
     ''' Same slot switch as rbE3_1, for slot 4, the last betterment that OK copies back.
     ''' </summary>
     Private Sub rbE3_5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbE3_5.CheckedChanged
+        If Not rbE3_5.Checked Then Exit Sub
         txtE3_Betterment.Text = Betterment(4)
         txtE3_Betterment_Comment.Text = Betterment_Comment(4)
         txtE3_Betterment.Focus()
