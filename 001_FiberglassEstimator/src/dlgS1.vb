@@ -50,8 +50,8 @@ Public Class dlgS1
     ''' </summary>
     Private Sub calculate_sqft()
 
-        If txtS1_Entry_1.Text <> "" Then
-            If txtS1_Entry_2.Text <> "" Then
+        If txtS1_Entry_1.Text <> "" AndAlso txtS1_Entry_1.Text <> "." Then
+            If txtS1_Entry_2.Text <> "" AndAlso txtS1_Entry_2.Text <> "." Then
                 ' both have stuff in them
                 If rbtnS1_Entry_Inches_1.Checked = True Then
                     ' rb1 in inches
