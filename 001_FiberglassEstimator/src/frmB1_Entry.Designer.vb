@@ -173,6 +173,7 @@ Partial Class frmB1_Entry
         Me.txtB1_Entry_MHigh.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtB1_Entry_MHigh.Location = New System.Drawing.Point(512, 452)
         Me.txtB1_Entry_MHigh.Name = "txtB1_Entry_MHigh"
+        Me.txtB1_Entry_MHigh.ReadOnly = True
         Me.txtB1_Entry_MHigh.Size = New System.Drawing.Size(70, 21)
         Me.txtB1_Entry_MHigh.TabIndex = 16
         Me.txtB1_Entry_MHigh.TabStop = False
