@@ -294,9 +294,9 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_1.LostFocus
         ' An empty box takes the Else path, which clears every computed field. A non-empty box is
-        ' converted only when the last Validating call did not set input_error.
+        ' converted only when it is not a lone "." and the last Validating call did not set input_error.
         If Not txtB1_Entry_1.Text = "" Then
-            If input_error Then Exit Sub
+            If input_error Or txtB1_Entry_1.Text = "." Then Exit Sub
             ' Implicit string-to-Decimal conversion; the keypress filter and the lone-"." check
             ' keep the text in digit-and-one-dot form.
             sq_ft = txtB1_Entry_1.Text
