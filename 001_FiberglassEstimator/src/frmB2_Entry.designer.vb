@@ -146,6 +146,7 @@ Partial Class frmB2_Entry
         Me.txtB2_Entry_MHigh.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtB2_Entry_MHigh.Location = New System.Drawing.Point(520, 449)
         Me.txtB2_Entry_MHigh.Name = "txtB2_Entry_MHigh"
+        Me.txtB2_Entry_MHigh.ReadOnly = True
         Me.txtB2_Entry_MHigh.Size = New System.Drawing.Size(70, 21)
         Me.txtB2_Entry_MHigh.TabIndex = 16
         Me.txtB2_Entry_MHigh.TabStop = False
