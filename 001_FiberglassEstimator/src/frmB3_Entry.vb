@@ -297,7 +297,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_1.LostFocus
         If txtB3_Entry_1.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Then Exit Sub
+            If input_error = True Or txtB3_Entry_1.Text = "." Then Exit Sub
 
             ' Text that gets this far has passed the keystroke filter and the lone "." check; even
             ' 0 still yields hours through the floor below.
