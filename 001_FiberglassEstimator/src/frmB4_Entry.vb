@@ -81,30 +81,34 @@ Public Class frmB4_Entry
 
     ''' <summary>
     ''' Formats the hours with "###0.00", so "7" becomes "7.00" and "1234.5" becomes "1234.50", then
-    ''' enables ADD only when the description and materials are also filled; an empty box leaves ADD
-    ''' as it was.
+    ''' enables ADD only when the description and materials are also filled; an empty box turns ADD
+    ''' off.
     ''' </summary>
     Private Sub txtB4_Entry_Low_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_Low.LostFocus
         If txtB4_Entry_Low.Text <> "" Then
-            If input_error Then Exit Sub
-            txtB4_Entry_Low.Text = Format(CDec(txtB4_Entry_Low.Text), "###0.00")
+            Dim hours As Decimal
+            If input_error OrElse Not Decimal.TryParse(txtB4_Entry_Low.Text, hours) Then Exit Sub
+            txtB4_Entry_Low.Text = Format(hours, "###0.00")
             If txtB4_Entry_Desc.Text <> "" And txtB4_Entry_MLow.Text <> "" Then
                 btnB4_Entry_Add.Enabled = True
             Else
                 btnB4_Entry_Add.Enabled = False
             End If
+        Else
+            btnB4_Entry_Add.Enabled = False
         End If
     End Sub
 
     ''' <summary>
-    ''' The key filter still lets a lone "." through, and CDec cannot convert it, so that case is
-    ''' caught here: Cancel keeps focus in the box and input_error makes LostFocus skip the
-    ''' conversion.
+    ''' The key filter still lets a lone "." or pasted text through, which cannot be converted, so
+    ''' that case is caught here: Cancel keeps focus in the box and input_error makes LostFocus skip
+    ''' the conversion.
     ''' </summary>
     Private Sub txtB4_Entry_Low_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB4_Entry_Low.Validating
         ' Data validation
+        Dim hours As Decimal
         If txtB4_Entry_Low.Text <> "" Then
-            If txtB4_Entry_Low.Text = "." Then
+            If Not Decimal.TryParse(txtB4_Entry_Low.Text, hours) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", _
@@ -124,24 +128,28 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_MLow_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_MLow.LostFocus
         If txtB4_Entry_MLow.Text <> "" Then
-            If input_error Then Exit Sub
-            txtB4_Entry_MLow.Text = Format(CDec(txtB4_Entry_MLow.Text), "###0.00")
+            Dim amount As Decimal
+            If input_error OrElse Not Decimal.TryParse(txtB4_Entry_MLow.Text, amount) Then Exit Sub
+            txtB4_Entry_MLow.Text = Format(amount, "###0.00")
             If txtB4_Entry_Desc.Text <> "" And txtB4_Entry_Low.Text <> "" Then
                 btnB4_Entry_Add.Enabled = True
             Else
                 btnB4_Entry_Add.Enabled = False
             End If
+        Else
+            btnB4_Entry_Add.Enabled = False
         End If
     End Sub
 
     ''' <summary>
-    ''' Rejects a lone "." in the materials box in the same way as the hours check, using the same
-    ''' shared input_error flag.
+    ''' Rejects text that is not a valid number in the materials box in the same way as the hours
+    ''' check, using the same shared input_error flag.
     ''' </summary>
     Private Sub txtB4_Entry_MLow_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB4_Entry_MLow.Validating
         ' Data validation
+        Dim amount As Decimal
         If txtB4_Entry_MLow.Text <> "" Then
-            If txtB4_Entry_MLow.Text = "." Then
+            If Not Decimal.TryParse(txtB4_Entry_MLow.Text, amount) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", _
@@ -173,9 +181,9 @@ Public Class frmB4_Entry
     ''' characters typed, it reads 75.
     ''' </summary>
     Private Sub txtB4_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_Desc.TextChanged
-        'Eliminates carriage returns (Enter) from user input (copy/paste option)
+        'Eliminates carriage returns (Enter) and character | from user input (copy/paste option)
         'to avoid report columnation problems
-        txtB4_Entry_Desc.Text = txtB4_Entry_Desc.Text.Replace(System.Environment.NewLine, " ")
+        txtB4_Entry_Desc.Text = txtB4_Entry_Desc.Text.Replace(System.Environment.NewLine, " ").Replace("|", "")
 
         'Increment/Decrement max characters counter
         txtB4_Entry_Count.Text = Format(txtB4_Entry_Desc.MaxLength - Len(txtB4_Entry_Desc.Text), "##0")
