@@ -393,6 +393,9 @@ Public Class frmB5_Entry
         Else
             txtB5_Entry_Hrs1.Text = ""
             lhrs_low(0) = Nothing
+            'Recalculate the hull-bottom and cabin extras from the remaining chip hours
+            If cbxB5_Entry_Bottom.Checked Then cbxB5_Entry_Bottom_CheckedChanged(sender, e)
+            If cbxB5_Entry_Cabin.Checked Then cbxB5_Entry_Cabin_CheckedChanged(sender, e)
         End If
 
         'Check for non zero items and possibly calculate
@@ -442,6 +445,9 @@ Public Class frmB5_Entry
         Else
             txtB5_Entry_Hrs4.Text = ""
             lhrs_low(3) = Nothing
+            'Recalculate the hull-bottom and cabin extras from the remaining chip hours
+            If cbxB5_Entry_Bottom.Checked Then cbxB5_Entry_Bottom_CheckedChanged(sender, e)
+            If cbxB5_Entry_Cabin.Checked Then cbxB5_Entry_Cabin_CheckedChanged(sender, e)
         End If
 
         'Check for non zero items and possibly calculate
@@ -463,6 +469,7 @@ Public Class frmB5_Entry
                 txtB5_Entry_Hrs2.Text = lhrs_low(1) + " Hrs"
             Else
                 txtB5_Entry_Hrs2.Text = ""
+                lhrs_low(1) = Nothing
             End If
         Else
             txtB5_Entry_Hrs2.Text = ""
@@ -581,6 +588,7 @@ Public Class frmB5_Entry
                 txtB5_Entry_Hrs3.Text = lhrs_low(2) + " Hrs"
             Else
                 txtB5_Entry_Hrs3.Text = ""
+                lhrs_low(2) = Nothing
             End If
         Else
             txtB5_Entry_Hrs3.Text = ""
@@ -618,7 +626,7 @@ Public Class frmB5_Entry
 
         'Format hours to two decimals
         If txtB5_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Then
+            If input_error Or txtB5_Entry_Ovr_Hrs.Text = "." Then
                 Exit Sub
             End If
             txtB5_Entry_Ovr_Hrs.Text = Format(CDec(txtB5_Entry_Ovr_Hrs.Text), "###0.00")
