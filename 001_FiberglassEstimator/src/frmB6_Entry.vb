@@ -355,6 +355,9 @@ Public Class frmB6_Entry
             ' because it checks the box text, not the cached value.
             txtB6_Entry_Hrs1.Text = ""
             lhrs_low(0) = Nothing
+            'Recalculate bottom and cabin time from the remaining chip hours
+            If cbxB6_Entry_Bottom.Checked Then cbxB6_Entry_Bottom_CheckedChanged(sender, e)
+            If cbxB6_Entry_Cabin.Checked Then cbxB6_Entry_Cabin_CheckedChanged(sender, e)
         End If
         'calculate costs
         B6_Entry_Totals()
@@ -404,6 +407,9 @@ Public Class frmB6_Entry
         Else
             txtB6_Entry_Hrs4.Text = ""
             lhrs_low(3) = Nothing
+            'Recalculate bottom and cabin time from the remaining chip hours
+            If cbxB6_Entry_Bottom.Checked Then cbxB6_Entry_Bottom_CheckedChanged(sender, e)
+            If cbxB6_Entry_Cabin.Checked Then cbxB6_Entry_Cabin_CheckedChanged(sender, e)
         End If
         'calculate costs
         B6_Entry_Totals()
@@ -427,6 +433,7 @@ Public Class frmB6_Entry
                 txtB6_Entry_Hrs2.Text = lhrs_low(1) + " Hrs"
             Else
                 txtB6_Entry_Hrs2.Text = ""
+                lhrs_low(1) = Nothing
             End If
         Else
             txtB6_Entry_Hrs2.Text = ""
@@ -546,6 +553,7 @@ Public Class frmB6_Entry
                 txtB6_Entry_Hrs3.Text = lhrs_low(2) + " Hrs"
             Else
                 txtB6_Entry_Hrs3.Text = ""
+                lhrs_low(2) = Nothing
             End If
         Else
             txtB6_Entry_Hrs3.Text = ""
