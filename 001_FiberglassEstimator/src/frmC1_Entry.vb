@@ -355,9 +355,9 @@ Public Class frmC1_Entry
     ''' </summary>
     Private Sub txtC1_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_1.LostFocus
         If Me.txtC1_Entry_1.Text <> "" Then
-            ' Validating has flagged a bare ".", which CDec would reject, so parsing stops here
-            ' and the label stays visible.
-            If Me.input_error Then Exit Sub
+            ' A bare ".", which CDec would reject, stops parsing here whether or not Validating
+            ' has flagged it yet, and the label stays visible.
+            If Me.input_error OrElse Me.txtC1_Entry_1.Text = "." Then Exit Sub
             Me.sq_ft = CDec(Me.txtC1_Entry_1.Text)
             If GlobalVar.varComplex = "V" Then
                 ' Below 1 sq ft the first-foot factor is scaled by the area. From 1 sq ft on, the
@@ -583,7 +583,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Ovr_Hrs.LostFocus
         If Me.txtC1_Entry_Ovr_Hrs.Text <> "" Then
-            If Me.input_error Then Exit Sub
+            If Me.input_error OrElse Me.txtC1_Entry_Ovr_Hrs.Text = "." Then Exit Sub
             Me.txtC1_Entry_Ovr_Hrs.Text = Format(CDec(Me.txtC1_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the last auto-filled material text. If Tag is empty, or still equals the
             ' field, the user has not typed their own amount, so it is recalculated as hours times
@@ -625,7 +625,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Ovr_Mat.LostFocus
         If Me.txtC1_Entry_Ovr_Mat.Text <> "" Then
-            If Me.input_error Then Exit Sub
+            If Me.input_error OrElse Me.txtC1_Entry_Ovr_Mat.Text = "." Then Exit Sub
             Me.txtC1_Entry_Ovr_Mat.Text = Format(CDec(Me.txtC1_Entry_Ovr_Mat.Text), "####0.00")
         Else
             ' An emptied material override is refilled from the hours override, e.g. 2.50 hours
