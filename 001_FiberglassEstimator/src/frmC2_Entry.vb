@@ -220,7 +220,7 @@ Public Class frmC2_Entry
         If txtC2_Entry_1.Text <> "" Then
             ' After a rejected lone ".", conversion is skipped; the F5 hint also stays visible and
             ' the totals are not recomputed.
-            If input_error = True Then Exit Sub
+            If input_error = True Or txtC2_Entry_1.Text = "." Then Exit Sub
             sq_ft = txtC2_Entry_1.Text
             ' Below one square foot the first-foot factor is prorated; from one upward the first
             ' foot costs LHRS_FACTOR_BP_FIRST and each further foot LHRS_FACTOR_BP_ADDITIONAL.
@@ -312,11 +312,11 @@ Public Class frmC2_Entry
             If input_error = True Then Exit Sub
             ' Normalises the override to two decimals; for example, "3.5" becomes "3.50".
             txtC2_Entry_Ovr_Hrs.Text = Format(CDec(txtC2_Entry_Ovr_Hrs.Text), "###0.00")
-            ' Tag holds the material value last filled in automatically. If Tag is Nothing or
-            ' still equals the box, the user has not typed a figure, so it is recomputed from the
-            ' hours. For example, hours of 3 fill both the box and Tag; typing 50 over the box
-            ' makes them differ, and later changes to the hours leave 50 alone.
-            If (txtC2_Entry_Ovr_Mat.Tag = Nothing Or txtC2_Entry_Ovr_Mat.Tag = txtC2_Entry_Ovr_Mat.Text) Then
+            ' Tag holds the material value last filled in automatically. If Tag is Nothing with an
+            ' empty box, or Tag still equals the box, the user has not typed a figure, so it is
+            ' recomputed from the hours. For example, hours of 3 fill both the box and Tag; typing
+            ' 50 over the box makes them differ, and later changes to the hours leave 50 alone.
+            If ((txtC2_Entry_Ovr_Mat.Tag = Nothing And txtC2_Entry_Ovr_Mat.Text = "") Or txtC2_Entry_Ovr_Mat.Tag = txtC2_Entry_Ovr_Mat.Text) Then
                 txtC2_Entry_Ovr_Mat.Text = Format((CDec(txtC2_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_BOTTOM_PAINT), "####0.00")
                 txtC2_Entry_Ovr_Mat.Tag = txtC2_Entry_Ovr_Mat.Text
             End If
