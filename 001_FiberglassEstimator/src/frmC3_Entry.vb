@@ -369,11 +369,11 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_1.LostFocus
         If txtC3_Entry_1.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Then
+            If input_error Or txtC3_Entry_1.Text = "." Then
                 Exit Sub
             Else
-                ' CDec would fail on a lone "."; txtC3_Entry_1_Validating rejects that entry and
-                ' sets input_error, so this line is skipped in that case.
+                ' CDec would fail on a lone "."; that entry exits above and is then rejected by
+                ' txtC3_Entry_1_Validating, so this line is skipped in that case.
                 sq_ft = CDec(txtC3_Entry_1.Text)
             End If
 
@@ -609,7 +609,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Ovr_Hrs.LostFocus
         If txtC3_Entry_Ovr_Hrs.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Then
+            If input_error Or txtC3_Entry_Ovr_Hrs.Text = "." Then
                 Exit Sub
             End If
             ' For example, an entry of 3 becomes "3.00".
@@ -667,7 +667,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Ovr_Mat.LostFocus
         If txtC3_Entry_Ovr_Mat.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Then
+            If input_error Or txtC3_Entry_Ovr_Mat.Text = "." Then
                 Exit Sub
             End If
             txtC3_Entry_Ovr_Mat.Text = Format(CDec(txtC3_Entry_Ovr_Mat.Text), "####0.00")
