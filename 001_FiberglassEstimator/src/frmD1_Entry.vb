@@ -5,7 +5,7 @@
 ''' D1_Entry_Totals, which sums them, fills the totals and sets swEst to decide whether Add may be
 ''' enabled. The labour factors are shared constants chosen by varComplex. The override boxes are
 ''' only formatted and carried into the record, and input_error, set by the Validating handlers,
-''' stops the LostFocus handlers from converting a lone dot.
+''' stops the LostFocus handlers from converting text that is not a number.
 ''' </summary>
 Public Class frmD1_Entry
 
@@ -15,7 +15,7 @@ Public Class frmD1_Entry
     ''' </summary>
     Dim swEst As Boolean
     ''' <summary>
-    ''' Shared by all three numeric boxes: a Validating handler sets it when the text is a lone ".",
+    ''' Shared by all three numeric boxes: a Validating handler sets it when the text is not a number,
     ''' and each LostFocus handler returns early while it is set, so CDec never sees that text.
     ''' </summary>
     Dim input_error As Boolean
@@ -361,12 +361,12 @@ Public Class frmD1_Entry
     Private Sub txtD1_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_1.LostFocus
 
         If txtD1_Entry_1.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtD1_Entry_1.Text) Then
                 Exit Sub
             End If
 
-            ' KeyPress lets through only digits and one dot, and Validating rejects a lone dot, so
-            ' the text here parses as a number.
+            ' Text that does not parse as a number, including pasted text, leaves above, so the text
+            ' here parses as a number.
             sq_ft = CDec(Me.txtD1_Entry_1.Text)
 
             ' Only C, N and V assign hours; all three branches have the same steps with their own
@@ -535,10 +535,11 @@ Public Class frmD1_Entry
         End If
     End Sub
     Private Sub txtD1_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD1_Entry_1.Validating
+        Dim parsed As Decimal
         If txtD1_Entry_1.Text <> "" Then
-            ' Only a lone dot can pass KeyPress without being a number; cancelling keeps focus in
+            ' A lone dot or pasted text may not be a number; cancelling keeps focus in
             ' the box until it is fixed.
-            If txtD1_Entry_1.Text = "." Then
+            If Not Decimal.TryParse(txtD1_Entry_1.Text, parsed) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -665,7 +666,7 @@ Public Class frmD1_Entry
     End Sub
     Private Sub txtD1_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_Ovr_Hrs.LostFocus
         If txtD1_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtD1_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             ' The material override follows the hours only while Tag is empty or still equal to
@@ -684,9 +685,10 @@ Public Class frmD1_Entry
         End If
     End Sub
     Private Sub txtD1_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD1_Entry_Ovr_Hrs.Validating
+        Dim parsed As Decimal
         If txtD1_Entry_Ovr_Hrs.Text <> "" Then
-            ' Same lone-dot check as the square-feet box, sharing input_error.
-            If txtD1_Entry_Ovr_Hrs.Text = "." Then
+            ' Same number check as the square-feet box, sharing input_error.
+            If Not Decimal.TryParse(txtD1_Entry_Ovr_Hrs.Text, parsed) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -708,7 +710,7 @@ Public Class frmD1_Entry
     End Sub
     Private Sub txtD1_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_Ovr_Mat.LostFocus
         If Me.txtD1_Entry_Ovr_Mat.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtD1_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             ' A typed amount is only reformatted and Tag is left alone, so a different amount
@@ -724,9 +726,10 @@ Public Class frmD1_Entry
         End If
     End Sub
     Private Sub txtD1_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD1_Entry_Ovr_Mat.Validating
+        Dim parsed As Decimal
         If txtD1_Entry_Ovr_Mat.Text <> "" Then
-            ' Same lone-dot check as the other numeric boxes.
-            If txtD1_Entry_Ovr_Mat.Text = "." Then
+            ' Same number check as the other numeric boxes.
+            If Not Decimal.TryParse(txtD1_Entry_Ovr_Mat.Text, parsed) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
