@@ -301,6 +301,8 @@ Public Class frmD2_Entry
         ' CheckedChanged, which then finds the box empty and clears totals, swEst and Add instead
         ' of recomputing.
         txtD2_Entry_1.Text = ""
+        txtD2_Entry_2.Text = ""
+        txtD2_Entry_3.Text = ""
         cbxD2_Entry_Bottom.Checked = False
         cbxD2_Entry_Cabin.Checked = False
         txtD2_Entry_Hrs1.Text = ""
@@ -360,6 +362,8 @@ Public Class frmD2_Entry
         Dim i As Integer
 
         txtD2_Entry_1.Text = ""
+        txtD2_Entry_2.Text = ""
+        txtD2_Entry_3.Text = ""
         cbxD2_Entry_Bottom.Checked = False
         cbxD2_Entry_Cabin.Checked = False
         txtD2_Entry_Hrs1.Text = ""
@@ -673,6 +677,19 @@ Public Class frmD2_Entry
 
             End Select
 
+            ' --- Sand Buff if Bottom or Cabin, which depend on the sum slot ---
+            If txtD2_Entry_1.Text <> vbNullString Then
+                If cbxD2_Entry_Bottom.Checked = True Then
+                    lhrs_low(3) = Format(((CDec(lhrs_low(0)) + CDec(lhrs_low(2))) / 5) * 0.75, "###0.00")
+                    If CDec(lhrs_low(3)) < 0.5 Then lhrs_low(3) = "0.50"
+                    txtD2_Entry_Hrs4.Text = lhrs_low(3) & " Hrs"
+                End If
+                If cbxD2_Entry_Cabin.Checked = True Then
+                    lhrs_low(4) = Format(((CDec(lhrs_low(0)) + CDec(lhrs_low(2))) / 5) * 0.75, "###0.00")
+                    If CDec(lhrs_low(4)) < 0.5 Then lhrs_low(4) = "0.50"
+                    txtD2_Entry_Hrs5.Text = lhrs_low(4) & " Hrs"
+                End If
+            End If
 
         Else
 
