@@ -270,7 +270,7 @@ Public Class frmD3_Entry
     ''' </summary>
     Private Sub txtD3_Entry_Desc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtD3_Entry_Desc.TextChanged
         ' Make sure a new line is not in the description.
-        txtD3_Entry_Desc.Text = txtD3_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtD3_Entry_Desc.Text = txtD3_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         ' Set the character counter.
         txtD3_Entry_Count.Text = Format(txtD3_Entry_Desc.MaxLength - Len(txtD3_Entry_Desc.Text), "##0")
 
@@ -321,7 +321,7 @@ Public Class frmD3_Entry
         ' Calculate the estimate if square feet is entered.
         If txtD3_Entry_1.Text <> "" Then
             ' Skipped while the last validation failed, which leaves any previous hours in place.
-            If input_error Then
+            If input_error Or txtD3_Entry_1.Text = "." Then
                 Exit Sub
             End If
             sq_ft = CDec(txtD3_Entry_1.Text)
@@ -536,7 +536,7 @@ Public Class frmD3_Entry
     Private Sub txtD3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD3_Entry_Ovr_Hrs.LostFocus
         ' Calculate the overridden estimate.
         If txtD3_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtD3_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             ' The override hours are normalised to two decimals, so "3" becomes "3.00".
@@ -591,7 +591,7 @@ Public Class frmD3_Entry
     Private Sub txtD3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD3_Entry_Ovr_Mat.LostFocus
         ' Format the material cost.
         If txtD3_Entry_Ovr_Mat.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtD3_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             ' A typed material override is only reformatted to two decimals. Tag is left alone, so
