@@ -241,6 +241,8 @@ Public Class frmE1_Entry
         If txtE1_Entry_1.Text <> "" Then
             If input_error = True Then
                 Exit Sub
+            ElseIf Not IsDecimalNbr(txtE1_Entry_1.Text) Then
+                Exit Sub
             Else
                 sq_ft = txtE1_Entry_1.Text
                 If sq_ft < 1 Then
@@ -302,13 +304,14 @@ Public Class frmE1_Entry
     End Sub
 
     ''' <summary>
-    ''' Only a lone "." is rejected, because the KeyPress filter blocks every other non-numeric
-    ''' character. Cancelling keeps focus in the box, and input_error makes LostFocus skip parsing.
+    ''' A lone "." is rejected, and so is any other non-numeric text, such as pasted text that
+    ''' bypasses the KeyPress filter. Cancelling keeps focus in the box, and input_error makes
+    ''' LostFocus skip parsing.
     ''' </summary>
     Private Sub txtE1_Entry_1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtE1_Entry_1.Validating
 
         If txtE1_Entry_1.Text <> "" Then
-            If txtE1_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtE1_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry",
