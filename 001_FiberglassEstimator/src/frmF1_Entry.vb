@@ -3,7 +3,7 @@ Imports FiberglassEstimator.GlobalVar
 ''' <summary>
 ''' Collects hardware and labor lines in a read-only grid and then copies them into the shared
 ''' estimate arrays from GlobalVar. Add and Change fill the Panel1 editor (Change also sets
-''' Change_Flag), OK checks the editor fields and writes them to a new or the selected grid row, and
+''' Change_Flag), OK checks the editor fields and writes them to a new row or the row Change loaded, and
 ''' Cancel just hides the panel. The grid's column order (quantity, price, non-taxable, part, part
 ''' description, hours, operation, labor description) is the index contract that OK, Change and
 ''' Submit all read and write by number. Submit appends records at wsSub, marks the file changed and
@@ -13,10 +13,15 @@ Imports FiberglassEstimator.GlobalVar
 Public Class frmF1_Entry
 
     ''' <summary>
-    ''' True only between Change and OK; tells OK to overwrite the selected row instead of adding
-    ''' one.
+    ''' True only between Change and OK; tells OK to overwrite the row Change loaded instead of
+    ''' adding one.
     ''' </summary>
     Dim Change_Flag As Boolean = False
+
+    ''' <summary>
+    ''' The grid row that Change loaded into the editor.
+    ''' </summary>
+    Dim Change_Row As DataGridViewRow = Nothing
 
     Private Sub lnklblF1_Entry_Back_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblF1_Entry_Back.LinkClicked
         'if put focus back on menu - do not need to Close then reShow form unless saving between forms - then necessary
@@ -203,7 +208,7 @@ Public Class frmF1_Entry
         If Not txtF1_Entry_Unit_Price.Text = "" Then
             ' A lone point passes the KeyPress filter but is not a number, so it is caught here
             ' before CDec would see it.
-            If Me.txtF1_Entry_Unit_Price.Text = "." Then
+            If Not Decimal.TryParse(Me.txtF1_Entry_Unit_Price.Text, Nothing) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Unit Price", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
@@ -216,7 +221,7 @@ Public Class frmF1_Entry
 
     Private Sub txtF1_Entry_Labor_Hours_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtF1_Entry_Labor_Hours.Validating
         If Not txtF1_Entry_Labor_Hours.Text = "" Then
-            If txtF1_Entry_Labor_Hours.Text = "." Then
+            If Not Decimal.TryParse(txtF1_Entry_Labor_Hours.Text, Nothing) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Labor Hours", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
@@ -271,17 +276,17 @@ Public Class frmF1_Entry
 
         'If Change flag is on then passed selected row and modify else add
         '  to the grid
-        If Change_Flag = True Then
-            ' MultiSelect is off, so SelectedRows holds at most the one row that Change loaded;
-            ' its cells are overwritten by index in column order.
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(0).Value = txtF1_Entry_Quantity.Text
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(1).Value = txtF1_Entry_Unit_Price.Text
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(2).Value = chkbxF1_Entry_Non_Taxable.CheckState
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(3).Value = cboxF1_Entry_Part.Text
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(4).Value = txtF1_Entry_Part_Desc.Text
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(5).Value = txtF1_Entry_Labor_Hours.Text
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(6).Value = cboxF1_Entry_Operation.Text
-            dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(7).Value = txtF1_Entry_Description.Text
+        If Change_Flag = True AndAlso Change_Row.DataGridView IsNot Nothing Then
+            ' The row that Change loaded has its cells overwritten by index in column order;
+            ' if that row was removed meanwhile, the values are added as a new row instead.
+            Change_Row.Cells(0).Value = txtF1_Entry_Quantity.Text
+            Change_Row.Cells(1).Value = txtF1_Entry_Unit_Price.Text
+            Change_Row.Cells(2).Value = chkbxF1_Entry_Non_Taxable.CheckState
+            Change_Row.Cells(3).Value = cboxF1_Entry_Part.Text
+            Change_Row.Cells(4).Value = txtF1_Entry_Part_Desc.Text
+            Change_Row.Cells(5).Value = txtF1_Entry_Labor_Hours.Text
+            Change_Row.Cells(6).Value = cboxF1_Entry_Operation.Text
+            Change_Row.Cells(7).Value = txtF1_Entry_Description.Text
         Else
             ' Values are passed positionally and must stay in the grid's column order for Submit
             ' and Change to read them back correctly.
@@ -329,6 +334,7 @@ Public Class frmF1_Entry
         txtF1_Entry_Labor_Hours.Text = dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(5).Value
         cboxF1_Entry_Operation.Text = dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(6).Value
         txtF1_Entry_Description.Text = dgrdF1_Entry_Hardware.SelectedRows.Item(0).Cells(7).Value
+        Change_Row = dgrdF1_Entry_Hardware.SelectedRows.Item(0)
         Change_Flag = True
         Panel1.Visible = True
         txtF1_Entry_Quantity.Focus()
