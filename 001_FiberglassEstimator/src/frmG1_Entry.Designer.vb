@@ -158,6 +158,7 @@ Partial Class frmG1_Entry
         Me.txtG1_Entry_MHigh.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtG1_Entry_MHigh.Location = New System.Drawing.Point(512, 452)
         Me.txtG1_Entry_MHigh.Name = "txtG1_Entry_MHigh"
+        Me.txtG1_Entry_MHigh.ReadOnly = True
         Me.txtG1_Entry_MHigh.Size = New System.Drawing.Size(70, 21)
         Me.txtG1_Entry_MHigh.TabIndex = 16
         Me.txtG1_Entry_MHigh.TabStop = False
