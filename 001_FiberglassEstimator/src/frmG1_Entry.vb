@@ -373,9 +373,9 @@ Public Class frmG1_Entry
 
         ' check for null entry
         If txtG1_Entry_1.Text <> "" Then
-            ' if invalid entry created by Validating routine, exit
-            If input_error Then Exit Sub
-            ' Reached only when the box is not empty and the last validation did not reject it.
+            ' if entry is not a valid number, exit
+            If Not Decimal.TryParse(txtG1_Entry_1.Text, sq_ft) Then Exit Sub
+            ' Reached only when the box holds a valid number.
             sq_ft = CDec(txtG1_Entry_1.Text)
             ' A varComplex other than "C" or "N" computes nothing, so slot 0 and the Hrs1 box keep
             ' whatever they held before.
@@ -532,8 +532,8 @@ Public Class frmG1_Entry
     End Sub
 
     ''' <summary>
-    ''' Only a lone "." is rejected: e.Cancel keeps focus in the box and input_error makes LostFocus
-    ''' skip the calculation. An empty box always passes.
+    ''' Only a lone "." is rejected: e.Cancel keeps focus in the box, and LostFocus skips the
+    ''' calculation for any text that is not a number. An empty box always passes.
     ''' </summary>
     Private Sub txtG1_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtG1_Entry_1.Validating
 
@@ -627,7 +627,8 @@ Public Class frmG1_Entry
         ' check for null entry
         If txtG1_Entry_Ovr_Hrs.Text <> "" Then
             ' if invalid entry created by Validating routine, exit
-            If input_error Then Exit Sub
+            Dim ovrHrs As Decimal
+            If input_error OrElse Not Decimal.TryParse(txtG1_Entry_Ovr_Hrs.Text, ovrHrs) Then Exit Sub
 
             ' ensure controls are correct
             txtG1_Entry_Ovr_Hrs.Text = Format(CDec(txtG1_Entry_Ovr_Hrs.Text), "###0.00")
@@ -689,7 +690,8 @@ Public Class frmG1_Entry
         ' first check if data has been entered
         If txtG1_Entry_Ovr_Mat.Text <> "" Then
             ' if invalid entry created by Validating routine, exit
-            If input_error Then Exit Sub
+            Dim ovrMat As Decimal
+            If input_error OrElse Not Decimal.TryParse(txtG1_Entry_Ovr_Mat.Text, ovrMat) Then Exit Sub
             ' ensure controls are correct
             txtG1_Entry_Ovr_Mat.Text = Format(CDec(txtG1_Entry_Ovr_Mat.Text), "####0.00")
         Else
