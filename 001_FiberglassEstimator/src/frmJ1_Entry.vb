@@ -151,6 +151,7 @@ Public Class frmJ1_Entry
                 btnJ1_Entry_Remove.Visible = True
                 My.Settings.Save()
             End If
+            myImage.Dispose()
         End If
 
     End Sub
