@@ -223,7 +223,8 @@ Public Class frmL1_Entry
                 ' Cells holding Nothing are written as empty fields, so every line keeps the same
                 ' field positions.
                 If Not Me.dgrdL1_CustProfile.Item(iColIdx, iRowIndex).Value Is Nothing Then
-                    sCol = Me.dgrdL1_CustProfile.Item(iColIdx, iRowIndex).Value
+                    ' A '|' inside a value is stored as a broken bar so each line keeps eleven fields.
+                    sCol = Replace(CStr(Me.dgrdL1_CustProfile.Item(iColIdx, iRowIndex).Value), "|", ChrW(166))
                 Else
                     sCol = ""
                 End If
