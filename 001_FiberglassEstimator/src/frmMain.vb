@@ -190,6 +190,7 @@ Public Class frmMain
                         ' to exit.
                         wsXMLerror = True
                         Application.Exit()
+                        Exit Sub
                     End If
                 End Try
             Else
@@ -214,6 +215,7 @@ Public Class frmMain
                 Else
                     wsXMLerror = True
                     Application.Exit()
+                    Exit Sub
                 End If
             End Try
         Else
