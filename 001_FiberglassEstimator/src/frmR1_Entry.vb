@@ -52,7 +52,7 @@ Public Class frmR1_Entry
 
         ' Read in Repair Facility file 
         If System.IO.File.Exists(fName) Then
-            Dim sr As New System.IO.StreamReader(fName)
+            Using sr As New System.IO.StreamReader(fName)
             ' Each line holds one facility, with fields split on "|" into the grid columns in
             ' order, facility number first.
             While sr.Peek <> -1
@@ -66,7 +66,7 @@ Public Class frmR1_Entry
                 ' one.
                 If CInt(pField(0)) > iLastRFacNum Then iLastRFacNum = CInt(pField(0))
             End While
-            sr.Close()
+            End Using
         End If
 
         ' Set buttons for customer repair mode 
