@@ -66,9 +66,13 @@ Public Class frmU1_Entry
             txtU1_Entry_10.Text = My.Settings.PAINTING_LABOR
             txtU1_Entry_11.Text = My.Settings.GEL_COAT_LABOR
         End If
-        ' The three check boxes always come from My.Settings in both branches, even though Submit
-        ' also copies the deductible flag into wsDEDUCTIBLE for the open estimate.
-        cbxU1_Entry_Deductible.Checked = My.Settings.DEDUCTIBLE
+        ' The two display check boxes always come from My.Settings. The deductible flag comes from
+        ' wsDEDUCTIBLE for an open saved estimate, the value Submit copies it into.
+        If NewEstimate = False Then
+            cbxU1_Entry_Deductible.Checked = wsDEDUCTIBLE
+        Else
+            cbxU1_Entry_Deductible.Checked = My.Settings.DEDUCTIBLE
+        End If
         chkbxU1_Entry_Show_Labor_Rate.Checked = My.Settings.SHOW_LABOR_RATE
         chkbxU1_Entry_Tax_Materials.Checked = My.Settings.TAX_MATERIALS
     End Sub
@@ -113,8 +117,8 @@ Public Class frmU1_Entry
     End Sub
 
     ''' <summary>
-    ''' Runs when focus leaves the box and is skipped entirely while form_closing is set. Empty text
-    ''' or a lone '.' sets e.Cancel, which keeps focus in the box, and shows a message. Anything
+    ''' Runs when focus leaves the box and is skipped entirely while form_closing is set. Empty text,
+    ''' a lone '.' or text that is not a number sets e.Cancel, which keeps focus in the box, and shows a message. Anything
     ''' else is parsed with CDec and rewritten with at least one integer digit and exactly two
     ''' decimals.
     ''' </summary>
@@ -122,7 +126,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_1.Text <> "" Then
-            If txtU1_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_1.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
