@@ -261,7 +261,7 @@ namespace Obretec.PDFOneCreate
 		internal int WriteObject(PDFDocument doc, PdfWriter writer)
 		{
 			Hashtable hashTable = ObjectDictionary.GetTable();
-			int objNo = GetParent().Dictionary.GenerationNumber;
+			int objNo = GetParent().Dictionary.ObjectNumber;
 			if (objNo > 0)
 				hashTable[PrevKey] = new XRefEntry(objNo, 0);
 			objNo = PDFBookmarkTree.Next(this);
@@ -342,8 +342,8 @@ namespace Obretec.PDFOneCreate
 		/// </param>
 		internal void InsertBefore(PDFNode node)
 		{
-			// When this is the first child, the computed -1 is clamped to 0.
-			int index = Parent.Children.IndexOf(this) - 1;
+			// When this is not found among the children, the computed -1 is clamped to 0.
+			int index = Parent.Children.IndexOf(this);
 			if (index < 0)
 				index = 0;
 			Parent.InsertChild(index, node);
