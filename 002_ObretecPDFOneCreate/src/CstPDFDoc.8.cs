@@ -93,19 +93,18 @@ namespace Obretec.PDFOneCreate
 					for (int objNo = 1; objNo < objectRun; objNo++)
 					{
 						int type = objStreamId.ContainsKey(objNo) ? 2 : 1;
-						byteArray = PdfConverter.Int32ToBytes(type);
-						stream.Write(byteArray, 0, byteArray.Length);
+						stream.WriteByte((byte)type);
 
 						if (type != 2)
 						{
-							stream.WriteByte((byte)offsetArray[objNo]);
-							byteArray = PdfConverter.Int16ToBytes((short)generations[objNo]);
+							stream.WriteByte((byte)(long)offsetArray[objNo]);
+							byteArray = PdfConverter.Int16ToBytes((short)(int)generations[objNo]);
 							stream.Write(byteArray, 0, byteArray.Length);
 						}
 						else
 						{
-							stream.WriteByte((byte)objStreamId[objNo]);
-							byteArray = PdfConverter.Int16ToBytes((short)objStreamPos[objNo]);
+							stream.WriteByte((byte)(int)objStreamId[objNo]);
+							byteArray = PdfConverter.Int16ToBytes((short)(int)objStreamPos[objNo]);
 							stream.Write(byteArray, 0, byteArray.Length);
 						}
 					}
@@ -180,16 +179,16 @@ namespace Obretec.PDFOneCreate
 
 						if (type == 2)
 						{
-							byteArray = PdfConverter.Int64ToBytes((long)objStreamId[objNo]);
+							byteArray = PdfConverter.Int64ToBytes((long)(int)objStreamId[objNo]);
 							stream.Write(byteArray, 0, byteArray.Length);
-							byteArray = PdfConverter.Int16ToBytes((short)objStreamPos[objNo]);
+							byteArray = PdfConverter.Int16ToBytes((short)(int)objStreamPos[objNo]);
 							stream.Write(byteArray, 0, byteArray.Length);
 						}
 						else
 						{
 							byteArray = PdfConverter.Int64ToBytes((long)offsetArray[objNo]);
 							stream.Write(byteArray, 0, byteArray.Length);
-							byteArray = PdfConverter.Int16ToBytes((short)generations[objNo]);
+							byteArray = PdfConverter.Int16ToBytes((short)(int)generations[objNo]);
 							stream.Write(byteArray, 0, byteArray.Length);
 						}
 					}
