@@ -123,8 +123,8 @@ namespace Obretec.PDFOneCreate
 			// block, with the height negated.
 			if (clipToBounds)
 			{
-				float clipX = PdfConverter.ConvertToPoints(unit, boundsRect.X);
-				float clipY = PdfConverter.ConvertYFromUnits(unit, boundsRect.Y, PageHeight);
+				float clipX = PdfConverter.ConvertToPoints(unit, boundsRect.X) + OffsetX;
+				float clipY = PdfConverter.ConvertYFromUnits(unit, boundsRect.Y, PageHeight) + OffsetY;
 				float clipWidth = PdfConverter.ConvertToPoints(unit, boundsRect.Width);
 				float clipHeight = PdfConverter.ConvertToPoints(unit, boundsRect.Height);
 				content.Append(StringDecryptor.Decrypt("ffmm", 101829685) +
@@ -153,11 +153,11 @@ namespace Obretec.PDFOneCreate
 					PdfConverter.ConvertToPoints(unit, destRect.Height).ToString
 					(StringDecryptor.Decrypt("dglcofcdafjdneaekeheheoe", 1179200307),
 					PdfConstants.InvariantCulture));
-				content.Append(" " + PdfConverter.ConvertToPoints(unit, destRect.X).ToString
+				content.Append(" " + (PdfConverter.ConvertToPoints(unit, destRect.X) + OffsetX).ToString
 					(StringDecryptor.Decrypt("adfflcmfnbdgkbkghbbhebih", 1390302464),
 					PdfConstants.InvariantCulture));
 				// The y written is the converted top edge minus the height.
-				content.Append(" " + (PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) -
+				content.Append(" " + (PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) + OffsetY -
 					PdfConverter.ConvertToPoints(unit, destRect.Height)).ToString
 					(StringDecryptor.Decrypt("nejlieamkdhmhdomedfnbdmn", 180402461),
 					PdfConstants.InvariantCulture));
@@ -167,8 +167,8 @@ namespace Obretec.PDFOneCreate
 			{
 				// This clip to destRect is always appended when stretch is false, so the image
 				// cannot spill past destRect.
-				float destX = PdfConverter.ConvertToPoints(unit, destRect.X);
-				float destY = PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight);
+				float destX = PdfConverter.ConvertToPoints(unit, destRect.X) + OffsetX;
+				float destY = PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) + OffsetY;
 				float destWidth = PdfConverter.ConvertToPoints(unit, destRect.Width);
 				float destHeight = PdfConverter.ConvertToPoints(unit, destRect.Height);
 				content.Append(StringDecryptor.Decrypt("jmio", 909568169) +
@@ -191,9 +191,9 @@ namespace Obretec.PDFOneCreate
 				float imageHeight = image.Height * 72 / image.VerticalResolution;
 				if (center)
 				{
-					float imageX = PdfConverter.ConvertToPoints(unit, destRect.X);
+					float imageX = PdfConverter.ConvertToPoints(unit, destRect.X) + OffsetX;
 					// The extra 1 point is also subtracted in the non-centred branch below.
-					float imageY = PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) - imageHeight - 1f;
+					float imageY = PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) + OffsetY - imageHeight - 1f;
 					// Centring splits the leftover space. A 200-point box holding a 100-point
 					// image moves it right by 50, and y moves down by half the height gap. If the
 					// image is larger, the result is negative and the image overhangs equally on
@@ -220,10 +220,10 @@ namespace Obretec.PDFOneCreate
 						StringDecryptor.Decrypt("pmcpmnjpjmaagnhadmoa", 618721967) +
 						imageHeight.ToString(StringDecryptor.Decrypt("cgemnflmpecnmejnjeaogeho", 435602482),
 						PdfConstants.InvariantCulture) + " " +
-						PdfConverter.ConvertToPoints(unit, destRect.X).ToString
+						(PdfConverter.ConvertToPoints(unit, destRect.X) + OffsetX).ToString
 						(StringDecryptor.Decrypt("egblpfilbfploegmlenmieen", 763932980),
 						PdfConstants.InvariantCulture) + " " +
-						(PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) - imageHeight - 1f).ToString
+						(PdfConverter.ConvertYFromUnits(unit, destRect.Y, PageHeight) + OffsetY - imageHeight - 1f).ToString
 						(StringDecryptor.Decrypt("jpjjepakgohkdookaoflnnml", 1003133385),
 						PdfConstants.InvariantCulture) + " " +
 						StringDecryptor.Decrypt("faopmafa", 79560098));
