@@ -437,7 +437,6 @@ namespace Obretec.PDFOneCreate
 			strMain.Append(" " + StringDecoder.StringDecryptor.Decrypt("kolkgpcl", 1757064101));
 			strMain.Append(' ');
 
-			if (underline)
 			{
 				if (Alignment == PDFAlignment.Left)
 				{
@@ -477,7 +476,7 @@ namespace Obretec.PDFOneCreate
 
 				// The rotation matrix is placed in front of the underline paths so they turn with
 				// the text they belong to.
-				if (rotateAngle != 0)
+				if (underline && rotateAngle != 0)
 					underlineOps = matrixOps.ToString() + " " + StringDecoder.StringDecryptor.Decrypt("hcodocfe", 1265974724) + underlineOps;
 				strMain.Append(underlineOps);
 			}
