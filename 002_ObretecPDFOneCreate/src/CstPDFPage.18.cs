@@ -152,6 +152,9 @@ namespace Obretec.PDFOneCreate
 				case System.Drawing.Printing.PaperKind.C4Envelope:
 					lsngSizeInMM = 324;
 					break;
+				case System.Drawing.Printing.PaperKind.C6Envelope:
+					lsngSizeInMM = 162;
+					break;
 				case System.Drawing.Printing.PaperKind.C65Envelope:
 					lsngSizeInMM = 229;
 					break;
@@ -228,7 +231,7 @@ namespace Obretec.PDFOneCreate
 					lsngSizeInMM = 304.8f;
 					break;
 				case System.Drawing.Printing.PaperKind.APlus:
-					lsngSizeInMM = 365;
+					lsngSizeInMM = 356;
 					break;
 				case System.Drawing.Printing.PaperKind.BPlus:
 					lsngSizeInMM = 487;
