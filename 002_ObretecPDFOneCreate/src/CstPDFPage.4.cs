@@ -278,7 +278,10 @@ namespace Obretec.PDFOneCreate
             {
                 if ((PdfConverter.ConvertToPoints(unit, (float)rect.X) + MarginLeft > PageWidth - RightMargin)
                         || (PdfConverter.ConvertToPoints(unit, (float)rect.Y) + BorderTop + BorderLeft > PageHeight - BottomMargin))
+                {
+                    WriteOperatorPrefix();
                     return;
+                }
 
                 // The margins are in points, so they are divided by points-per-unit before being
                 // added to unit coordinates. For example, MarginLeft 36 with 72 points per unit
@@ -332,13 +335,19 @@ namespace Obretec.PDFOneCreate
             #region 'For +ve large arcs'
             // Each piece covers exactly 90 degrees, where a cubic Bezier stays close to the
             // ellipse. For example, a 200 degree sweep gives pieces d→d-90 and d-90→d-180, then a
-            // 20 degree remainder d-180→d-200. A negative sweep skips this loop and becomes a
-            // single piece.
+            // 20 degree remainder d-180→d-200. A negative sweep is split the same way by the
+            // second loop.
             while (sweepAngle > 90f)
             {
                 sb.Append(FormatBezierArc(rect.X, rect.Y, rect.Width, rect.Height, d, d - 90d));
                 sweepAngle -= 90f;
                 d -= 90d;
+            }
+            while (sweepAngle < -90f)
+            {
+                sb.Append(FormatBezierArc(rect.X, rect.Y, rect.Width, rect.Height, d, d + 90d));
+                sweepAngle += 90f;
+                d += 90d;
             }
             #endregion
 
