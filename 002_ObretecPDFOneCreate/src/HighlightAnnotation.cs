@@ -313,7 +313,7 @@ namespace Obretec.PDFOneCreate
 				else if (key == StringDecoder.StringDecryptor.Decrypt("npda", 850658229))
 				{
 					PDFName modeName = obj as PDFName;
-					if (obj != null)
+					if (modeName != null)
 					{
 						string val = modeName.GetString();
 						// These three names map to Solid, Dashed and Beveled, matching the switch
