@@ -231,7 +231,7 @@ namespace Obretec.PDFOneCreate
 			Hashtable attribs = new Hashtable();
 			attribs[typeKey] = objStmName;
 			attribs[PDFBookmarkTree.FIRST] = new PDFInteger((int) buffer.Length);
-			attribs[rootKey] = new PDFInteger(ObjectCount);
+			attribs[new PDFName(string.Intern("N"))] = new PDFInteger(ObjectCount);
 			SourceStream.StreamDict = new PDFDictionary(attribs);
 			data.WriteTo(buffer);
 			SourceStream.Stream = buffer;
