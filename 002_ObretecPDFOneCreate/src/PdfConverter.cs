@@ -135,7 +135,7 @@ namespace Obretec.PDFOneCreate
                 code |= bytes[bytes.Length - 1] << 8;
                 result.Append((char)code);
             }
-            else
+            else if (bytes.Length > 2)
             {
                 code = 0;
                 code |= bytes[bytes.Length - 2] << 8;
@@ -323,9 +323,9 @@ namespace Obretec.PDFOneCreate
 
             // Each value is the colour remaining after black, as a share of the non-black range,
             // multiplied back up to 255.
-            double cyanValue = ((cyan - black) / ((double)0xFF - black)) * (double)0xFF;
-            double magentaValue = ((magenta - black) / ((double)0xFF - black)) * (double)0xFF;
-            double yellowValue = ((yellow - black) / ((double)0xFF - black)) * (double)0xFF;
+            double cyanValue = black == 0xFF ? 0d : ((cyan - black) / ((double)0xFF - black)) * (double)0xFF;
+            double magentaValue = black == 0xFF ? 0d : ((magenta - black) / ((double)0xFF - black)) * (double)0xFF;
+            double yellowValue = black == 0xFF ? 0d : ((yellow - black) / ((double)0xFF - black)) * (double)0xFF;
 
             byte[] result = new byte[4];
             // The byte casts truncate fractions rather than rounding them.
@@ -415,7 +415,7 @@ namespace Obretec.PDFOneCreate
                 }
                 green = red;
                 blue = red;
-                return System.Drawing.Color.FromArgb(red, red, green, blue);
+                return System.Drawing.Color.FromArgb(red, green, blue);
             }
 
             // With three or more entries, only the first three are read, as red, green and blue;
@@ -855,13 +855,13 @@ namespace Obretec.PDFOneCreate
                     break;
 
                 case System.Drawing.GraphicsUnit.Document:
-                    rectangleF.Width = rectangleF.Width * 300f * 72f;
-                    rectangleF.Height = rectangleF.Height * 300f * 72f;
+                    rectangleF.Width = rectangleF.Width / 300f * 72f;
+                    rectangleF.Height = rectangleF.Height / 300f * 72f;
                     break;
 
                 case System.Drawing.GraphicsUnit.Display:
-                    rectangleF.Width = rectangleF.Width * 75f * 72f;
-                    rectangleF.Height = rectangleF.Height * 75f * 72f;
+                    rectangleF.Width = rectangleF.Width / 75f * 72f;
+                    rectangleF.Height = rectangleF.Height / 75f * 72f;
                     break;
             }
             
