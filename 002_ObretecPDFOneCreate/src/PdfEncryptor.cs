@@ -180,7 +180,7 @@ namespace Obretec.PDFOneCreate
                 return "";
 
             string word = "";
-            for (int i = 0; i < data.Length - 1; i++)
+            for (int i = 0; i < data.Length; i++)
             {
                 bool match = true;
                 for (int n = 0; match && i + n < data.Length; n++)
