@@ -180,13 +180,13 @@ namespace Obretec.PDFOneCreate
 								{
 									d+=b;
 									b = (char)fromBuff[f++];
-								}while(char.IsDigit(b) && d.Length<3);
+								}while(b >= '0' && b <= '7' && d.Length<3);
 								f--; //corrects for the above extra read
 								if (d.Length<3)
 									d = string.Intern(StringDecoder.StringDecryptor.Decrypt("aaen", 1435816912)) + d;
 								try
 								{
-									c+= (char)int.Parse(d, NumberStyles.Integer, CultureInfo.InvariantCulture);
+									c+= (char)Convert.ToInt32(d, 8);
 								}
 								catch
 								{
@@ -275,6 +275,7 @@ namespace Obretec.PDFOneCreate
 			if (c.Length >= 4 && c.Substring(0, 4).ToLower(CultureInfo.InvariantCulture).Equals(string.Intern(StringDecoder.StringDecryptor.Decrypt("nipkjiglhinleiem", 448900903))))
 			{
 				c = c.Substring(4);
+				c = c.PadRight((c.Length + 3) / 4 * 4, '0');
 				f=true;
 				m=0;
 				n=c.Length;
@@ -383,7 +384,7 @@ namespace Obretec.PDFOneCreate
 								{
 									d+=b;
 									b = fromBuff[f++];
-								}while(char.IsDigit(b) && d.Length<3);
+								}while(b >= '0' && b <= '7' && d.Length<3);
 								f--; //corrects for the above extra read
 								// Short digit groups get a fixed prefix here too; a
 								// FormatException from the parse is rethrown as a PDFException
@@ -393,7 +394,7 @@ namespace Obretec.PDFOneCreate
 
 								try
 								{
-									c+= (char)int.Parse(d, NumberStyles.HexNumber, CultureInfo.InvariantCulture);
+									c+= (char)Convert.ToInt32(d, 8);
 								}
 								catch (System.FormatException e2)
 								{
@@ -559,7 +560,7 @@ namespace Obretec.PDFOneCreate
 						// Shorter groups get a fixed prefix first, and a conversion failure
 						// becomes a PDFException.
 						g = "";
-						while (g.Length < 3 && d + 1 < e && char.IsDigit(fromBuff[d + 1]))
+						while (g.Length < 3 && d + 1 < e && fromBuff[d + 1] >= '0' && fromBuff[d + 1] <= '7')
 						{
 							d++;
 							g = g + fromBuff[d];
@@ -615,7 +616,7 @@ namespace Obretec.PDFOneCreate
 					{
 						if (!isUnicode)
 						{
-							e = System.Text.Encoding.ASCII.GetBytes(ssb.ToString());
+							e = ToBytes(ssb.ToString());
 							e = writer.EncryptionState.EncryptObject(e, writer.LastObjectNumber, 0); 
 						}
 						else
@@ -704,7 +705,7 @@ namespace Obretec.PDFOneCreate
 			PdfString2 a = obj as PdfString2; 
 			if(a!=null)
 			{
-				if(text.Equals(a.text))
+				if(string.Equals(text, a.text))
 					return true;
 				return false;
 			} 
