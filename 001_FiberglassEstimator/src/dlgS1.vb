@@ -50,8 +50,8 @@ Public Class dlgS1
     ''' </summary>
     Private Sub calculate_sqft()
 
-        If txtS1_Entry_1.Text <> "" AndAlso txtS1_Entry_1.Text <> "." Then
-            If txtS1_Entry_2.Text <> "" AndAlso txtS1_Entry_2.Text <> "." Then
+        If IsDecimalNbr(txtS1_Entry_1.Text) Then
+            If IsDecimalNbr(txtS1_Entry_2.Text) Then
                 ' both have stuff in them
                 If rbtnS1_Entry_Inches_1.Checked = True Then
                     ' rb1 in inches
@@ -113,9 +113,9 @@ Public Class dlgS1
 
     Private Sub txtS1_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtS1_Entry_1.Validating
         If txtS1_Entry_1.Text <> "" Then
-            ' A lone dot is the only non-number the key filter lets through. Cancelling keeps
+            ' A lone dot or pasted text gets past the key filter without being a number. Cancelling keeps
             ' focus in the box until it is corrected.
-            If txtS1_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtS1_Entry_1.Text) Then
                 ' Cancel the event and warn the user.
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -125,7 +125,7 @@ Public Class dlgS1
 
     Private Sub txtS1_Entry_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtS1_Entry_2.Validating
         If txtS1_Entry_2.Text <> "" Then
-            If txtS1_Entry_2.Text = "." Then
+            If Not IsDecimalNbr(txtS1_Entry_2.Text) Then
                 ' Cancel the event and warn the user.
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -88,8 +88,8 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtB1_Entry_1.KeyPress
         ' Allows only digits, control characters and a single "." in the text. Because of this
-        ' filter, the Validating handler only needs to reject a lone "." to keep the text
-        ' convertible to Decimal.
+        ' filter, the Validating handler only needs to reject a lone "." or pasted text to keep
+        ' the text convertible to Decimal.
         If Not (System.Char.IsDigit(e.KeyChar) Or System.Char.IsControl(e.KeyChar) Or (e.KeyChar = "." And txtB1_Entry_1.Text.IndexOf(".") < 0)) Then
             e.Handled = True
         Else
@@ -294,9 +294,9 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_1.LostFocus
         ' An empty box takes the Else path, which clears every computed field. A non-empty box is
-        ' converted only when it is not a lone "." and the last Validating call did not set input_error.
+        ' converted only when it is a number and the last Validating call did not set input_error.
         If Not txtB1_Entry_1.Text = "" Then
-            If input_error Or txtB1_Entry_1.Text = "." Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB1_Entry_1.Text) Then Exit Sub
             ' Implicit string-to-Decimal conversion; the keypress filter and the lone-"." check
             ' keep the text in digit-and-one-dot form.
             sq_ft = txtB1_Entry_1.Text
@@ -495,12 +495,12 @@ Public Class frmB1_Entry
     End Sub
 
     ''' <summary>
-    ''' Only a lone "." needs rejecting here, because the keypress filter already limits the text to
-    ''' digits and one dot. Cancelling keeps focus in the box until the entry is corrected.
+    ''' Only a lone "." or pasted text needs rejecting here, because the keypress filter already
+    ''' limits typed text to digits and one dot. Cancelling keeps focus in the box until the entry is corrected.
     ''' </summary>
     Private Sub txtB1_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB1_Entry_1.Validating
         If Not txtB1_Entry_1.Text = "" Then
-            If txtB1_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtB1_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -562,7 +562,7 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_Ovr_Hrs_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_Ovr_Hrs.LostFocus
         If Not txtB1_Entry_Ovr_Hrs.Text = "" Then
-            If input_error Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB1_Entry_Ovr_Hrs.Text) Then Exit Sub
             ' Reformats the override to two decimals, so 3 becomes "3.00".
             txtB1_Entry_Ovr_Hrs.Text = Format(CDec(txtB1_Entry_Ovr_Hrs.Text), "###0.00")
             ' The Tag holds the material override the code last filled in. The material value is
@@ -588,7 +588,7 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB1_Entry_Ovr_Hrs.Validating
         If Not txtB1_Entry_Ovr_Hrs.Text = "" Then
-            If txtB1_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtB1_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -610,7 +610,7 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_Ovr_Mat_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_Ovr_Mat.LostFocus
         If Not txtB1_Entry_Ovr_Mat.Text = "" Then
-            If input_error Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB1_Entry_Ovr_Mat.Text) Then Exit Sub
             txtB1_Entry_Ovr_Mat.Text = Format(CDec(txtB1_Entry_Ovr_Mat.Text), "####0.00")
         Else
             ' An emptied material override is refilled from the override hours and its Tag is
@@ -625,7 +625,7 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB1_Entry_Ovr_Mat.Validating
         If Not txtB1_Entry_Ovr_Mat.Text = "" Then
-            If txtB1_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtB1_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -12,7 +12,7 @@ Partial Public Class frmB2_Entry
         If Not txtB2_Entry_3.Text = "" Then
             ' After a failed Validating, this exit skips CDec on text such as ".". Slot 2, the
             ' display and the totals all keep their previous values.
-            If input_error = True Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_3.Text) Then Exit Sub
             sq_ft = CDec(txtB2_Entry_3.Text)
             ' Only C, N and V match a case. Any other code leaves slot 2 and its display
             ' unchanged, although the totals still rerun.
@@ -65,7 +65,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_4.LostFocus
         If Not txtB2_Entry_4.Text = "" Then
-            If input_error = True Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_4.Text) Then Exit Sub
             sq_ft = CDec(txtB2_Entry_4.Text)
             Select Case varComplex
                 Case "C"
@@ -168,12 +168,12 @@ Partial Public Class frmB2_Entry
     End Sub
 
     ''' <summary>
-    ''' Only a lone "." is rejected; any other text passes and clears input_error. Setting e.Cancel
+    ''' Only a lone "." or other text that is not a number is rejected; any other text passes and clears input_error. Setting e.Cancel
     ''' keeps focus in the box, and the flag makes the LostFocus handlers skip their conversions.
     ''' </summary>
     Private Sub txtB2_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB2_Entry_1.Validating
         If Not txtB2_Entry_1.Text = "" Then
-            If txtB2_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtB2_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -190,7 +190,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB2_Entry_2.Validating
         If Not txtB2_Entry_2.Text = "" Then
-            If txtB2_Entry_2.Text = "." Then
+            If Not IsDecimalNbr(txtB2_Entry_2.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -208,7 +208,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB2_Entry_3.Validating
         If Not txtB2_Entry_3.Text = "" Then
-            If txtB2_Entry_3.Text = "." Then
+            If Not IsDecimalNbr(txtB2_Entry_3.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -225,7 +225,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB2_Entry_4.Validating
         If Not txtB2_Entry_4.Text = "" Then
-            If txtB2_Entry_4.Text = "." Then
+            If Not IsDecimalNbr(txtB2_Entry_4.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -324,7 +324,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_Ovr_Hrs.LostFocus
         If Not (txtB2_Entry_Ovr_Hrs.Text = "") Then
-            If input_error = True Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_Ovr_Hrs.Text) Then Exit Sub
             txtB2_Entry_Ovr_Hrs.Text = Format(CDec(txtB2_Entry_Ovr_Hrs.Text), "###0.00")
             If txtB2_Entry_Ovr_Mat.Tag = Nothing Or txtB2_Entry_Ovr_Mat.Tag = txtB2_Entry_Ovr_Mat.Text Then
                 txtB2_Entry_Ovr_Mat.Text = Format(CDec(txtB2_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR, "####0.00")
@@ -346,7 +346,7 @@ Partial Public Class frmB2_Entry
 
     Private Sub txtB2_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB2_Entry_Ovr_Hrs.Validating
         If Not txtB2_Entry_Ovr_Hrs.Text = "" Then
-            If txtB2_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtB2_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -375,7 +375,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_Ovr_Mat.LostFocus
         If Not (txtB2_Entry_Ovr_Mat.Text = "") Then
-            If input_error = True Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_Ovr_Mat.Text) Then Exit Sub
             txtB2_Entry_Ovr_Mat.Text = Format(CDec(txtB2_Entry_Ovr_Mat.Text), "####0.00")
         Else
             If Not (txtB2_Entry_Ovr_Hrs.Text = "") Then
@@ -394,7 +394,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB2_Entry_Ovr_Mat.Validating
         If Not txtB2_Entry_Ovr_Mat.Text = "" Then
-            If txtB2_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtB2_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -297,7 +297,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_1.LostFocus
         If txtB3_Entry_1.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Or txtB3_Entry_1.Text = "." Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB3_Entry_1.Text) Then Exit Sub
 
             ' Text that gets this far has passed the keystroke filter and the lone "." check; even
             ' 0 still yields hours through the floor below.
@@ -431,7 +431,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB3_Entry_1.Validating
         If txtB3_Entry_1.Text <> "" Then
             'check for trailing .
-            If txtB3_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtB3_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 Dim msg As String
@@ -485,7 +485,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_Ovr_Hrs.LostFocus
         If txtB3_Entry_Ovr_Hrs.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB3_Entry_Ovr_Hrs.Text) Then Exit Sub
 
             ' Normalises the override to two decimals, so "4.5" becomes "4.50".
             txtB3_Entry_Ovr_Hrs.Text = Format(CDec(txtB3_Entry_Ovr_Hrs.Text), "###0.00")
@@ -511,7 +511,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB3_Entry_Ovr_Hrs.Validating
         If txtB3_Entry_Ovr_Hrs.Text <> "" Then
             'check for trailing .
-            If txtB3_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtB3_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 Dim msg As String
@@ -541,7 +541,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_Ovr_Mat.LostFocus
         If txtB3_Entry_Ovr_Mat.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Then Exit Sub
+            If input_error = True Or Not IsDecimalNbr(txtB3_Entry_Ovr_Mat.Text) Then Exit Sub
 
             txtB3_Entry_Ovr_Mat.Text = Format(CDec(txtB3_Entry_Ovr_Mat.Text), "####0.00")
         Else
@@ -559,7 +559,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB3_Entry_Ovr_Mat.Validating
         If txtB3_Entry_Ovr_Mat.Text <> "" Then
             'check for trailing .
-            If txtB3_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtB3_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 Dim msg As String

@@ -347,7 +347,7 @@ Public Class frmB5_Entry
         If txtB5_Entry_1.Text <> "" Then
             ' A value just rejected by Validating skips the whole calculation, including the
             ' B5_Entry_Totals call at the end.
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtB5_Entry_1.Text) Then
                 Exit Sub
             End If
             nbr_chips = CInt(txtB5_Entry_1.Text)
@@ -411,7 +411,7 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB5_Entry_2.LostFocus
 
         If txtB5_Entry_2.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtB5_Entry_2.Text) Then
                 Exit Sub
             End If
             nbr_chips = CInt(txtB5_Entry_2.Text)
@@ -534,7 +534,7 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB5_Entry_1.Validating
 
         If txtB5_Entry_1.Text <> "" Then
-            If CInt(txtB5_Entry_1.Text) = 0 Then
+            If Not IsNumeric(txtB5_Entry_1.Text) OrElse CInt(txtB5_Entry_1.Text) = 0 Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Number must be greater than 0", "Invalid Entry", _
@@ -551,7 +551,7 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB5_Entry_2.Validating
 
         If txtB5_Entry_2.Text <> "" Then
-            If CInt(txtB5_Entry_2.Text) = 0 Then
+            If Not IsNumeric(txtB5_Entry_2.Text) OrElse CInt(txtB5_Entry_2.Text) = 0 Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Number must be greater than 0", "Invalid Entry", _
@@ -626,7 +626,7 @@ Public Class frmB5_Entry
 
         'Format hours to two decimals
         If txtB5_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Or txtB5_Entry_Ovr_Hrs.Text = "." Then
+            If input_error Or Not IsDecimalNbr(txtB5_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             txtB5_Entry_Ovr_Hrs.Text = Format(CDec(txtB5_Entry_Ovr_Hrs.Text), "###0.00")
@@ -653,7 +653,7 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB5_Entry_Ovr_Hrs.Validating
 
         If txtB5_Entry_Ovr_Hrs.Text <> "" Then
-            If txtB5_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtB5_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
@@ -687,7 +687,7 @@ Public Class frmB5_Entry
 
         'Format materials to two decimals
         If txtB5_Entry_Ovr_Mat.Text <> "" Then
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtB5_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             txtB5_Entry_Ovr_Mat.Text = Format(CDec(txtB5_Entry_Ovr_Mat.Text), "####0.00")
@@ -702,12 +702,12 @@ Public Class frmB5_Entry
     End Sub
 
     ''' <summary>
-    ''' Same rule as the hours override: only a lone "." is refused, and an empty box clears
+    ''' Same rule as the hours override: only text that is not a number is refused, and an empty box clears
     ''' input_error.
     ''' </summary>
     Private Sub txtB5_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB5_Entry_Ovr_Mat.Validating
         If txtB5_Entry_Ovr_Mat.Text <> "" Then
-            If txtB5_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtB5_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _

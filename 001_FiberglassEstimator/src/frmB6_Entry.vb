@@ -307,7 +307,7 @@ Public Class frmB6_Entry
     Private Sub txtB6_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB6_Entry_1.LostFocus
         If txtB6_Entry_1.Text <> "" Then
             'Don't attempt to estimate if error flagged elsewhere
-            If input_error Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB6_Entry_1.Text) Then Exit Sub
             ' Digits only, at most three, so the count is 1 to 999. The Validating handler rejects
             ' 0 and sets input_error, which makes this handler exit early.
             nbr_chips = CInt(txtB6_Entry_1.Text)
@@ -370,7 +370,7 @@ Public Class frmB6_Entry
     Private Sub txtB6_Entry_2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB6_Entry_2.LostFocus
         If txtB6_Entry_2.Text <> "" Then
             'Don't attempt to estimate if error flagged elsewhere
-            If input_error Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB6_Entry_2.Text) Then Exit Sub
             nbr_chips = CInt(txtB6_Entry_2.Text)
             'Calculate LABOR HOURS for second set of chips
             If nbr_chips > 1 Then
@@ -497,7 +497,7 @@ Public Class frmB6_Entry
         If txtB6_Entry_1.Text <> "" Then
             ' Only zero needs checking here, because KeyPress and MaxLength already limit the box
             ' to at most three digits.
-            If CInt(txtB6_Entry_1.Text) = 0 Then
+            If Not IsNumeric(txtB6_Entry_1.Text) OrElse CInt(txtB6_Entry_1.Text) = 0 Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Number must be greater than 0", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -514,7 +514,7 @@ Public Class frmB6_Entry
     ''' </summary>
     Private Sub txtB6_Entry_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB6_Entry_2.Validating
         If txtB6_Entry_2.Text <> "" Then
-            If CInt(txtB6_Entry_2.Text) = 0 Then
+            If Not IsNumeric(txtB6_Entry_2.Text) OrElse CInt(txtB6_Entry_2.Text) = 0 Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Number must be greater than 0", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -584,7 +584,7 @@ Public Class frmB6_Entry
         'if entry exists
         If txtB6_Entry_Ovr_Hrs.Text <> "" Then
             'test for input errors elswehere
-            If input_error Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB6_Entry_Ovr_Hrs.Text) Then Exit Sub
             ' Normalizes the typed value, so "3" or "3." becomes "3.00".
             txtB6_Entry_Ovr_Hrs.Text = Format(CDec(txtB6_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the last materials value filled in automatically. An empty Tag, or text
@@ -608,12 +608,12 @@ Public Class frmB6_Entry
     End Sub
 
     ''' <summary>
-    ''' A lone "." is the only text that gets past the KeyPress filter and is still not a number, so
-    ''' it is the only case rejected here.
+    ''' A lone "." or pasted text gets past the KeyPress filter and is still not a number, so only
+    ''' that is rejected here.
     ''' </summary>
     Private Sub txtB6_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB6_Entry_Ovr_Hrs.Validating
         If txtB6_Entry_Ovr_Hrs.Text <> "" Then
-            If txtB6_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtB6_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -645,7 +645,7 @@ Public Class frmB6_Entry
         'if something has been entered in field
         If txtB6_Entry_Ovr_Mat.Text <> "" Then
             'Exit if input error exists elsewhere on the form
-            If input_error Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtB6_Entry_Ovr_Mat.Text) Then Exit Sub
             ' A typed value is formatted but Tag is not updated. From then on Tag no longer
             ' matches the text, so later changes to the hours will not overwrite it.
             txtB6_Entry_Ovr_Mat.Text = Format(CDec(txtB6_Entry_Ovr_Mat.Text), "####0.00")
@@ -662,7 +662,7 @@ Public Class frmB6_Entry
     ''' </summary>
     Private Sub txtB6_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB6_Entry_Ovr_Mat.Validating
         If txtB6_Entry_Ovr_Mat.Text <> "" Then
-            If txtB6_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtB6_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -17,7 +17,7 @@ Public Class frmC1_Entry
     Private swEst As Boolean
     ''' <summary>
     ''' Shared by all three numeric fields; whichever Validating handler ran last sets it, and each
-    ''' LostFocus handler skips parsing while it is True, so a lone "." never reaches CDec.
+    ''' LostFocus handler skips parsing while it is True, and text that is not a number never reaches CDec.
     ''' </summary>
     Private input_error As Boolean
 
@@ -357,7 +357,7 @@ Public Class frmC1_Entry
         If Me.txtC1_Entry_1.Text <> "" Then
             ' A bare ".", which CDec would reject, stops parsing here whether or not Validating
             ' has flagged it yet, and the label stays visible.
-            If Me.input_error OrElse Me.txtC1_Entry_1.Text = "." Then Exit Sub
+            If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_1.Text) Then Exit Sub
             Me.sq_ft = CDec(Me.txtC1_Entry_1.Text)
             If GlobalVar.varComplex = "V" Then
                 ' Below 1 sq ft the first-foot factor is scaled by the area. From 1 sq ft on, the
@@ -485,7 +485,7 @@ Public Class frmC1_Entry
         If Me.txtC1_Entry_1.Text <> "" Then
             ' The KeyPress filter admits only digits, control keys and one dot, so a bare "." is
             ' the only invalid text that needs catching. Cancelling keeps focus in the field.
-            If Me.txtC1_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(Me.txtC1_Entry_1.Text) Then
                 e.Cancel = True
                 Me.input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -583,7 +583,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Ovr_Hrs.LostFocus
         If Me.txtC1_Entry_Ovr_Hrs.Text <> "" Then
-            If Me.input_error OrElse Me.txtC1_Entry_Ovr_Hrs.Text = "." Then Exit Sub
+            If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Hrs.Text) Then Exit Sub
             Me.txtC1_Entry_Ovr_Hrs.Text = Format(CDec(Me.txtC1_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the last auto-filled material text. If Tag is empty, or still equals the
             ' field, the user has not typed their own amount, so it is recalculated as hours times
@@ -603,7 +603,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC1_Entry_Ovr_Hrs.Validating
         If Me.txtC1_Entry_Ovr_Hrs.Text <> "" Then
-            If Me.txtC1_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 Me.input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -625,7 +625,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Ovr_Mat.LostFocus
         If Me.txtC1_Entry_Ovr_Mat.Text <> "" Then
-            If Me.input_error OrElse Me.txtC1_Entry_Ovr_Mat.Text = "." Then Exit Sub
+            If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Mat.Text) Then Exit Sub
             Me.txtC1_Entry_Ovr_Mat.Text = Format(CDec(Me.txtC1_Entry_Ovr_Mat.Text), "####0.00")
         Else
             ' An emptied material override is refilled from the hours override, e.g. 2.50 hours
@@ -643,7 +643,7 @@ Public Class frmC1_Entry
         If Me.txtC1_Entry_Ovr_Mat.Text <> "" Then
             ' Same single-dot check as the other numeric fields, sharing the same input_error
             ' flag.
-            If Me.txtC1_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 Me.input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -369,7 +369,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_1.LostFocus
         If txtC3_Entry_1.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or txtC3_Entry_1.Text = "." Then
+            If input_error Or Not IsDecimalNbr(txtC3_Entry_1.Text) Then
                 Exit Sub
             Else
                 ' CDec would fail on a lone "."; that entry exits above and is then rejected by
@@ -522,7 +522,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC3_Entry_1.Validating
         If txtC3_Entry_1.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If txtC3_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtC3_Entry_1.Text) Then
                 ' Any other non-empty text clears input_error, because the KeyPress filter allows
                 ' only digits and a single point.
                 e.Cancel = True
@@ -609,7 +609,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Ovr_Hrs.LostFocus
         If txtC3_Entry_Ovr_Hrs.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or txtC3_Entry_Ovr_Hrs.Text = "." Then
+            If input_error Or Not IsDecimalNbr(txtC3_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             ' For example, an entry of 3 becomes "3.00".
@@ -636,7 +636,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC3_Entry_Ovr_Hrs.Validating
         If txtC3_Entry_Ovr_Hrs.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If txtC3_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtC3_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -667,7 +667,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Ovr_Mat.LostFocus
         If txtC3_Entry_Ovr_Mat.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or txtC3_Entry_Ovr_Mat.Text = "." Then
+            If input_error Or Not IsDecimalNbr(txtC3_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             txtC3_Entry_Ovr_Mat.Text = Format(CDec(txtC3_Entry_Ovr_Mat.Text), "####0.00")
@@ -683,7 +683,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC3_Entry_Ovr_Mat.Validating
         If txtC3_Entry_Ovr_Mat.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If txtC3_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtC3_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -717,7 +717,7 @@ Public Class frmC3_Entry
         Dim li_mc_SqFt As Integer
         If txtC3_Entry_2.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtC3_Entry_2.Text) Then
                 Exit Sub
             End If
             ' The count was checked by txtC3_Entry_2_Validating, so it is at least 1 here.
@@ -777,7 +777,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC3_Entry_2.Validating
         If txtC3_Entry_2.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If CInt(txtC3_Entry_2.Text) = 0 Then
+            If Not IsNumeric(txtC3_Entry_2.Text) OrElse CInt(txtC3_Entry_2.Text) = 0 Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must be greater than 0", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -810,7 +810,7 @@ Public Class frmC3_Entry
         Dim li_sc_SqFt As Integer
         If txtC3_Entry_3.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Then
+            If input_error Or Not IsDecimalNbr(txtC3_Entry_3.Text) Then
                 Exit Sub
             End If
             li_mc_SqFt = CInt(txtC3_Entry_3.Text)
@@ -846,7 +846,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_3_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC3_Entry_3.Validating
         If txtC3_Entry_3.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If CInt(txtC3_Entry_3.Text) = 0 Then
+            If Not IsNumeric(txtC3_Entry_3.Text) OrElse CInt(txtC3_Entry_3.Text) = 0 Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must be greater than 0", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -486,7 +486,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_1.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -494,8 +494,8 @@ Public Class frmD2_Entry
 
             End If
 
-            ' Implicit conversion of the text to Decimal. The key filter and Validating keep typed
-            ' text to digits with at most one point, and never a lone point.
+            ' Implicit conversion of the text to Decimal. Text that is not a number left above, so
+            ' this is digits with at most one point.
             sq_ft = txtD2_Entry_1.Text
 
             ' ---- Low Hrs ---
@@ -615,7 +615,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_2.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -727,7 +727,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_3.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -908,15 +908,15 @@ Public Class frmD2_Entry
     End Sub
 
     ''' <summary>
-    ''' Only a lone "." is refused here, because it is the only typed text the key filter lets
-    ''' through that will not convert. e.Cancel keeps focus in the box.
+    ''' Only a lone "." or pasted text is refused here, because only those get through the key
+    ''' filter and will not convert. e.Cancel keeps focus in the box.
     ''' </summary>
     Private Sub txtD2_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD2_Entry_1.Validating
 
         If txtD2_Entry_1.Text <> vbNullString Then
 
             ' --- No Entry for Text Box Clear Hour & Calculations ---
-            If txtD2_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtD2_Entry_1.Text) Then
 
                 ' ---  Cancel Changes & deterine if correct ---
                 e.Cancel = True
@@ -947,7 +947,7 @@ Public Class frmD2_Entry
         If txtD2_Entry_2.Text <> vbNullString Then
 
             ' --- No Entry for Text Box Clear Hour & Calculations ---
-            If txtD2_Entry_2.Text = "." Then
+            If Not IsDecimalNbr(txtD2_Entry_2.Text) Then
 
                 ' ---  Cancel Changes & deterine if correct ---
                 e.Cancel = True
@@ -978,7 +978,7 @@ Public Class frmD2_Entry
         If txtD2_Entry_3.Text <> vbNullString Then
 
             ' --- Error Entering Number ---
-            If CInt(txtD2_Entry_3.Text) = 0 Then
+            If Not IsNumeric(txtD2_Entry_3.Text) OrElse CInt(txtD2_Entry_3.Text) = 0 Then
 
                 ' ---  Cancel Changes & deterine if correct ---
                 e.Cancel = True
@@ -1078,7 +1078,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_Ovr_Hrs.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -1119,7 +1119,7 @@ Public Class frmD2_Entry
         If txtD2_Entry_Ovr_Hrs.Text <> vbNullString Then
 
             ' --- No Entry for Text Box Clear Hour & Calculations ---
-            If txtD2_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtD2_Entry_Ovr_Hrs.Text) Then
 
                 ' ---  Cancel Changes & deterine if correct ---
                 e.Cancel = True
@@ -1173,7 +1173,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_Ovr_Mat.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -1210,7 +1210,7 @@ Public Class frmD2_Entry
         If txtD2_Entry_Ovr_Mat.Text <> vbNullString Then
 
             ' --- No Entry for Text Box Clear Hour & Calculations ---
-            If txtD2_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtD2_Entry_Ovr_Mat.Text) Then
 
                 ' ---  Cancel Changes & deterine if correct ---
                 e.Cancel = True

@@ -8,8 +8,8 @@ Public Class frmD3_Entry
 
     ''' <summary>
     ''' Shared by the Validating handlers of all three numeric boxes. It is set when a box holds
-    ''' only "." and cleared when a box is valid or empty. While it is set, the LostFocus handlers
-    ''' skip their calculation, so CDec never sees a lone decimal point.
+    ''' text that is not a number and cleared when a box is valid or empty. The LostFocus handlers
+    ''' skip their calculation while it is set or their text is not a number, so CDec never sees it.
     ''' </summary>
     Private input_error As Boolean
     ''' <summary>
@@ -321,7 +321,7 @@ Public Class frmD3_Entry
         ' Calculate the estimate if square feet is entered.
         If txtD3_Entry_1.Text <> "" Then
             ' Skipped while the last validation failed, which leaves any previous hours in place.
-            If input_error Or txtD3_Entry_1.Text = "." Then
+            If input_error Or Not IsDecimalNbr(txtD3_Entry_1.Text) Then
                 Exit Sub
             End If
             sq_ft = CDec(txtD3_Entry_1.Text)
@@ -453,7 +453,7 @@ Public Class frmD3_Entry
             ' KeyPress already limits input to digits and one decimal point. A lone "." is the
             ' only typed value CDec would reject. Setting Cancel keeps focus in the box until it
             ' is corrected.
-            If txtD3_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtD3_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
@@ -566,7 +566,7 @@ Public Class frmD3_Entry
     Private Sub txtD3_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD3_Entry_Ovr_Hrs.Validating
         ' Make sure that numeric field has a number entered.
         If txtD3_Entry_Ovr_Hrs.Text <> "" Then
-            If txtD3_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtD3_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
@@ -615,7 +615,7 @@ Public Class frmD3_Entry
     Private Sub txtD3_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD3_Entry_Ovr_Mat.Validating
         ' Make sure that numeric field has a number entered.
         If txtD3_Entry_Ovr_Mat.Text <> "" Then
-            If txtD3_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtD3_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _

@@ -340,7 +340,7 @@ Public Class frmE1_Entry
     ''' </summary>
     Private Sub txtE1_Entry_Ovr_Hrs_LostFocus(sender As Object, e As System.EventArgs) Handles txtE1_Entry_Ovr_Hrs.LostFocus
         If txtE1_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtE1_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             Else
                 txtE1_Entry_Ovr_Hrs.Text = Format(CDec(txtE1_Entry_Ovr_Hrs.Text), "###0.00")
@@ -361,7 +361,7 @@ Public Class frmE1_Entry
 
     Private Sub txtE1_Entry_Ovr_Hrs_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtE1_Entry_Ovr_Hrs.Validating
         If txtE1_Entry_Ovr_Hrs.Text <> "" Then
-            If txtE1_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtE1_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry",
@@ -390,7 +390,7 @@ Public Class frmE1_Entry
     ''' </summary>
     Private Sub txtE1_Entry_Ovr_Mat_LostFocus(sender As Object, e As System.EventArgs) Handles txtE1_Entry_Ovr_Mat.LostFocus
         If txtE1_Entry_Ovr_Mat.Text <> "" Then
-            If input_error = True Then
+            If input_error = True Or Not IsDecimalNbr(txtE1_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             Else
                 txtE1_Entry_Ovr_Mat.Text = Format(CDec(txtE1_Entry_Ovr_Mat.Text), "####0.00")
@@ -409,7 +409,7 @@ Public Class frmE1_Entry
     ''' </summary>
     Private Sub txtE1_Entry_Ovr_Mat_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtE1_Entry_Ovr_Mat.Validating
         If txtE1_Entry_Ovr_Mat.Text <> "" Then
-            If txtE1_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtE1_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry",

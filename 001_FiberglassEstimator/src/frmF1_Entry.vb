@@ -197,7 +197,7 @@ Public Class frmF1_Entry
     Private Sub txtF1_Entry_Quantity_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtF1_Entry_Quantity.Validating
         If txtF1_Entry_Quantity.Text <> "" Then
             'validate quantity
-            If txtF1_Entry_Quantity.Text = 0 Then
+            If Not IsNumeric(txtF1_Entry_Quantity.Text) OrElse txtF1_Entry_Quantity.Text = 0 Then
                 e.Cancel = True
                 MessageBox.Show("Quantity must be greater than zero", "Invalid Quantity", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If

@@ -11,8 +11,8 @@
 Public Class frmG1_Entry
 
     ''' <summary>
-    ''' Holds the result of whichever Validating handler ran last; it is True only after a lone "."
-    ''' was rejected, and the LostFocus handlers then exit without computing.
+    ''' Holds the result of whichever Validating handler ran last; it is True only after text that
+    ''' is not a number was rejected, and the LostFocus handlers then exit without computing.
     ''' </summary>
     Dim input_error As Boolean
     ''' <summary>
@@ -532,7 +532,7 @@ Public Class frmG1_Entry
     End Sub
 
     ''' <summary>
-    ''' Only a lone "." is rejected: e.Cancel keeps focus in the box, and LostFocus skips the
+    ''' Only text that is not a number is rejected: e.Cancel keeps focus in the box, and LostFocus skips the
     ''' calculation for any text that is not a number. An empty box always passes.
     ''' </summary>
     Private Sub txtG1_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtG1_Entry_1.Validating
@@ -540,7 +540,7 @@ Public Class frmG1_Entry
         ' allow user to leave blank field
         If txtG1_Entry_1.Text <> "" Then
             ' only test for invalid entry if something is actually entered
-            If txtG1_Entry_1.Text = "." Then
+            If Not IsDecimalNbr(txtG1_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -658,7 +658,7 @@ Public Class frmG1_Entry
         ' allow user to leave blank field
         If txtG1_Entry_Ovr_Hrs.Text <> "" Then
             ' only test for invalid entry if something is actually entered
-            If txtG1_Entry_Ovr_Hrs.Text = "." Then
+            If Not IsDecimalNbr(txtG1_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -713,7 +713,7 @@ Public Class frmG1_Entry
         ' allow user to leave blank field
         If txtG1_Entry_Ovr_Mat.Text <> "" Then
             ' only test for invalid entry if something is actually entered
-            If txtG1_Entry_Ovr_Mat.Text = "." Then
+            If Not IsDecimalNbr(txtG1_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

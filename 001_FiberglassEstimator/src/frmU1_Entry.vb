@@ -155,7 +155,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_2.Text <> "" Then
-            If txtU1_Entry_2.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_2.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -177,7 +177,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_3.Text <> "" Then
-            If txtU1_Entry_3.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_3.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -330,7 +330,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_4.Text <> "" Then
-            If txtU1_Entry_4.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_4.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -354,7 +354,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_5.Text <> "" Then
-            If txtU1_Entry_5.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_5.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -383,7 +383,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_6.Text <> "" Then
-            If txtU1_Entry_6.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_6.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -421,7 +421,7 @@ Public Class frmU1_Entry
     ''' four.
     ''' </summary>
     Private Sub txtU1_Entry_7_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtU1_Entry_7.LostFocus
-        If txtU1_Entry_7.Text <> "" AndAlso txtU1_Entry_7.Text <> "." Then
+        If IsDecimalNbr(txtU1_Entry_7.Text) Then
             txtU1_Entry_8.Text = Format(CDec(txtU1_Entry_7.Text), "###0.00")
             txtU1_Entry_9.Text = Format(CDec(txtU1_Entry_7.Text), "###0.00")
             txtU1_Entry_10.Text = Format(CDec(txtU1_Entry_7.Text), "###0.00")
@@ -431,13 +431,13 @@ Public Class frmU1_Entry
 
     ''' <summary>
     ''' Unlike the other boxes, empty text is accepted without a message and leaves the four labor
-    ''' rates as they are; only a lone '.' is refused.
+    ''' rates as they are; only text that is not a number is refused.
     ''' </summary>
     Private Sub txtU1_Entry_7_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtU1_Entry_7.Validating
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_7.Text <> "" Then
-            If txtU1_Entry_7.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_7.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -468,7 +468,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_8.Text <> "" Then
-            If txtU1_Entry_8.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_8.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -502,7 +502,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_9.Text <> "" Then
-            If txtU1_Entry_9.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_9.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -536,7 +536,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_11.Text <> "" Then
-            If txtU1_Entry_11.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_11.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -571,7 +571,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_12.Text <> "" Then
-            If txtU1_Entry_12.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_12.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -605,7 +605,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_13.Text <> "" Then
-            If txtU1_Entry_13.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_13.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -654,7 +654,7 @@ Public Class frmU1_Entry
         'if user clicked x on form close validating should NOT run
         If form_closing Then Return
         If txtU1_Entry_10.Text <> "" Then
-            If txtU1_Entry_10.Text = "." Then
+            If Not IsDecimalNbr(txtU1_Entry_10.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
