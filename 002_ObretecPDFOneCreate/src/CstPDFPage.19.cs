@@ -142,6 +142,7 @@ namespace Obretec.PDFOneCreate
 			case PaperKind.C5Envelope:
 				re = 162;
 				break;
+			case PaperKind.C6Envelope:
 			case PaperKind.C65Envelope:
 				re = 114;
 				break;
