@@ -271,9 +271,9 @@ namespace Obretec.PDFOneCreate
                 if (IsClipped)
                 {
                     if (PdfConverter.ConvertToPoints(measurementUnit, startx) + MarginLeft > PageWidth - RightMargin)
-                        return;
+                        { WriteOperatorPrefix(); return; }
                     if (PdfConverter.ConvertToPoints(measurementUnit, starty) + BorderTop + BorderLeft > PageHeight - BottomMargin)
-                        return;
+                        { WriteOperatorPrefix(); return; }
                 }
 
                 // Convert the start point to page coordinates.

@@ -41,9 +41,9 @@ namespace Obretec.PDFOneCreate
                 {
                     // check that rectangle is valid
                     if (!(PdfConverter.ConvertToPoints(mUnit, x) + MarginLeft <= PageWidth - RightMargin))
-                        return;
+                        { WriteOperatorPrefix(); return; }
                     if (!(PdfConverter.ConvertToPoints(mUnit, y) + BorderTop + BorderLeft <= PageHeight - BottomMargin))
-                        return;
+                        { WriteOperatorPrefix(); return; }
                 }
 
                 // Conversion happens before the margin shift, so MarginLeft and the border values
@@ -146,9 +146,9 @@ namespace Obretec.PDFOneCreate
                 {
                     // check that rectangle is valid
                     if (PdfConverter.ConvertToPoints(mUnit, left) + MarginLeft > PageWidth - RightMargin)
-                        return;
+                        { WriteOperatorPrefix(); return; }
                     if (!(PdfConverter.ConvertToPoints(mUnit, top) + BorderTop + BorderLeft <= PageHeight - BottomMargin))
-                        return;
+                        { WriteOperatorPrefix(); return; }
 
                     // Margins are in points while the edges are still in mUnit, so each shift is
                     // divided by points per unit. For example, MarginLeft 36 at 72 points per unit

@@ -265,9 +265,9 @@ namespace Obretec.PDFOneCreate
 				if (IsClipped)
 				{
 					if (PdfConverter.ConvertToPoints(measurementUnit, xpos1) + MarginLeft > PageWidth - RightMargin)
-						return;
+						{ WriteOperatorPrefix(); return; }
 					if (!(PdfConverter.ConvertToPoints(measurementUnit, ypos1) + BorderTop + BorderLeft <= PageHeight - BottomMargin))
-						return;
+						{ WriteOperatorPrefix(); return; }
 					xpos1 += MarginLeft / PdfConverter.GetPointsPerUnit(measurementUnit);
 					ypos1 += (BorderTop + BorderLeft) / PdfConverter.GetPointsPerUnit(measurementUnit);
 					WriteTransform();
@@ -296,6 +296,12 @@ namespace Obretec.PDFOneCreate
 					strBld.Append(FormatBezierArc(PdfConverter.ConvertToPoints(measurementUnit, xpos1) + OffsetX, PdfConverter.ConvertYFromUnits(measurementUnit, ypos1, PageHeight) + OffsetY, PdfConverter.ConvertToPoints(measurementUnit, angWidth), PdfConverter.ConvertToPoints(measurementUnit, angHeight), dbSAngle, dbSAngle - 90d));
 					SweepAngle -= 90f;
 					dbSAngle -= 90d;
+				}
+				while (SweepAngle < -90f)
+				{
+					strBld.Append(FormatBezierArc(PdfConverter.ConvertToPoints(measurementUnit, xpos1) + OffsetX, PdfConverter.ConvertYFromUnits(measurementUnit, ypos1, PageHeight) + OffsetY, PdfConverter.ConvertToPoints(measurementUnit, angWidth), PdfConverter.ConvertToPoints(measurementUnit, angHeight), dbSAngle, dbSAngle + 90d));
+					SweepAngle += 90f;
+					dbSAngle += 90d;
 				}
 				if (SweepAngle != 0f)
 					strBld.Append(FormatBezierArc(PdfConverter.ConvertToPoints(measurementUnit, xpos1) + OffsetX, PdfConverter.ConvertYFromUnits(measurementUnit, ypos1, PageHeight) + OffsetY, PdfConverter.ConvertToPoints(measurementUnit, angWidth), PdfConverter.ConvertToPoints(measurementUnit, angHeight), dbSAngle, dbSAngle - SweepAngle));

@@ -64,14 +64,16 @@ namespace Obretec.PDFOneCreate
                     // drawing.
                     if (PdfConverter.ConvertToPoints(unit, x) + MarginLeft > PageWidth - RightMargin)
                     {
-                        // An early return writes no path, no painting operator and no
-                        // WriteOperatorPrefix.
+                        // An early return writes no path and no painting operator, only the
+                        // WriteOperatorPrefix that closes what the setup opened.
+                        WriteOperatorPrefix();
                         return;
                     }
                     // Does the same test for y, in points, adding both BorderTop and BorderLeft,
                     // against PageHeight minus BottomMargin.
                     if (PdfConverter.ConvertToPoints(unit, y) + BorderTop + BorderLeft > PageHeight - BottomMargin)
                     {
+                        WriteOperatorPrefix();
                         return;
                     }
                     // The margins are in points, so they are divided by the points per unit to

@@ -18,10 +18,10 @@ namespace Obretec.PDFOneCreate
 				if (IsClipped)
 				{
 					if (PdfConverter.ConvertToPoints(unit, x1) + MarginLeft > PageWidth - RightMargin)
-						return;
+						{ WriteOperatorPrefix(); return; }
 
 					if (PdfConverter.ConvertToPoints(unit, y1) + BorderTop + BorderLeft > PageHeight - BottomMargin)
-						return;
+						{ WriteOperatorPrefix(); return; }
 				}
 
 				x1 = PdfConverter.ConvertToPoints(unit, x1) + OffsetX;

@@ -33,9 +33,9 @@ namespace Obretec.PDFOneCreate
 				if(IsClipped)
 				{
 					if(!(PdfConverter.ConvertToPoints(unit,startX)+MarginLeft <= PageWidth-RightMargin))
-						return;
+						{ WriteOperatorPrefix(); return; }
 					if(!(PdfConverter.ConvertToPoints(unit,startY)+BorderTop+BorderLeft <= PageHeight-BottomMargin))
-						return;
+						{ WriteOperatorPrefix(); return; }
 				}
 
 				startX = PdfConverter.ConvertToPoints(unit,startX)+OffsetX;
