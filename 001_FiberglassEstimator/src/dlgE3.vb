@@ -52,7 +52,7 @@ Public Class dlgE3
     Private Sub txtE3_Betterment_Comment_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtE3_Betterment_Comment.TextChanged
         ' The box is multiline, so Enter would insert a line break. Each break is swapped for a
         ' space here, keeping the stored description on one line.
-        txtE3_Betterment_Comment.Text = txtE3_Betterment_Comment.Text.Replace(Environment.NewLine, " ")
+        txtE3_Betterment_Comment.Text = txtE3_Betterment_Comment.Text.Replace(Environment.NewLine, " ").Replace("|", "")
 
         ' The comment is stored into the slot of whichever betterment radio button is checked. If
         ' none is checked, the text stays only in the box.
@@ -72,15 +72,15 @@ Public Class dlgE3
 
     Private Sub txtE3_Sublet_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtE3_Sublet_Desc.TextChanged
         ' Same line-break flattening as the betterment description, for the sublet description.
-        txtE3_Sublet_Desc.Text = txtE3_Sublet_Desc.Text.Replace(Environment.NewLine, " ")
+        txtE3_Sublet_Desc.Text = txtE3_Sublet_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
     End Sub
 
     Private Sub txtE3_Discount_Comment_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtE3_Discount_Comment.TextChanged
-        txtE3_Discount_Comment.Text = txtE3_Discount_Comment.Text.Replace(Environment.NewLine, " ")
+        txtE3_Discount_Comment.Text = txtE3_Discount_Comment.Text.Replace(Environment.NewLine, " ").Replace("|", "")
     End Sub
 
     Private Sub txtE3_Misc_Chrg_Comment_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtE3_Misc_Chrg_Comment.TextChanged
-        txtE3_Misc_Chrg_Comment.Text = txtE3_Misc_Chrg_Comment.Text.Replace(Environment.NewLine, " ")
+        txtE3_Misc_Chrg_Comment.Text = txtE3_Misc_Chrg_Comment.Text.Replace(Environment.NewLine, " ").Replace("|", "")
 
     End Sub
     ''' <summary>

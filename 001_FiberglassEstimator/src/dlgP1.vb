@@ -130,7 +130,7 @@ Public Class dlgP1
     Private Sub txtP1_Comment_TextChanged(sender As System.Object, e As System.EventArgs) Handles txtP1_Comment.TextChanged
         ' Pasted line breaks become spaces; setting Text raises this event again, but that pass
         ' finds nothing to replace.
-        txtP1_Comment.Text = txtP1_Comment.Text.Replace(Environment.NewLine, " ")
+        txtP1_Comment.Text = txtP1_Comment.Text.Replace(Environment.NewLine, " ").Replace("|", "")
     End Sub
 
 End Class

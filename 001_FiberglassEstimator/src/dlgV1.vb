@@ -11,7 +11,7 @@ Public Class dlgV1
         If txtV1_Evaluation.Text <> "" Then
             If GlobalVar.cEvalOpt = "E" Then
                 ' Example: "a", line break, "b" is stored as "a~b".
-                GlobalVar.wsEvaluation = txtV1_Evaluation.Text.Replace(Environment.NewLine, "~")
+                GlobalVar.wsEvaluation = txtV1_Evaluation.Text.Replace(Environment.NewLine, "~").Replace("|", "")
             Else
                 My.Settings.ADDITIONAL_DISCLAIMER = txtV1_Evaluation.Text.Replace(Environment.NewLine, "~")
                 My.Settings.Save()

@@ -258,7 +258,7 @@ Public Class frmB1_Entry
     Private Sub txtB1_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB1_Entry_Desc.TextChanged
         ' Any CRLF is turned into a single space, which keeps the description on one line and
         ' counts it as one character.
-        Me.txtB1_Entry_Desc.Text = Me.txtB1_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        Me.txtB1_Entry_Desc.Text = Me.txtB1_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         ' Shows how many characters are left: for example, MaxLength 120 minus the 22 characters
         ' of the Ctrl+F1 preset gives 98.
         Me.txtB1_Entry_Count.Text = Format((Me.txtB1_Entry_Desc.MaxLength - Len(Me.txtB1_Entry_Desc.Text)), "##0")

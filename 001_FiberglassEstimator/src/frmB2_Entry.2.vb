@@ -302,7 +302,7 @@ Partial Public Class frmB2_Entry
 
     Private Sub txtB2_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_Desc.TextChanged
         '   Made the text box read only and the data will be entered using the menu or function keys
-        txtB2_Entry_Desc.Text = txtB2_Entry_Desc.Text.Replace(System.Environment.NewLine, " ")
+        txtB2_Entry_Desc.Text = txtB2_Entry_Desc.Text.Replace(System.Environment.NewLine, " ").Replace("|", "")
         ' Remaining count is MaxLength minus the current length; for example, a limit of 60 with
         ' "Repair" (6 characters) shows 54.
         txtB2_Entry_Count.Text = Format((txtB2_Entry_Desc.MaxLength - Len(txtB2_Entry_Desc.Text)), "##0")

@@ -256,7 +256,7 @@ Public Class frmB3_Entry
     ''' </summary>
     Private Sub txtB3_Entry_Desc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB3_Entry_Desc.TextChanged
         'suppress crlf
-        txtB3_Entry_Desc.Text = txtB3_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtB3_Entry_Desc.Text = txtB3_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         txtB3_Entry_Count.Text = Format(txtB3_Entry_Desc.MaxLength - Len(txtB3_Entry_Desc.Text), "##0")
 
         ' Add needs both a description and a finished estimate (swEst); if either is missing, Add

@@ -304,7 +304,7 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB5_Entry_Desc.TextChanged
 
         'Remove carriage returns
-        txtB5_Entry_Desc.Text = txtB5_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtB5_Entry_Desc.Text = txtB5_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
 
         'Decrement max length by text length
         txtB5_Entry_Count.Text = Format(txtB5_Entry_Desc.MaxLength - Len(txtB5_Entry_Desc.Text), "##0")

@@ -269,7 +269,7 @@ Public Class frmB6_Entry
     ''' </summary>
     Private Sub txtB6_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB6_Entry_Desc.TextChanged
         'Do NOT allow carriage return characters
-        txtB6_Entry_Desc.Text = txtB6_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtB6_Entry_Desc.Text = txtB6_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         'count number of characters entered
         txtB6_Entry_Count.Text = Format(((txtB6_Entry_Desc.MaxLength) - Len(txtB6_Entry_Desc.Text)), "##0")
         ' ADD needs both a non-blank description and a computed estimate (swEst). This mirrors the

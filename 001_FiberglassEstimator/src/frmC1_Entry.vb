@@ -334,7 +334,7 @@ Public Class frmC1_Entry
     Private Sub txtC1_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Desc.TextChanged
         ' Assigning Text raises TextChanged again; the second pass finds no newline and makes no
         ' further change. Pasted line breaks become spaces.
-        Me.txtC1_Entry_Desc.Text = Me.txtC1_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        Me.txtC1_Entry_Desc.Text = Me.txtC1_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         ' Shows the characters left, e.g. 120 - 21 = 99 after "Mask, prep & refinish".
         Me.txtC1_Entry_Count.Text = Format((Me.txtC1_Entry_Desc.MaxLength - Len(Me.txtC1_Entry_Desc.Text)), "##0")
         If Me.txtC1_Entry_Desc.Text <> "" Then

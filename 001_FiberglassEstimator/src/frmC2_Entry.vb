@@ -201,7 +201,7 @@ Public Class frmC2_Entry
     Private Sub txtC2_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC2_Entry_Desc.TextChanged
         ' Pasted text can still carry line breaks; each becomes a space. Assigning Text raises
         ' TextChanged again, but the second pass finds nothing to replace.
-        txtC2_Entry_Desc.Text = txtC2_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtC2_Entry_Desc.Text = txtC2_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         ' Shows the characters remaining; for example, 30 typed of 120 gives "90".
         txtC2_Entry_Count.Text = Format(txtC2_Entry_Desc.MaxLength - Len(txtC2_Entry_Desc.Text), "##0")
         '

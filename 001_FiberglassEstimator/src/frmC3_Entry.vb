@@ -346,7 +346,7 @@ Public Class frmC3_Entry
     ''' </summary>
     Private Sub txtC3_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Desc.TextChanged
         'Added 8/25/2011
-        txtC3_Entry_Desc.Text = txtC3_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtC3_Entry_Desc.Text = txtC3_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         txtC3_Entry_Count.Text = Format(txtC3_Entry_Desc.MaxLength - Len(txtC3_Entry_Desc.Text), "##0")
         'Added 4/30/2011
         If txtC3_Entry_Desc.Text <> "" Then

@@ -342,7 +342,7 @@ Public Class frmD1_Entry
     Private Sub txtD1_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_Desc.TextChanged
         ' Pasted line breaks become spaces; assigning Text raises TextChanged again, which finds
         ' no newline and leaves the text unchanged, so it stops after one extra pass.
-        txtD1_Entry_Desc.Text = txtD1_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtD1_Entry_Desc.Text = txtD1_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
 
         ' Characters left, for example 30 typed characters leave 90.
         Me.txtD1_Entry_Count.Text = Format(Me.txtD1_Entry_Desc.MaxLength - Len(Me.txtD1_Entry_Desc.Text), "##0")

@@ -448,7 +448,7 @@ Public Class frmD2_Entry
     Private Sub txtD2_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD2_Entry_Desc.TextChanged
 
         'Replace return character if is in description will not allow more than one line'
-        txtD2_Entry_Desc.Text = txtD2_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtD2_Entry_Desc.Text = txtD2_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         'Set count'
         txtD2_Entry_Count.Text = Format(txtD2_Entry_Desc.MaxLength - Len(txtD2_Entry_Desc.Text), "##0")
 

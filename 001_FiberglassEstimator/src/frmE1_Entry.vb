@@ -219,7 +219,7 @@ Public Class frmE1_Entry
         ' Pasted line breaks become spaces. Assigning Text raises TextChanged again, and that
         ' second pass finds no line break and only recounts. For example, 30 characters leaves the
         ' counter at 90.
-        txtE1_Entry_Desc.Text = txtE1_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtE1_Entry_Desc.Text = txtE1_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         txtE1_Entry_Count.Text = Format(txtE1_Entry_Desc.MaxLength - Len(txtE1_Entry_Desc.Text), "##0")
         If txtE1_Entry_Desc.Text <> "" Then
             If swEst Then

@@ -283,14 +283,14 @@ Public Class frmF1_Entry
             Change_Row.Cells(1).Value = txtF1_Entry_Unit_Price.Text
             Change_Row.Cells(2).Value = chkbxF1_Entry_Non_Taxable.CheckState
             Change_Row.Cells(3).Value = cboxF1_Entry_Part.Text
-            Change_Row.Cells(4).Value = txtF1_Entry_Part_Desc.Text
+            Change_Row.Cells(4).Value = txtF1_Entry_Part_Desc.Text.Replace("|", "")
             Change_Row.Cells(5).Value = txtF1_Entry_Labor_Hours.Text
             Change_Row.Cells(6).Value = cboxF1_Entry_Operation.Text
-            Change_Row.Cells(7).Value = txtF1_Entry_Description.Text
+            Change_Row.Cells(7).Value = txtF1_Entry_Description.Text.Replace("|", "")
         Else
             ' Values are passed positionally and must stay in the grid's column order for Submit
             ' and Change to read them back correctly.
-            dgrdF1_Entry_Hardware.Rows.Add(txtF1_Entry_Quantity.Text, txtF1_Entry_Unit_Price.Text, chkbxF1_Entry_Non_Taxable.CheckState, cboxF1_Entry_Part.Text, txtF1_Entry_Part_Desc.Text, txtF1_Entry_Labor_Hours.Text, cboxF1_Entry_Operation.Text, txtF1_Entry_Description.Text)
+            dgrdF1_Entry_Hardware.Rows.Add(txtF1_Entry_Quantity.Text, txtF1_Entry_Unit_Price.Text, chkbxF1_Entry_Non_Taxable.CheckState, cboxF1_Entry_Part.Text, txtF1_Entry_Part_Desc.Text.Replace("|", ""), txtF1_Entry_Labor_Hours.Text, cboxF1_Entry_Operation.Text, txtF1_Entry_Description.Text.Replace("|", ""))
         End If
         Panel1.Visible = False
 

@@ -324,7 +324,7 @@ Public Class frmG1_Entry
     Private Sub txtG1_Entry_Desc_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtG1_Entry_Desc.TextChanged
 
         ' display the remaining char count
-        txtG1_Entry_Desc.Text = txtG1_Entry_Desc.Text.Replace(Environment.NewLine, " ")
+        txtG1_Entry_Desc.Text = txtG1_Entry_Desc.Text.Replace(Environment.NewLine, " ").Replace("|", "")
         ' The counter is MaxLength minus the current length: the 23-character preset "Bump, fill &
         ' straighten" shows 97. Each CR LF pair replaced above becomes one space, so the count
         ' goes up by one.

@@ -307,7 +307,7 @@ Public Class frmK1_Entry
 
         ' Text pasted in bypasses KeyPress, so any line breaks it carries are replaced with spaces
         ' here.
-        txtK1_Entry_Comments.Text = txtK1_Entry_Comments.Text.Replace(Environment.NewLine, " ")
+        txtK1_Entry_Comments.Text = txtK1_Entry_Comments.Text.Replace(Environment.NewLine, " ").Replace("|", "")
 
     End Sub
 
