@@ -44,7 +44,7 @@ Public Class frmL1_Entry
         ' and the first new customer gets number 1.
         fName = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Customer_Profile.fre"
         If System.IO.File.Exists(fName) Then
-            Dim oRead As System.IO.StreamReader = _
+            Using oRead As System.IO.StreamReader = _
                 New System.IO.StreamReader(fName)
             ' Peek returns -1 at end of stream, so each pass reads exactly one line.
             While oRead.Peek <> -1
@@ -59,7 +59,7 @@ Public Class frmL1_Entry
                 ' every line needs a numeric customer number.
                 If CInt(sAryString(0)) > iLastCustNum Then iLastCustNum = CInt(sAryString(0))
             End While
-            oRead.Close()
+            End Using
         End If
         ' In repair-only mode the screen is view only: the main window's Open, New and Save items
         ' and every action button here are disabled, leaving only the back link.

@@ -241,7 +241,8 @@ Public Class frmR1_Entry
                 ' A cell that was never set is written as empty text, so every row keeps one field
                 ' per column and positions line up on reload.
                 If dgrdR1_RFacProfile(icol, irow).Value IsNot Nothing Then
-                    line = dgrdR1_RFacProfile(icol, irow).Value
+                    ' A '|' inside a value is stored as a broken bar so each line keeps one field per column.
+                    line = Replace(CStr(dgrdR1_RFacProfile(icol, irow).Value), "|", ChrW(166))
                 Else
                     line = ""
                 End If
