@@ -566,10 +566,10 @@ Public Class frmB1_Entry
             ' Reformats the override to two decimals, so 3 becomes "3.00".
             txtB1_Entry_Ovr_Hrs.Text = Format(CDec(txtB1_Entry_Ovr_Hrs.Text), "###0.00")
             ' The Tag holds the material override the code last filled in. The material value is
-            ' recomputed only when the Tag is empty or still equals the text, so a figure the user
+            ' recomputed only when both are empty or the Tag still equals the text, so a figure the user
             ' typed in is kept. For example, with hours 3.00 the material is 3 ×
             ' wsMCOST_FACTOR_REPAIR.
-            If txtB1_Entry_Ovr_Mat.Tag = Nothing Or txtB1_Entry_Ovr_Mat.Tag = txtB1_Entry_Ovr_Mat.Text Then
+            If (txtB1_Entry_Ovr_Mat.Tag = Nothing And txtB1_Entry_Ovr_Mat.Text = "") Or txtB1_Entry_Ovr_Mat.Tag = txtB1_Entry_Ovr_Mat.Text Then
                 txtB1_Entry_Ovr_Mat.Text = Format((CDec(txtB1_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR), "####0.00")
                 txtB1_Entry_Ovr_Mat.Tag = txtB1_Entry_Ovr_Mat.Text
             End If

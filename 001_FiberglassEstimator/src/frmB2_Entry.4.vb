@@ -326,7 +326,7 @@ Partial Public Class frmB2_Entry
         If Not (txtB2_Entry_Ovr_Hrs.Text = "") Then
             If input_error = True Or Not IsDecimalNbr(txtB2_Entry_Ovr_Hrs.Text) Then Exit Sub
             txtB2_Entry_Ovr_Hrs.Text = Format(CDec(txtB2_Entry_Ovr_Hrs.Text), "###0.00")
-            If txtB2_Entry_Ovr_Mat.Tag = Nothing Or txtB2_Entry_Ovr_Mat.Tag = txtB2_Entry_Ovr_Mat.Text Then
+            If (txtB2_Entry_Ovr_Mat.Tag = Nothing And txtB2_Entry_Ovr_Mat.Text = "") Or txtB2_Entry_Ovr_Mat.Tag = txtB2_Entry_Ovr_Mat.Text Then
                 txtB2_Entry_Ovr_Mat.Text = Format(CDec(txtB2_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR, "####0.00")
                 txtB2_Entry_Ovr_Mat.Tag = txtB2_Entry_Ovr_Mat.Text
             End If

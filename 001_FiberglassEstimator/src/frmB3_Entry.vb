@@ -489,11 +489,11 @@ Public Class frmB3_Entry
 
             ' Normalises the override to two decimals, so "4.5" becomes "4.50".
             txtB3_Entry_Ovr_Hrs.Text = Format(CDec(txtB3_Entry_Ovr_Hrs.Text), "###0.00")
-            ' Material is refilled from the hours only when it was never auto-filled (Tag is
-            ' Nothing) or still equals the last auto-filled amount; a typed amount differs from
+            ' Material is refilled from the hours only when it is empty and was never auto-filled
+            ' (Tag is Nothing) or still equals the last auto-filled amount; a typed amount differs from
             ' Tag and is kept. Example: hours 4 fills 4 × factor and stores that in Tag, and a
             ' material of 50 typed afterwards survives later hour changes.
-            If txtB3_Entry_Ovr_Mat.Tag = Nothing Or txtB3_Entry_Ovr_Mat.Tag = txtB3_Entry_Ovr_Mat.Text Then
+            If (txtB3_Entry_Ovr_Mat.Tag = Nothing And txtB3_Entry_Ovr_Mat.Text = "") Or txtB3_Entry_Ovr_Mat.Tag = txtB3_Entry_Ovr_Mat.Text Then
                 txtB3_Entry_Ovr_Mat.Text = Format(CDec(txtB3_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_SAND_BUFF, "####0.00")
                 txtB3_Entry_Ovr_Mat.Tag = txtB3_Entry_Ovr_Mat.Text
             End If

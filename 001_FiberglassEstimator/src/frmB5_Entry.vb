@@ -632,7 +632,7 @@ Public Class frmB5_Entry
             txtB5_Entry_Ovr_Hrs.Text = Format(CDec(txtB5_Entry_Ovr_Hrs.Text), "###0.00")
 
             'Use overridden hours to calculate cost of materials if materials not overridden
-            If txtB5_Entry_Ovr_Mat.Tag = Nothing Or txtB5_Entry_Ovr_Mat.Tag = txtB5_Entry_Ovr_Mat.Text Then
+            If (txtB5_Entry_Ovr_Mat.Tag = Nothing And txtB5_Entry_Ovr_Mat.Text = "") Or txtB5_Entry_Ovr_Mat.Tag = txtB5_Entry_Ovr_Mat.Text Then
                 txtB5_Entry_Ovr_Mat.Text = Format(CDec(txtB5_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR, "####0.00")
                 txtB5_Entry_Ovr_Mat.Tag = txtB5_Entry_Ovr_Mat.Text
             End If

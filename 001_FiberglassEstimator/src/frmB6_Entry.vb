@@ -587,10 +587,10 @@ Public Class frmB6_Entry
             If input_error Or Not IsDecimalNbr(txtB6_Entry_Ovr_Hrs.Text) Then Exit Sub
             ' Normalizes the typed value, so "3" or "3." becomes "3.00".
             txtB6_Entry_Ovr_Hrs.Text = Format(CDec(txtB6_Entry_Ovr_Hrs.Text), "###0.00")
-            ' Tag holds the last materials value filled in automatically. An empty Tag, or text
+            ' Tag holds the last materials value filled in automatically. An empty Tag with empty text, or text
             ' still equal to it, means the user has not typed materials, so it is safe to
             ' recompute. For example, after a typed 50.00 the Tag differs and the 50.00 is kept.
-            If txtB6_Entry_Ovr_Mat.Tag = Nothing Or txtB6_Entry_Ovr_Mat.Tag = txtB6_Entry_Ovr_Mat.Text Then
+            If (txtB6_Entry_Ovr_Mat.Tag = Nothing And txtB6_Entry_Ovr_Mat.Text = "") Or txtB6_Entry_Ovr_Mat.Tag = txtB6_Entry_Ovr_Mat.Text Then
                 'calculate new material / labor ratio, only if ovrr_mat was not manually overridden
                 txtB6_Entry_Ovr_Mat.Text = Format((CDec(txtB6_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR), "####0.00")
                 ' Records the value just filled in, so a later hours change can tell it apart from

@@ -585,10 +585,10 @@ Public Class frmC1_Entry
         If Me.txtC1_Entry_Ovr_Hrs.Text <> "" Then
             If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Hrs.Text) Then Exit Sub
             Me.txtC1_Entry_Ovr_Hrs.Text = Format(CDec(Me.txtC1_Entry_Ovr_Hrs.Text), "###0.00")
-            ' Tag holds the last auto-filled material text. If Tag is empty, or still equals the
-            ' field, the user has not typed their own amount, so it is recalculated as hours times
+            ' Tag holds the last auto-filled material text. If Tag and the field are empty, or Tag still equals
+            ' the field, the user has not typed their own amount, so it is recalculated as hours times
             ' the paint cost factor. A typed amount is kept.
-            If Me.txtC1_Entry_Ovr_Mat.Tag = Nothing Or Me.txtC1_Entry_Ovr_Mat.Tag = Me.txtC1_Entry_Ovr_Mat.Text Then
+            If (Me.txtC1_Entry_Ovr_Mat.Tag = Nothing And Me.txtC1_Entry_Ovr_Mat.Text = "") Or Me.txtC1_Entry_Ovr_Mat.Tag = Me.txtC1_Entry_Ovr_Mat.Text Then
                 Me.txtC1_Entry_Ovr_Mat.Text = Format(CDec(Me.txtC1_Entry_Ovr_Hrs.Text) * GlobalVar.wsMCOST_FACTOR_PAINT, "####0.00")
                 Me.txtC1_Entry_Ovr_Mat.Tag = Me.txtC1_Entry_Ovr_Mat.Text
             End If

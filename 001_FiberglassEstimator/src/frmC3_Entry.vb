@@ -615,9 +615,9 @@ Public Class frmC3_Entry
             ' For example, an entry of 3 becomes "3.00".
             txtC3_Entry_Ovr_Hrs.Text = Format(CDec(txtC3_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the last material value this code filled in. The material is replaced only
-            ' while it is unset or still equals that value, so an amount the user typed over is
+            ' while it is empty and unset or still equals that value, so an amount the user typed over is
             ' kept.
-            If txtC3_Entry_Ovr_Mat.Tag = Nothing Or txtC3_Entry_Ovr_Mat.Tag = txtC3_Entry_Ovr_Mat.Text Then
+            If (txtC3_Entry_Ovr_Mat.Tag = Nothing And txtC3_Entry_Ovr_Mat.Text = "") Or txtC3_Entry_Ovr_Mat.Tag = txtC3_Entry_Ovr_Mat.Text Then
                 txtC3_Entry_Ovr_Mat.Text = Format(CDec(txtC3_Entry_Ovr_Hrs.Text) * GlobalVar.wsMCOST_FACTOR_PAINT, "####0.00")
                 txtC3_Entry_Ovr_Mat.Tag = txtC3_Entry_Ovr_Mat.Text
             End If

@@ -669,11 +669,11 @@ Public Class frmD1_Entry
             If input_error Or Not IsDecimalNbr(txtD1_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
-            ' The material override follows the hours only while Tag is empty or still equal to
+            ' The material override follows the hours only while Tag and box are empty or Tag equals
             ' the last value it filled in; for example 2 hours fills 2.00 × wsMCOST_FACTOR_GEL,
             ' but a hand-typed amount no longer matches Tag and is kept.
             Me.txtD1_Entry_Ovr_Hrs.Text = Format(CDec(Me.txtD1_Entry_Ovr_Hrs.Text), "###0.00")
-            If Me.txtD1_Entry_Ovr_Mat.Tag = Nothing Or Me.txtD1_Entry_Ovr_Mat.Tag = Me.txtD1_Entry_Ovr_Mat.Text Then
+            If (Me.txtD1_Entry_Ovr_Mat.Tag = Nothing And Me.txtD1_Entry_Ovr_Mat.Text = "") Or Me.txtD1_Entry_Ovr_Mat.Tag = Me.txtD1_Entry_Ovr_Mat.Text Then
                 Me.txtD1_Entry_Ovr_Mat.Text = Format(CDec(Me.txtD1_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_GEL, "####0.00")
                 Me.txtD1_Entry_Ovr_Mat.Tag = Me.txtD1_Entry_Ovr_Mat.Text
             End If

@@ -1088,11 +1088,11 @@ Public Class frmD2_Entry
 
             ' --- Populate Override Hrs Clear Mat ---
             txtD2_Entry_Ovr_Hrs.Text = Format(CDec(txtD2_Entry_Ovr_Hrs.Text), "###0.00")
-            ' Tag holds the last auto-filled material text. Nothing, or a Tag equal to the current
+            ' Tag holds the last auto-filled material text. Nothing with empty text, or a Tag equal to the current
             ' text, means the box was not hand-edited, so it is refilled. For example, override 4
             ' gives "4.00" and 4.00 × wsMCOST_FACTOR_GEL; if the user then types 150.00, the Tag
             ' no longer matches and a later hours change leaves 150.00.
-            If txtD2_Entry_Ovr_Mat.Tag = Nothing Or txtD2_Entry_Ovr_Mat.Tag = txtD2_Entry_Ovr_Mat.Text Then
+            If (txtD2_Entry_Ovr_Mat.Tag = Nothing And txtD2_Entry_Ovr_Mat.Text = "") Or txtD2_Entry_Ovr_Mat.Tag = txtD2_Entry_Ovr_Mat.Text Then
                 txtD2_Entry_Ovr_Mat.Text = Format(CDec(txtD2_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_GEL, "####0.00")
                 'set flag that no update to material override, auto populated'
                 txtD2_Entry_Ovr_Mat.Tag = txtD2_Entry_Ovr_Mat.Text

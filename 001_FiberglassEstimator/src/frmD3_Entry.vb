@@ -543,7 +543,7 @@ Public Class frmD3_Entry
             txtD3_Entry_Ovr_Hrs.Text = Format(CDec(txtD3_Entry_Ovr_Hrs.Text), "###0.00")
 
             ' Change the overriding material cost if the hours were changed and auto calculated before.
-            If txtD3_Entry_Ovr_Mat.Tag = Nothing Or txtD3_Entry_Ovr_Mat.Tag = txtD3_Entry_Ovr_Mat.Text Then
+            If (txtD3_Entry_Ovr_Mat.Tag = Nothing And txtD3_Entry_Ovr_Mat.Text = "") Or txtD3_Entry_Ovr_Mat.Tag = txtD3_Entry_Ovr_Mat.Text Then
                 ' The material override is recalculated only when it is unset, or still equal to
                 ' the value last auto-filled (held in Tag). A material figure the user typed is
                 ' kept when the hours change again.

@@ -345,10 +345,10 @@ Public Class frmE1_Entry
             Else
                 txtE1_Entry_Ovr_Hrs.Text = Format(CDec(txtE1_Entry_Ovr_Hrs.Text), "###0.00")
                 ' Tag holds the material figure last filled in automatically. If Text still equals
-                ' Tag, or Tag is empty, the figure is recomputed. Once the user types a different
+                ' Tag, or both are empty, the figure is recomputed. Once the user types a different
                 ' figure, for example 30.00 over an automatic 25.00, later hours changes leave it
                 ' alone.
-                If txtE1_Entry_Ovr_Mat.Tag = Nothing Or txtE1_Entry_Ovr_Mat.Tag = txtE1_Entry_Ovr_Mat.Text Then
+                If (txtE1_Entry_Ovr_Mat.Tag = Nothing And txtE1_Entry_Ovr_Mat.Text = "") Or txtE1_Entry_Ovr_Mat.Tag = txtE1_Entry_Ovr_Mat.Text Then
                     txtE1_Entry_Ovr_Mat.Text = Format(CDec(txtE1_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_STRIPES, "####0.00")
                     txtE1_Entry_Ovr_Mat.Tag = txtE1_Entry_Ovr_Mat.Text
                 End If

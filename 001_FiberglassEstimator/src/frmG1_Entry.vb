@@ -633,7 +633,7 @@ Public Class frmG1_Entry
             ' ensure controls are correct
             txtG1_Entry_Ovr_Hrs.Text = Format(CDec(txtG1_Entry_Ovr_Hrs.Text), "###0.00")
             ' if overriding mat and mat is blank or calculated, calculate new material
-            If txtG1_Entry_Ovr_Mat.Tag = Nothing Or txtG1_Entry_Ovr_Mat.Tag = txtG1_Entry_Ovr_Mat.Text Then
+            If (txtG1_Entry_Ovr_Mat.Tag = Nothing And txtG1_Entry_Ovr_Mat.Text = "") Or txtG1_Entry_Ovr_Mat.Tag = txtG1_Entry_Ovr_Mat.Text Then
                 txtG1_Entry_Ovr_Mat.Text = Format(CDec(txtG1_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR, "####0.00")
                 txtG1_Entry_Ovr_Mat.Tag = txtG1_Entry_Ovr_Mat.Text
             End If
