@@ -1,4 +1,5 @@
 using System;
+using System.Collections;
 using System.IO;
 using System.Net;
 using System.Net.Sockets;
@@ -41,6 +42,54 @@ public class LibraryTests
         PdfEncryptor reader = new PdfEncryptor(enc.OwnerKey, enc.UserKey, enc.FileId, PDFEncryptionLevel.Level40Bit, enc.PermissionBits);
         Assert.False(reader.Authenticate("wrong"));
         Assert.True(reader.Authenticate("user"));
+
+        // A 32-character user password has no padding; the owner password still opens it.
+        enc = new PdfEncryptor("f.pdf", "t", "owner", "abcdefghijklmnopqrstuvwxyz012345", PDFEncryptionLevel.Level40Bit, (PDFUserPermissions)0);
+        reader = new PdfEncryptor(enc.OwnerKey, enc.UserKey, enc.FileId, PDFEncryptionLevel.Level40Bit, enc.PermissionBits);
+        Assert.True(reader.Authenticate("owner"));
+    }
+
+    // PDF 1.7 7.3.4.2: \ddd in a literal string is an octal character code; \101 is 'A'.
+    [Fact]
+    public void OctalEscapeInLiteralString()
+    {
+        Assert.Equal("A", PdfString2.Parse(Encoding.ASCII.GetBytes("(\\101)")).ToString());
+        Assert.Equal("A", PdfString2.ParseLiteral("(\\101)"));
+    }
+
+    // PDF 1.7 7.5.8.3: with /W [1 1 2] each cross-reference entry is 1 + 1 + 2 bytes, type
+    // first (free, in use, in an object stream); 7.5.7: an object stream carries /N.
+    [Fact]
+    public void CrossReferenceAndObjectStreamsFollowTheirLayout()
+    {
+        PDFDocument doc = TestDocument.Create();
+        doc.offsetArray = new ArrayList { 0L, 15L, 100L, 0L };
+        doc.generations = new ArrayList { 0, 0, 0, 0 };
+        doc.objStreamId = new Hashtable { { 3, 2 } };
+        doc.objStreamPos = new Hashtable { { 3, 0 } };
+        doc.objectRun = 4;
+        doc.crossRefStream = new XRefStream();
+        doc.trailerDict = new PDFDictionary(new Hashtable());
+        doc.writer = new PdfWriter(new MemoryStream());
+        doc.writer.WrittenObjects = new Hashtable();
+        doc.WriteCrossReferenceStream();
+        byte[] entries = new byte[16];
+        Array.Copy(doc.crossRefStream.Stream.ToArray(), entries, 16);
+        Assert.Equal(new byte[] { 0, 0, 0xFF, 0xFF, 1, 15, 0, 0, 1, 100, 0, 0, 2, 2, 0, 0 }, entries);
+
+        ObjectStreamBuilder builder = new ObjectStreamBuilder();
+        builder.ObjectCount = 3;
+        builder.SetStreamData(new MemoryStream());
+        Assert.Equal(3, ((PDFInteger)builder.SourceStream.StreamDict.GetValue(new PDFName("N"))).GetInt());
+    }
+
+    // C6 is 114 x 162 mm and SuperA/A+ 227 x 356 mm, in points.
+    [Fact]
+    public void PaperSizesInPoints()
+    {
+        Assert.Equal(114 * 2.8346457f, CstPDFPage.GetPaperWidth(System.Drawing.Printing.PaperKind.C6Envelope), 2);
+        Assert.Equal(162 * 2.8346457f, CstPDFPage.GetPaperHeight(System.Drawing.Printing.PaperKind.C6Envelope), 2);
+        Assert.Equal(356 * 2.8346457f, CstPDFPage.GetPaperHeight(System.Drawing.Printing.PaperKind.APlus), 2);
     }
 
     // A FlateDecode stream written by another zlib reads back, and the library's own output
@@ -81,6 +130,11 @@ public class LibraryTests
         string content = Encoding.ASCII.GetString(doc.GetPage(1).ContentStream.Stream.ToArray());
         Assert.Contains("(Hello)", content);
         Assert.Contains("Helvetica", content);
+
+        // Text written at the cursor moves it on, so the next text does not overlap.
+        float x = doc.GetPage(1).CursorPosX;
+        doc.WriteText("Hello", new PDFFont(StdType1Font.Helvetica, 10));
+        Assert.True(doc.GetPage(1).CursorPosX > x);
     }
 
     // Only the plain parts of the file are asserted (header, xref table, trailer, startxref,
