@@ -60,7 +60,8 @@ Public Class GelcoatHardwareTests
             For Each entry As String In inputs.Split(" "c)
                 TypeIn(f, entry.Split("="c)(0), entry.Split("="c)(1))
             Next
-            Find(f, "txt" & f.Name.Substring(3) & "_Desc").Text = "Line"
+            ' A pasted "|", the estimate file's field separator, is dropped.
+            Find(f, "txt" & f.Name.Substring(3) & "_Desc").Text = "Li|ne"
             CType(Find(f, "btn" & f.Name.Substring(3) & "_Add"), Button).PerformClick()
 
             Assert.Equal(2, GlobalVar.wsSub)
@@ -73,8 +74,8 @@ Public Class GelcoatHardwareTests
     End Sub
 
     ''' <summary>
-    ''' Letters are swallowed as typed; a lone dot (or no colours) is refused with a message and
-    ''' focus kept; an empty box gives no total, so Add stays off.
+    ''' Letters are swallowed as typed; a lone dot, pasted text (or no colours) is refused with a
+    ''' message and focus kept, also when LostFocus comes first; an empty box gives no total, so Add stays off.
     ''' </summary>
     <Theory>
     <InlineData("btnMenu_Gel_Coat", "btnD_Solid_Color_NC", "txtD1_Entry_1", ".")>
@@ -82,6 +83,7 @@ Public Class GelcoatHardwareTests
     <InlineData("btnMenu_Gel_Coat", "btnD_Non_Skid_Molded", "txtD3_Entry_1", ".")>
     <InlineData("btnMenu_Alum", "btnG_Alum_Repair_C", "txtG1_Entry_1", ".")>
     <InlineData("btnMenu_Vinyl_Stripes", "", "txtE1_Entry_1", ".")>
+    <InlineData("btnMenu_Gel_Coat", "btnD_Metal_Flake_NC", "txtD2_Entry_Ovr_Hrs", "2x")>
     Public Sub ScreenRefusesNonNumberAndEmpty(ByVal menuButton As String, ByVal screenButton As String, ByVal box As String, ByVal bad As String)
         Dim main As mdiMain = NewEstimate()
         Try
@@ -90,12 +92,16 @@ Public Class GelcoatHardwareTests
             Key(Find(f, box), "OnKeyPress", letter)
             Assert.True(letter.Handled)
 
+            ' A mouse click elsewhere raises LostFocus before Validating; pasted text skips the key filter.
+            Find(f, box).Text = bad
+            Dim lostFocus As Exception = Record.Exception(Sub() Key(Find(f, box), "OnLostFocus", EventArgs.Empty))
             Assert.Equal({"Invalid Entry"}, TestEnv.AnswerDialogs(Sub() TypeIn(f, box, bad)))
             Assert.Same(Find(f, box), f.ActiveControl)
 
             Assert.Empty(TestEnv.AnswerDialogs(Sub() TypeIn(f, box, "")))
             Find(f, "txt" & f.Name.Substring(3) & "_Desc").Text = "Line"
             Assert.False(Find(f, "btn" & f.Name.Substring(3) & "_Add").Enabled)
+            Assert.Null(lostFocus)
         Finally
             Finish(main)
         End Try

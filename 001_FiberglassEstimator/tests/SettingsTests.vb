@@ -65,10 +65,13 @@ Public Class SettingsTests
             Dim menu As frmMenu = ProfileTests.NewEstimateMenu(main)
             ' False stands for an estimate opened from its file (open_estimate).
             GlobalVar.NewEstimate = isNew
+            GlobalVar.wsDEDUCTIBLE = False
             Dim titles As List(Of String) = TestEnv.AnswerDialogs(Sub() menu.btnMenu_Update_MCost.PerformClick())
             Dim u1 As frmU1_Entry = ProfileTests.Child(Of frmU1_Entry)(main)
             Assert.Equal(notice, String.Join("", titles))
             Assert.Equal("14.00", u1.txtU1_Entry_1.Text)
+            ' An opened estimate shows its own deductible flag, a new one the stored default (True).
+            Assert.Equal(isNew, u1.cbxU1_Entry_Deductible.Checked)
             u1.txtU1_Entry_2.Text = "30.00"
             ' Default Values is there for a new estimate only.
             u1.btnU1_Default.PerformClick()
