@@ -48,7 +48,7 @@ Public Class PrintTests
     ''' <summary>
     ''' Behind the licence check the sheet's first page is added and its heading written by the
     ''' library, which stops at the heading's first rule: DrawLine writes an operator that is a
-    ''' hidden string (CstPDFPage.8.cs, WriteOperatorSetup), so nothing is saved.
+    ''' hidden string (CstPDFPage.PathsAndAnnotations.cs, WriteOperatorSetup), so nothing is saved.
     ''' </summary>
     <Theory>
     <InlineData("W"c)>

@@ -139,7 +139,7 @@ public class LibraryTests
 
     // Only the plain parts of the file are asserted (header, xref table, trailer, startxref,
     // %%EOF): names and keys hidden behind StringDecryptor come out as their encrypted text.
-    // A page with text drawn on it stops at CstPDFPage.17.cs:211, where the hidden font
+    // A page with text drawn on it stops at CstPDFPage.Attach.cs:211, where the hidden font
     // resource name equals the hidden ProcSet name (both come out as "").
     [Fact]
     public void DocumentSavesToFile()
