@@ -360,7 +360,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(x, y, width, height, isFill, isStroke, this.brush, pen, this.measurementUnit);
+			tempPage.WriteRectangle(x, y, width, height, isFill, isStroke, this.brush, pen, this.measurementUnit);
 		}
 
 		/// <summary> 
@@ -376,7 +376,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(x, y, width, height, isFill, isStroke, this.brush, this.pen, this.measurementUnit);
+			tempPage.WriteRectangle(x, y, width, height, isFill, isStroke, this.brush, this.pen, this.measurementUnit);
 		}
 
 		/// <summary> 
@@ -390,7 +390,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(x, y, width, height, false, true, this.brush, this.pen, this.measurementUnit);
+			tempPage.WriteRectangle(x, y, width, height, false, true, this.brush, this.pen, this.measurementUnit);
 		}
 
 		/// <summary> 
@@ -403,7 +403,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(rect.X, rect.Y, rect.Width, rect.Height, isFill, isStroke, this.brush, this.pen, this.measurementUnit);
+			tempPage.WriteRectangle(rect.X, rect.Y, rect.Width, rect.Height, isFill, isStroke, this.brush, this.pen, this.measurementUnit);
 		}
 
 		/// <summary> 
@@ -417,7 +417,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(rect.X, rect.Y, rect.Width, rect.Height, isFill, isStroke, this.brush, pen, this.measurementUnit);
+			tempPage.WriteRectangle(rect.X, rect.Y, rect.Width, rect.Height, isFill, isStroke, this.brush, pen, this.measurementUnit);
 		}
 
 		/// <summary> 
@@ -563,7 +563,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(x, y, length, length, isFill, isStroke, this.brush, pen, this.measurementUnit);
+			tempPage.WriteRectangle(x, y, length, length, isFill, isStroke, this.brush, pen, this.measurementUnit);
 		}
 
 		/// <summary>
@@ -577,7 +577,7 @@ namespace Obretec.PDFOneCreate
 		{
 			this.CheckPageCount();
 			PDFPage tempPage = pageTree.GetPage(currentPageNo);
-			tempPage.DrawRectangle2(x, y, length, length, false, true, this.brush, pen, this.measurementUnit);
+			tempPage.WriteRectangle(x, y, length, length, false, true, this.brush, pen, this.measurementUnit);
 		}
 
 		/// <summary> 

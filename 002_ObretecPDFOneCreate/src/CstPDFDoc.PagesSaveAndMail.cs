@@ -62,7 +62,7 @@ namespace Obretec.PDFOneCreate
 		{
 			CheckPageCount();
 			PDFPage page = pageTree.GetPage(currentPageNo);
-			page.DrawPath2(startX, startY, ctrlX, ctrlY, endX, endY, isFill, isStroke, 
+			page.DrawCurve(startX, startY, ctrlX, ctrlY, endX, endY, isFill, isStroke, 
 				brush, pen, measurementUnit);
 		}
 
@@ -71,7 +71,7 @@ namespace Obretec.PDFOneCreate
 		{
 			CheckPageCount();
 			PDFPage page = pageTree.GetPage(currentPageNo);
-			page.DrawPath2(startX, startY, ctrlX, ctrlY, endX, endY, false, true, 
+			page.DrawCurve(startX, startY, ctrlX, ctrlY, endX, endY, false, true, 
 				brush, pen, measurementUnit);
 		}
 
@@ -80,7 +80,7 @@ namespace Obretec.PDFOneCreate
 		{
 			CheckPageCount();
 			PDFPage page = pageTree.GetPage(currentPageNo);
-			page.DrawPath2(startX, startY, ctrlX, ctrlY, endX, endY, false, true, 
+			page.DrawCurve(startX, startY, ctrlX, ctrlY, endX, endY, false, true, 
 				brush, pen, measurementUnit);
 		}
 

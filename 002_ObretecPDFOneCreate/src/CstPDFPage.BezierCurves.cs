@@ -3,7 +3,7 @@
  * into the page's content stream. The public DrawBezierCurve overloads only forward their
  * arguments, filling in defaults: the page's FillBrush, StrokePen when no pen is given,
  * stroke-only painting when the flags are omitted, and the page's current Unit. Overloads with one
- * control point go to DrawPath2 and those with two go to WriteArc. RenderBezierPath builds a
+ * control point go to DrawCurve and those with two go to WriteArc. RenderBezierPath builds a
  * rounded rectangle in a fixed order: setup, an optional shift into the clipped area, the
  * transform, the paint state, a start point, four corner arcs, then one painting operator. Every
  * coordinate passes through PdfConverter, so input in any PDFMeasurementUnit is written to the
@@ -36,8 +36,8 @@ namespace Obretec.PDFOneCreate
         /// Writes a rounded rectangle whose lower-left corner is (x, y) in the given unit, with
         /// corner radii radiusX horizontally and radiusY vertically. The order of calls matters:
         /// setup, then the clip shift, then the transform and the paint state, all before any
-        /// coordinates are written. Each corner is drawn as a quarter arc by DrawArc2, so x, y,
-        /// width and height stay in caller units until DrawArc2 and MoveTo convert them. The fill
+        /// coordinates are written. Each corner is drawn as a quarter arc by AppendArc, so x, y,
+        /// width and height stay in caller units until AppendArc and MoveTo convert them. The fill
         /// and stroke flags decide which painting operator, if any, ends the path.
         /// </summary>
         internal void RenderBezierPath(float x, float y, float width, float height, float radiusX, float radiusY, bool isFill, bool isStroke, System.Drawing.SolidBrush brush, System.Drawing.Pen pen, PDFMeasurementUnit unit)
@@ -114,25 +114,25 @@ namespace Obretec.PDFOneCreate
                 // The quarter arc lies inside a box 2*radiusX wide and 2*radiusY high whose left
                 // edge is x and whose top is y+height. It starts at 180 degrees and sweeps 90
                 // degrees. In the example the box is at (0, 30), size 20 by 20.
-                DrawArc2(x, (y + height) - radiusY * 2f, radiusX * 2f, radiusY * 2f, 180f, 90f, unit);
+                AppendArc(x, (y + height) - radiusY * 2f, radiusX * 2f, radiusY * 2f, 180f, 90f, unit);
                 // Starts the upper-right corner radiusX left of the right side, on the top edge;
                 // in the example at (90, 50).
                 MoveTo(x + width - radiusX, y + height, unit);
                 // Its box touches the right side and the top; in the example at (80, 30). The arc
                 // starts at 270 degrees and sweeps 90.
-                DrawArc2(x + width - radiusX * 2f, y + height - radiusY * 2f, radiusX * 2f, radiusY * 2f, 270f, 90f, unit);
+                AppendArc(x + width - radiusX * 2f, y + height - radiusY * 2f, radiusX * 2f, radiusY * 2f, 270f, 90f, unit);
                 // Starts the lower-right corner on the right side, radiusY above y; in the example
                 // at (100, 10).
                 MoveTo(x + width, y + radiusY, unit);
                 // Its box touches the right side and the bottom; in the example at (80, 0). The
                 // arc starts at 0 degrees and sweeps 90.
-                DrawArc2(x + width - radiusX * 2f, y, radiusX * 2f, radiusY * 2f, 0f, 90f, unit);
+                AppendArc(x + width - radiusX * 2f, y, radiusX * 2f, radiusY * 2f, 0f, 90f, unit);
                 // Starts the lower-left corner radiusX right of x on the bottom edge; in the
                 // example at (10, 0).
                 MoveTo(x + radiusX, y, unit);
                 // Its box sits at (x, y); in the example at (0, 0). The arc starts at 90 degrees
                 // and sweeps 90, so the four corners together cover 360 degrees.
-                DrawArc2(x, y, radiusX * 2f, radiusY * 2f, 90f, 90f, unit);
+                AppendArc(x, y, radiusX * 2f, radiusY * 2f, 90f, 90f, unit);
 
                 // Exactly one painting operator is chosen from the two flags. If both flags are
                 // false, none of the branches runs and no painting operator is written.
@@ -189,10 +189,10 @@ namespace Obretec.PDFOneCreate
         /// <param name="isStroke">If true stroke is drawn.</param>
         public void DrawBezierCurve(System.Drawing.Pen pen, float startX, float startY, float ctrlX, float ctrlY, float endX, float endY, bool isFill, bool isStroke)
         {
-            // Draws a curve with one control point through DrawPath2, using the caller's pen and
+            // Draws a curve with one control point through DrawCurve, using the caller's pen and
             // flags. The page FillBrush and the page's current Unit are used, so all six
             // coordinates are read in that unit.
-            DrawPath2(startX, startY,  ctrlX, ctrlY, endX, endY, isFill, isStroke,  FillBrush,  pen, Unit);
+            DrawCurve(startX, startY,  ctrlX, ctrlY, endX, endY, isFill, isStroke,  FillBrush,  pen, Unit);
         }
 
         /// <summary>
@@ -214,7 +214,7 @@ namespace Obretec.PDFOneCreate
         {
             // Without flags the curve is stroke only. FillBrush is still passed, but it is not
             // used for filling because isFill is false.
-            DrawPath2(startX, startY, ctrlX, ctrlY, endX, endY, false, true, FillBrush, pen, Unit);
+            DrawCurve(startX, startY, ctrlX, ctrlY, endX, endY, false, true, FillBrush, pen, Unit);
         }
 
         /// <overloads>Draws a cubic bezier curve with a given pen.
@@ -238,7 +238,7 @@ namespace Obretec.PDFOneCreate
         {
             // Uses the page's StrokePen and stroke-only painting. This is the shortest form for a
             // curve with one control point.
-            DrawPath2(startX, startY, ctrlX, ctrlY, endX, endY, false, true, FillBrush, StrokePen, Unit);
+            DrawCurve(startX, startY, ctrlX, ctrlY, endX, endY, false, true, FillBrush, StrokePen, Unit);
         }
 
         /// <summary>
@@ -261,8 +261,8 @@ namespace Obretec.PDFOneCreate
         public void DrawBezierCurve(float startX, float startY, float ctrlX, float ctrlY, float endX, float endY, bool isFill, bool isStroke)
         {
             // Like the form above, but the caller chooses fill and stroke while the page's
-            // StrokePen is still used. Both flags false reaches DrawPath2 with nothing to paint.
-            DrawPath2(startX, startY, ctrlX, ctrlY, endX, endY, isFill, isStroke, FillBrush, StrokePen, Unit);
+            // StrokePen is still used. Both flags false reaches DrawCurve with nothing to paint.
+            DrawCurve(startX, startY, ctrlX, ctrlY, endX, endY, isFill, isStroke, FillBrush, StrokePen, Unit);
         }
 
         /// <overloads>Draws a cubic bezier curve with the given pen.
@@ -290,7 +290,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="isStroke">If true stroke is drawn.</param>
         public void DrawBezierCurve(System.Drawing.Pen pen, float startX, float startY, float ctrlX1, float ctrlY1, float ctrlX2, float ctrlY2, float endX, float endY, bool isFill, bool isStroke)
         {
-            // The two-control-point forms all go to WriteArc instead of DrawPath2, passing the
+            // The two-control-point forms all go to WriteArc instead of DrawCurve, passing the
             // points in start, first control, second control, end order. The caller's pen and
             // flags are used here.
             WriteArc(startX, startY, ctrlX1, ctrlY1, ctrlX2, ctrlY2, endX, endY, isFill, isStroke, FillBrush, pen, Unit);

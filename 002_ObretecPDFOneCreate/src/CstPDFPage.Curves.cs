@@ -7,7 +7,7 @@ namespace Obretec.PDFOneCreate
 {
 	public abstract partial class CstPDFPage : PDFNode
 	{
-		internal void DrawPath2(float x1, float y1, float x2, float y2, float x3, float y3, bool fill, bool stroke, SolidBrush fillBrush, Pen strokePen, PDFMeasurementUnit unit)
+		internal void DrawCurve(float x1, float y1, float x2, float y2, float x3, float y3, bool fill, bool stroke, SolidBrush fillBrush, Pen strokePen, PDFMeasurementUnit unit)
 		{
 			try
 			{

@@ -26,7 +26,7 @@ namespace Obretec.PDFOneCreate
         /// mUnit, and x, y, width and height are reassigned to point values before they are
         /// written.
         /// </summary>
-        internal void DrawRectangle2(float x, float y, float width, float height, bool isFill, bool isStroke, SolidBrush currentBrush, Pen currentPen, PDFMeasurementUnit mUnit)
+        internal void WriteRectangle(float x, float y, float width, float height, bool isFill, bool isStroke, SolidBrush currentBrush, Pen currentPen, PDFMeasurementUnit mUnit)
         {
             string strRect = "";
             try
@@ -185,7 +185,7 @@ namespace Obretec.PDFOneCreate
                 LastY = (float)maxY;
                 BuildDrawCommand(isFill, isStroke, currentBrush, currentPen, Style);
 
-                // Only this start point is converted to points here; DrawRectangle3 receives unit
+                // Only this start point is converted to points here; WriteCurveTo receives unit
                 // values together with mUnit.
                 double startX = PdfConverter.ConvertToPoints(mUnit, (float)xCenter) + OffsetX;
                 double startY = PdfConverter.ConvertYFromUnits(mUnit, (float)maxY, PageHeight) + OffsetY;
@@ -203,12 +203,12 @@ namespace Obretec.PDFOneCreate
                 // Each call passes three points, and its last point is where the next call
                 // continues. The calls go through (maxX, yCenter), (xCenter, minY) and (minX,
                 // yCenter), and the fourth ends at (xCenter, maxY), the start point.
-                DrawRectangle3((float)ctrlX2, (float)maxY, (float)maxX, (float)ctrlY1, (float)maxX, (float)yCenter, mUnit);
-                DrawRectangle3((float)maxX, (float)ctrlY2, (float)ctrlX2, (float)minY, (float)xCenter, (float)minY, mUnit);
-                DrawRectangle3((float)ctrlX1, (float)minY, (float)minX, (float)ctrlY2, (float)minX, (float)yCenter, mUnit);
-                DrawRectangle3((float)minX, (float)ctrlY1, (float)ctrlX1, (float)maxY, (float)xCenter, (float)maxY, mUnit);
+                WriteCurveTo((float)ctrlX2, (float)maxY, (float)maxX, (float)ctrlY1, (float)maxX, (float)yCenter, mUnit);
+                WriteCurveTo((float)maxX, (float)ctrlY2, (float)ctrlX2, (float)minY, (float)xCenter, (float)minY, mUnit);
+                WriteCurveTo((float)ctrlX1, (float)minY, (float)minX, (float)ctrlY2, (float)minX, (float)yCenter, mUnit);
+                WriteCurveTo((float)minX, (float)ctrlY1, (float)ctrlX1, (float)maxY, (float)xCenter, (float)maxY, mUnit);
 
-                // Chooses the paint operator the same way as DrawRectangle2: fill and stroke, fill
+                // Chooses the paint operator the same way as WriteRectangle: fill and stroke, fill
                 // only, stroke only, or none when both flags are false.
                 if (isFill && isStroke)
                 {

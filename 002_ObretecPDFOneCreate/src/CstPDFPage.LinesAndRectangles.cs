@@ -322,7 +322,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="isStroke">Specifies whether to stroke the rectangle.</param>        
         public void DrawRectangle(Pen pen ,float x,float y,float width, float height, bool isFill, bool isStroke)
         {            
-            DrawRectangle2(x, y, width, height, isFill, isStroke, FillBrush,pen, Unit);
+            WriteRectangle(x, y, width, height, isFill, isStroke, FillBrush,pen, Unit);
         }
 
         /// <summary>
@@ -335,7 +335,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="height">The height of the rectangle.</param>                
         public void DrawRectangle(float x,float y,float width, float height)
         {           
-            DrawRectangle2(x, y, width, height, false, true, FillBrush,StrokePen, Unit);
+            WriteRectangle(x, y, width, height, false, true, FillBrush,StrokePen, Unit);
         }
                 
         /// <summary>
@@ -350,7 +350,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="isStroke">Specifies whether to stroke the rectangle.</param>         
         public void DrawRectangle(float x,float y,float width, float height, bool isFill, bool isStroke)
         {            
-            DrawRectangle2(x, y, width, height, isFill, isStroke, FillBrush,StrokePen, Unit);
+            WriteRectangle(x, y, width, height, isFill, isStroke, FillBrush,StrokePen, Unit);
         }
                 
         /// <summary>
@@ -362,7 +362,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="isStroke">Specifies whether to stroke the rectangle.</param> 
         public void DrawRectangle(RectangleF rect, bool isFill, bool isStroke)
         {
-            DrawRectangle2(rect.X, rect.Y, rect.Width, rect.Height, isFill, isStroke, FillBrush,StrokePen, Unit);
+            WriteRectangle(rect.X, rect.Y, rect.Width, rect.Height, isFill, isStroke, FillBrush,StrokePen, Unit);
         }
         
         /// <summary>
@@ -375,7 +375,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="isStroke">Specifies whether to stroke the rectangle.</param> 
         public void DrawRectangle(Pen pen, RectangleF rect, bool isFill, bool isStroke)
         {            
-            DrawRectangle2(rect.X , rect.Y, rect.Width, rect.Height, isFill, isStroke, FillBrush, pen, Unit);
+            WriteRectangle(rect.X , rect.Y, rect.Width, rect.Height, isFill, isStroke, FillBrush, pen, Unit);
         }
     }
 }

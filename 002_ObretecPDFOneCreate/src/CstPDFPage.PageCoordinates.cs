@@ -272,7 +272,7 @@ namespace Obretec.PDFOneCreate
             return str;
         }
         
-        internal void DrawArc2(float x, float y, float width, float height, float startAngle, float sweepAngle,
+        internal void AppendArc(float x, float y, float width, float height, float startAngle, float sweepAngle,
             PDFMeasurementUnit unit)
         {
             try

@@ -281,7 +281,7 @@ namespace Obretec.PDFOneCreate
 			n = (float) Math.Sin(b);
 			float k = (float) Math.Cos(start);
 			float i = (float) Math.Cos(b);
-			DrawRectangle3(x - radiusX * (k - r * m) , y - radiusY * (m + r * k) , 
+			WriteCurveTo(x - radiusX * (k - r * m) , y - radiusY * (m + r * k) , 
 					x - radiusX * (i + r * n) , y - radiusY * (n - r * i) , 
 					x - radiusX * i , y - radiusY * n , nu);
 		}

@@ -123,7 +123,7 @@ namespace Obretec.PDFOneCreate
 		/// <param name="isStroke">true to indicate If the current graphic state's pen's color and width should be used to stroke the shape. false to indicate that the square should not be stroked</param>
 		public void DrawSquare(System.Drawing.Pen pen, float x, float y, float length, bool isFill, bool isStroke)
 		{
-			DrawRectangle2(x,y,length,length,isFill,isStroke,FillBrush,pen,Unit);
+			WriteRectangle(x,y,length,length,isFill,isStroke,FillBrush,pen,Unit);
 		}
 
 		/// <summary>Draws a square of side length. Uses current graphic state properties and strokes it without filling.</summary>
@@ -133,7 +133,7 @@ namespace Obretec.PDFOneCreate
 		/// <param name="length">Square's length.</param>
 		public void DrawSquare(System.Drawing.Pen pen, float x, float y, float length)
 		{
-			DrawRectangle2(x,y,length,length,false,true,FillBrush,pen,Unit);
+			WriteRectangle(x,y,length,length,false,true,FillBrush,pen,Unit);
 		}
 
 		/// <summary>Draws the shapes held by a PDFPath object, using the path's pen and brush.
@@ -213,7 +213,7 @@ namespace Obretec.PDFOneCreate
 				Obretec.PDFOneCreate.PDFPath.RectangleItem rectangle = path.Shapes[loop] as Obretec.PDFOneCreate.PDFPath.RectangleItem;
 				if(rectangle!=null)
 				{
-					this.DrawRectangle2(rectangle.Bounds.X,rectangle.Bounds.Y,rectangle.Bounds.Width,rectangle.Bounds.Height,rectangle.IsFill,rectangle.IsStroke,Brush,pen,unit);
+					this.WriteRectangle(rectangle.Bounds.X,rectangle.Bounds.Y,rectangle.Bounds.Width,rectangle.Bounds.Height,rectangle.IsFill,rectangle.IsStroke,Brush,pen,unit);
 				}
 
 				Obretec.PDFOneCreate.PDFPath.PolygonItem polygon = path.Shapes[loop] as Obretec.PDFOneCreate.PDFPath.PolygonItem;
@@ -238,7 +238,7 @@ namespace Obretec.PDFOneCreate
 				if(circle!=null)
 				{
 					if(circle.IsSquare)
-						this.DrawRectangle2(circle.X,circle.Y,circle.Radius,circle.Radius,circle.IsFill,circle.IsStroke,Brush,pen,unit);
+						this.WriteRectangle(circle.X,circle.Y,circle.Radius,circle.Radius,circle.IsFill,circle.IsStroke,Brush,pen,unit);
 					else
 					{
 						float left=circle.X-circle.Radius,

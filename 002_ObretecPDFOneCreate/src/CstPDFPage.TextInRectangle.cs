@@ -8,7 +8,7 @@ namespace Obretec.PDFOneCreate
 {
     public abstract partial class CstPDFPage : PDFNode
     {
-        internal void DrawRectangle3(float x1, float y1, float x2, float y2, float x3, float y3, PDFMeasurementUnit unit)
+        internal void WriteCurveTo(float x1, float y1, float x2, float y2, float x3, float y3, PDFMeasurementUnit unit)
         {
             string content = "";
 
