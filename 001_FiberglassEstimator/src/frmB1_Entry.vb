@@ -78,9 +78,9 @@ Public Class frmB1_Entry
     End Sub
 
     Private Sub txtB1_Entry_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtB1_Entry_1.KeyDown
-        ' Key value 116 is F5. After dlgS1 closes, whatever wsAns holds replaces the square-feet
+        ' F5 opens dlgS1. After it closes, whatever wsAns holds replaces the square-feet
         ' text, and the usual LostFocus calculation then runs on that value.
-        If e.KeyValue = 116 Then
+        If e.KeyValue = Keys.F5 Then
             dlgS1.ShowDialog()
             txtB1_Entry_1.Text = wsAns
         End If

@@ -51,9 +51,9 @@ Public Class frmC2_Entry
     End Sub
     '
     Private Sub txtC2_Entry_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtC2_Entry_1.KeyDown
-        ' KeyValue 116 is Keys.F5: the calculator dialog runs modally, and the value it leaves in
+        ' F5 runs the calculator dialog modally, and the value it leaves in
         ' wsAns replaces the area text without passing through the keystroke filter.
-        If e.KeyValue = 116 Then
+        If e.KeyValue = Keys.F5 Then
             dlgS1.ShowDialog()
             txtC2_Entry_1.Text = wsAns
         End If

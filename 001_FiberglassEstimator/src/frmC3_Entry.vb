@@ -79,11 +79,11 @@ Public Class frmC3_Entry
     End Sub
 
     ''' <summary>
-    ''' KeyValue 116 is F5. It opens the square-feet calculator dialog modally and copies
+    ''' F5 opens the square-feet calculator dialog modally and copies
     ''' GlobalVar.wsAns into the box. Hours are not recalculated until the box loses focus.
     ''' </summary>
     Private Sub txtC3_Entry_1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtC3_Entry_1.KeyDown
-        If e.KeyValue = 116 Then
+        If e.KeyValue = Keys.F5 Then
             dlgS1.ShowDialog()
             txtC3_Entry_1.Text = GlobalVar.wsAns
         End If

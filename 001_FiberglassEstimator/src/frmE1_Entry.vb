@@ -54,10 +54,10 @@ Public Class frmE1_Entry
 
     Private Sub txtE1_Entry_1_KeyDown(ByVal sender As Object, _
                              ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtE1_Entry_1.KeyDown
-        ' Key value 116 is F5, as the hint label and tooltip say. The dialog is modal. When it
+        ' F5 opens dlgS1, as the hint label and tooltip say. The dialog is modal. When it
         ' closes, wsAns is copied into the box as it stands and does not pass through the KeyPress
         ' filter.
-        If e.KeyValue = 116 Then
+        If e.KeyValue = Keys.F5 Then
             dlgS1.ShowDialog()
             txtE1_Entry_1.Text = wsAns
         End If
