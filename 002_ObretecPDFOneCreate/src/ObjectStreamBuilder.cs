@@ -25,7 +25,6 @@ namespace Obretec.PDFOneCreate
 			new PDFName(string.Intern("ObjStm"));
 		internal MemoryStream buffer;
 
-		private static PDFName rootKey = new PDFName(string.Intern("Root"));
 		internal int ObjectCount;
 
 		/// <summary>
