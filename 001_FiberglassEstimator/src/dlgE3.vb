@@ -106,7 +106,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Misc_Chrg_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Misc_Chrg.Validating
         If txtE3_Misc_Chrg.Text <> "" Then
-            If Not Decimal.TryParse(txtE3_Misc_Chrg.Text, 0D) Then
+            If Not IsDecimalNbr(txtE3_Misc_Chrg.Text) Then
                 ' Cancelling keeps focus in the box until a usable amount is typed or the box is
                 ' emptied. A lone "." or pasted text passes the KeyPress filter but cannot be
                 ' read as a number.
@@ -144,7 +144,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Sublet_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Sublet.Validating
         If txtE3_Sublet.Text <> "" Then
-            If Not Decimal.TryParse(txtE3_Sublet.Text, 0D) Then
+            If Not IsDecimalNbr(txtE3_Sublet.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Sublet Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -175,7 +175,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Deductible_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Deductible.Validating
         If txtE3_Deductible.Text <> "" Then
-            If Not Decimal.TryParse(txtE3_Deductible.Text, 0D) Then
+            If Not IsDecimalNbr(txtE3_Deductible.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Deductible Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -206,7 +206,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Betterment_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Betterment.Validating
         If txtE3_Betterment.Text <> "" Then
-            If Not Decimal.TryParse(txtE3_Betterment.Text, 0D) Then
+            If Not IsDecimalNbr(txtE3_Betterment.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Betterment Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -267,7 +267,7 @@ Public Class dlgE3
     ''' </summary>
     Private Sub txtE3_Discount_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtE3_Discount.Validating
         If txtE3_Discount.Text <> "" Then
-            If Not Decimal.TryParse(txtE3_Discount.Text, 0D) Then
+            If Not IsDecimalNbr(txtE3_Discount.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid amount", "Invalid Discount Entry", _
                       MessageBoxButtons.OK, MessageBoxIcon.Warning)

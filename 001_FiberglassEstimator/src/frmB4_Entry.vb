@@ -86,9 +86,8 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_Low_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_Low.LostFocus
         If txtB4_Entry_Low.Text <> "" Then
-            Dim hours As Decimal
-            If input_error OrElse Not Decimal.TryParse(txtB4_Entry_Low.Text, hours) Then Exit Sub
-            txtB4_Entry_Low.Text = Format(hours, "###0.00")
+            If input_error Or Not IsDecimalNbr(txtB4_Entry_Low.Text) Then Exit Sub
+            txtB4_Entry_Low.Text = Format(CDec(txtB4_Entry_Low.Text), "###0.00")
             If txtB4_Entry_Desc.Text <> "" And txtB4_Entry_MLow.Text <> "" Then
                 btnB4_Entry_Add.Enabled = True
             Else
@@ -106,9 +105,8 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_Low_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB4_Entry_Low.Validating
         ' Data validation
-        Dim hours As Decimal
         If txtB4_Entry_Low.Text <> "" Then
-            If Not Decimal.TryParse(txtB4_Entry_Low.Text, hours) Then
+            If Not IsDecimalNbr(txtB4_Entry_Low.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", _
@@ -128,9 +126,8 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_MLow_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_MLow.LostFocus
         If txtB4_Entry_MLow.Text <> "" Then
-            Dim amount As Decimal
-            If input_error OrElse Not Decimal.TryParse(txtB4_Entry_MLow.Text, amount) Then Exit Sub
-            txtB4_Entry_MLow.Text = Format(amount, "###0.00")
+            If input_error Or Not IsDecimalNbr(txtB4_Entry_MLow.Text) Then Exit Sub
+            txtB4_Entry_MLow.Text = Format(CDec(txtB4_Entry_MLow.Text), "###0.00")
             If txtB4_Entry_Desc.Text <> "" And txtB4_Entry_Low.Text <> "" Then
                 btnB4_Entry_Add.Enabled = True
             Else
@@ -147,9 +144,8 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_MLow_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB4_Entry_MLow.Validating
         ' Data validation
-        Dim amount As Decimal
         If txtB4_Entry_MLow.Text <> "" Then
-            If Not Decimal.TryParse(txtB4_Entry_MLow.Text, amount) Then
+            If Not IsDecimalNbr(txtB4_Entry_MLow.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", _

@@ -535,11 +535,10 @@ Public Class frmD1_Entry
         End If
     End Sub
     Private Sub txtD1_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD1_Entry_1.Validating
-        Dim parsed As Decimal
         If txtD1_Entry_1.Text <> "" Then
             ' A lone dot or pasted text may not be a number; cancelling keeps focus in
             ' the box until it is fixed.
-            If Not Decimal.TryParse(txtD1_Entry_1.Text, parsed) Then
+            If Not IsDecimalNbr(txtD1_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -685,10 +684,9 @@ Public Class frmD1_Entry
         End If
     End Sub
     Private Sub txtD1_Entry_Ovr_Hrs_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD1_Entry_Ovr_Hrs.Validating
-        Dim parsed As Decimal
         If txtD1_Entry_Ovr_Hrs.Text <> "" Then
             ' Same number check as the square-feet box, sharing input_error.
-            If Not Decimal.TryParse(txtD1_Entry_Ovr_Hrs.Text, parsed) Then
+            If Not IsDecimalNbr(txtD1_Entry_Ovr_Hrs.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -726,10 +724,9 @@ Public Class frmD1_Entry
         End If
     End Sub
     Private Sub txtD1_Entry_Ovr_Mat_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtD1_Entry_Ovr_Mat.Validating
-        Dim parsed As Decimal
         If txtD1_Entry_Ovr_Mat.Text <> "" Then
             ' Same number check as the other numeric boxes.
-            If Not Decimal.TryParse(txtD1_Entry_Ovr_Mat.Text, parsed) Then
+            If Not IsDecimalNbr(txtD1_Entry_Ovr_Mat.Text) Then
                 e.Cancel = True
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

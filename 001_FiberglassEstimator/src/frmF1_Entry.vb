@@ -208,7 +208,7 @@ Public Class frmF1_Entry
         If Not txtF1_Entry_Unit_Price.Text = "" Then
             ' A lone point passes the KeyPress filter but is not a number, so it is caught here
             ' before CDec would see it.
-            If Not Decimal.TryParse(Me.txtF1_Entry_Unit_Price.Text, Nothing) Then
+            If Not IsDecimalNbr(Me.txtF1_Entry_Unit_Price.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Unit Price", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
@@ -221,7 +221,7 @@ Public Class frmF1_Entry
 
     Private Sub txtF1_Entry_Labor_Hours_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtF1_Entry_Labor_Hours.Validating
         If Not txtF1_Entry_Labor_Hours.Text = "" Then
-            If Not Decimal.TryParse(txtF1_Entry_Labor_Hours.Text, Nothing) Then
+            If Not IsDecimalNbr(txtF1_Entry_Labor_Hours.Text) Then
                 e.Cancel = True
                 MessageBox.Show("Must enter a valid number", "Invalid Labor Hours", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else

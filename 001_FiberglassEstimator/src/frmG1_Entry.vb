@@ -374,7 +374,7 @@ Public Class frmG1_Entry
         ' check for null entry
         If txtG1_Entry_1.Text <> "" Then
             ' if entry is not a valid number, exit
-            If Not Decimal.TryParse(txtG1_Entry_1.Text, sq_ft) Then Exit Sub
+            If Not IsDecimalNbr(txtG1_Entry_1.Text) Then Exit Sub
             ' Reached only when the box holds a valid number.
             sq_ft = CDec(txtG1_Entry_1.Text)
             ' A varComplex other than "C" or "N" computes nothing, so slot 0 and the Hrs1 box keep
@@ -627,8 +627,7 @@ Public Class frmG1_Entry
         ' check for null entry
         If txtG1_Entry_Ovr_Hrs.Text <> "" Then
             ' if invalid entry created by Validating routine, exit
-            Dim ovrHrs As Decimal
-            If input_error OrElse Not Decimal.TryParse(txtG1_Entry_Ovr_Hrs.Text, ovrHrs) Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtG1_Entry_Ovr_Hrs.Text) Then Exit Sub
 
             ' ensure controls are correct
             txtG1_Entry_Ovr_Hrs.Text = Format(CDec(txtG1_Entry_Ovr_Hrs.Text), "###0.00")
@@ -690,8 +689,7 @@ Public Class frmG1_Entry
         ' first check if data has been entered
         If txtG1_Entry_Ovr_Mat.Text <> "" Then
             ' if invalid entry created by Validating routine, exit
-            Dim ovrMat As Decimal
-            If input_error OrElse Not Decimal.TryParse(txtG1_Entry_Ovr_Mat.Text, ovrMat) Then Exit Sub
+            If input_error Or Not IsDecimalNbr(txtG1_Entry_Ovr_Mat.Text) Then Exit Sub
             ' ensure controls are correct
             txtG1_Entry_Ovr_Mat.Text = Format(CDec(txtG1_Entry_Ovr_Mat.Text), "####0.00")
         Else
