@@ -1,8 +1,8 @@
 Public Class frmB1_Entry
     ''' <summary>
     ''' Set by the Validating handlers of the square-feet box and both override boxes when the text
-    ''' is a lone "."; the LostFocus handlers check it and skip converting the text while it is
-    ''' True, so all three boxes share this one flag.
+    ''' is a lone "." or pasted text, so all three boxes share this one flag; the LostFocus
+    ''' handlers skip converting text that is not a number.
     ''' </summary>
     Dim input_error As Boolean
     ''' <summary>
@@ -294,9 +294,9 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_1_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_1.LostFocus
         ' An empty box takes the Else path, which clears every computed field. A non-empty box is
-        ' converted only when it is a number and the last Validating call did not set input_error.
+        ' converted only when it is a number.
         If Not txtB1_Entry_1.Text = "" Then
-            If input_error Or Not IsDecimalNbr(txtB1_Entry_1.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB1_Entry_1.Text) Then Exit Sub
             ' Implicit string-to-Decimal conversion; the keypress filter and the lone-"." check
             ' keep the text in digit-and-one-dot form.
             sq_ft = txtB1_Entry_1.Text
@@ -562,7 +562,7 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_Ovr_Hrs_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_Ovr_Hrs.LostFocus
         If Not txtB1_Entry_Ovr_Hrs.Text = "" Then
-            If input_error Or Not IsDecimalNbr(txtB1_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB1_Entry_Ovr_Hrs.Text) Then Exit Sub
             ' Reformats the override to two decimals, so 3 becomes "3.00".
             txtB1_Entry_Ovr_Hrs.Text = Format(CDec(txtB1_Entry_Ovr_Hrs.Text), "###0.00")
             ' The Tag holds the material override the code last filled in. The material value is
@@ -610,7 +610,7 @@ Public Class frmB1_Entry
 
     Private Sub txtB1_Entry_Ovr_Mat_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtB1_Entry_Ovr_Mat.LostFocus
         If Not txtB1_Entry_Ovr_Mat.Text = "" Then
-            If input_error Or Not IsDecimalNbr(txtB1_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB1_Entry_Ovr_Mat.Text) Then Exit Sub
             txtB1_Entry_Ovr_Mat.Text = Format(CDec(txtB1_Entry_Ovr_Mat.Text), "####0.00")
         Else
             ' An emptied material override is refilled from the override hours and its Tag is

@@ -120,7 +120,7 @@ Partial Public Class frmB2_Entry
     Private Sub txtB2_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_1.LostFocus
         If txtB2_Entry_1.Text <> "" Then
 
-            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtB2_Entry_1.Text) Then
                 Exit Sub
             End If
 
@@ -346,7 +346,7 @@ Partial Public Class frmB2_Entry
     Private Sub txtB2_Entry_2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_2.LostFocus
         If txtB2_Entry_2.Text <> "" Then
 
-            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_2.Text) Then
+            If Not IsDecimalNbr(txtB2_Entry_2.Text) Then
                 Exit Sub
             End If
 

@@ -10,9 +10,9 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_3.LostFocus
         If Not txtB2_Entry_3.Text = "" Then
-            ' After a failed Validating, this exit skips CDec on text such as ".". Slot 2, the
+            ' This exit skips CDec on text such as "." that is not a number. Slot 2, the
             ' display and the totals all keep their previous values.
-            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_3.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB2_Entry_3.Text) Then Exit Sub
             sq_ft = CDec(txtB2_Entry_3.Text)
             ' Only C, N and V match a case. Any other code leaves slot 2 and its display
             ' unchanged, although the totals still rerun.
@@ -65,7 +65,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_4.LostFocus
         If Not txtB2_Entry_4.Text = "" Then
-            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_4.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB2_Entry_4.Text) Then Exit Sub
             sq_ft = CDec(txtB2_Entry_4.Text)
             Select Case varComplex
                 Case "C"
@@ -324,7 +324,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_Ovr_Hrs.LostFocus
         If Not (txtB2_Entry_Ovr_Hrs.Text = "") Then
-            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB2_Entry_Ovr_Hrs.Text) Then Exit Sub
             txtB2_Entry_Ovr_Hrs.Text = Format(CDec(txtB2_Entry_Ovr_Hrs.Text), "###0.00")
             If (txtB2_Entry_Ovr_Mat.Tag = Nothing And txtB2_Entry_Ovr_Mat.Text = "") Or txtB2_Entry_Ovr_Mat.Tag = txtB2_Entry_Ovr_Mat.Text Then
                 txtB2_Entry_Ovr_Mat.Text = Format(CDec(txtB2_Entry_Ovr_Hrs.Text) * wsMCOST_FACTOR_REPAIR, "####0.00")
@@ -375,7 +375,7 @@ Partial Public Class frmB2_Entry
     ''' </summary>
     Private Sub txtB2_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB2_Entry_Ovr_Mat.LostFocus
         If Not (txtB2_Entry_Ovr_Mat.Text = "") Then
-            If input_error = True Or Not IsDecimalNbr(txtB2_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB2_Entry_Ovr_Mat.Text) Then Exit Sub
             txtB2_Entry_Ovr_Mat.Text = Format(CDec(txtB2_Entry_Ovr_Mat.Text), "####0.00")
         Else
             If Not (txtB2_Entry_Ovr_Hrs.Text = "") Then

@@ -6,8 +6,8 @@
 ''' is set and the description is not empty, a rule kept by both B3_Entry_Totals and the
 ''' description's TextChanged handler. Override hours and material are reformatted when their boxes
 ''' are left and are stored next to the computed figures. The three numeric boxes share one
-''' keystroke filter pattern and one input_error flag, which their Validating handlers set and their
-''' LostFocus handlers obey.
+''' keystroke filter pattern and one input_error flag, which their Validating handlers set; their
+''' LostFocus handlers skip text that is not a number.
 ''' </summary>
 Public Class frmB3_Entry
     ''' <summary>
@@ -297,7 +297,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_1.LostFocus
         If txtB3_Entry_1.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Or Not IsDecimalNbr(txtB3_Entry_1.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB3_Entry_1.Text) Then Exit Sub
 
             ' Text that gets this far has passed the keystroke filter and the lone "." check; even
             ' 0 still yields hours through the floor below.
@@ -352,7 +352,7 @@ Public Class frmB3_Entry
         End If
         lblB3_Entry_7.Visible = False
 
-        ' Runs on every exit that gets past the input_error check, including the empty case, so
+        ' Runs on every exit that gets past the number check, including the empty case, so
         ' swEst and Add follow the current entry.
         B3_Entry_Totals()
     End Sub
@@ -485,7 +485,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_Ovr_Hrs.LostFocus
         If txtB3_Entry_Ovr_Hrs.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Or Not IsDecimalNbr(txtB3_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB3_Entry_Ovr_Hrs.Text) Then Exit Sub
 
             ' Normalises the override to two decimals, so "4.5" becomes "4.50".
             txtB3_Entry_Ovr_Hrs.Text = Format(CDec(txtB3_Entry_Ovr_Hrs.Text), "###0.00")
@@ -541,7 +541,7 @@ Public Class frmB3_Entry
     Private Sub txtB3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB3_Entry_Ovr_Mat.LostFocus
         If txtB3_Entry_Ovr_Mat.Text <> "" Then
             'need to check input error for trailing "."
-            If input_error = True Or Not IsDecimalNbr(txtB3_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB3_Entry_Ovr_Mat.Text) Then Exit Sub
 
             txtB3_Entry_Ovr_Mat.Text = Format(CDec(txtB3_Entry_Ovr_Mat.Text), "####0.00")
         Else

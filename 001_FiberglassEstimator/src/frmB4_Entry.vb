@@ -86,7 +86,7 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_Low_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_Low.LostFocus
         If txtB4_Entry_Low.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtB4_Entry_Low.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB4_Entry_Low.Text) Then Exit Sub
             txtB4_Entry_Low.Text = Format(CDec(txtB4_Entry_Low.Text), "###0.00")
             If txtB4_Entry_Desc.Text <> "" And txtB4_Entry_MLow.Text <> "" Then
                 btnB4_Entry_Add.Enabled = True
@@ -100,8 +100,8 @@ Public Class frmB4_Entry
 
     ''' <summary>
     ''' The key filter still lets a lone "." or pasted text through, which cannot be converted, so
-    ''' that case is caught here: Cancel keeps focus in the box and input_error makes LostFocus skip
-    ''' the conversion.
+    ''' that case is caught here: Cancel keeps focus in the box, and LostFocus skips the
+    ''' conversion of text that is not a number.
     ''' </summary>
     Private Sub txtB4_Entry_Low_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtB4_Entry_Low.Validating
         ' Data validation
@@ -126,7 +126,7 @@ Public Class frmB4_Entry
     ''' </summary>
     Private Sub txtB4_Entry_MLow_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB4_Entry_MLow.LostFocus
         If txtB4_Entry_MLow.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtB4_Entry_MLow.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB4_Entry_MLow.Text) Then Exit Sub
             txtB4_Entry_MLow.Text = Format(CDec(txtB4_Entry_MLow.Text), "###0.00")
             If txtB4_Entry_Desc.Text <> "" And txtB4_Entry_Low.Text <> "" Then
                 btnB4_Entry_Add.Enabled = True

@@ -345,9 +345,9 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB5_Entry_1.LostFocus
 
         If txtB5_Entry_1.Text <> "" Then
-            ' A value just rejected by Validating skips the whole calculation, including the
+            ' A value that is not a number skips the whole calculation, including the
             ' B5_Entry_Totals call at the end.
-            If input_error Or Not IsDecimalNbr(txtB5_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtB5_Entry_1.Text) Then
                 Exit Sub
             End If
             nbr_chips = CInt(txtB5_Entry_1.Text)
@@ -411,7 +411,7 @@ Public Class frmB5_Entry
     Private Sub txtB5_Entry_2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB5_Entry_2.LostFocus
 
         If txtB5_Entry_2.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtB5_Entry_2.Text) Then
+            If Not IsDecimalNbr(txtB5_Entry_2.Text) Then
                 Exit Sub
             End If
             nbr_chips = CInt(txtB5_Entry_2.Text)
@@ -626,7 +626,7 @@ Public Class frmB5_Entry
 
         'Format hours to two decimals
         If txtB5_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtB5_Entry_Ovr_Hrs.Text) Then
+            If Not IsDecimalNbr(txtB5_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             txtB5_Entry_Ovr_Hrs.Text = Format(CDec(txtB5_Entry_Ovr_Hrs.Text), "###0.00")
@@ -687,7 +687,7 @@ Public Class frmB5_Entry
 
         'Format materials to two decimals
         If txtB5_Entry_Ovr_Mat.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtB5_Entry_Ovr_Mat.Text) Then
+            If Not IsDecimalNbr(txtB5_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             txtB5_Entry_Ovr_Mat.Text = Format(CDec(txtB5_Entry_Ovr_Mat.Text), "####0.00")

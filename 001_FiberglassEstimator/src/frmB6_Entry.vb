@@ -306,10 +306,10 @@ Public Class frmB6_Entry
     ''' </summary>
     Private Sub txtB6_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB6_Entry_1.LostFocus
         If txtB6_Entry_1.Text <> "" Then
-            'Don't attempt to estimate if error flagged elsewhere
-            If input_error Or Not IsDecimalNbr(txtB6_Entry_1.Text) Then Exit Sub
+            'Don't attempt to estimate if the text is not a number
+            If Not IsDecimalNbr(txtB6_Entry_1.Text) Then Exit Sub
             ' Digits only, at most three, so the count is 1 to 999. The Validating handler rejects
-            ' 0 and sets input_error, which makes this handler exit early.
+            ' 0 and keeps focus in the box.
             nbr_chips = CInt(txtB6_Entry_1.Text)
             'Calculate LABOR HOURS for first set of chips
             If nbr_chips > 1 Then
@@ -369,8 +369,8 @@ Public Class frmB6_Entry
     ''' </summary>
     Private Sub txtB6_Entry_2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtB6_Entry_2.LostFocus
         If txtB6_Entry_2.Text <> "" Then
-            'Don't attempt to estimate if error flagged elsewhere
-            If input_error Or Not IsDecimalNbr(txtB6_Entry_2.Text) Then Exit Sub
+            'Don't attempt to estimate if the text is not a number
+            If Not IsDecimalNbr(txtB6_Entry_2.Text) Then Exit Sub
             nbr_chips = CInt(txtB6_Entry_2.Text)
             'Calculate LABOR HOURS for second set of chips
             If nbr_chips > 1 Then
@@ -584,7 +584,7 @@ Public Class frmB6_Entry
         'if entry exists
         If txtB6_Entry_Ovr_Hrs.Text <> "" Then
             'test for input errors elswehere
-            If input_error Or Not IsDecimalNbr(txtB6_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB6_Entry_Ovr_Hrs.Text) Then Exit Sub
             ' Normalizes the typed value, so "3" or "3." becomes "3.00".
             txtB6_Entry_Ovr_Hrs.Text = Format(CDec(txtB6_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the last materials value filled in automatically. An empty Tag with empty text, or text
@@ -645,7 +645,7 @@ Public Class frmB6_Entry
         'if something has been entered in field
         If txtB6_Entry_Ovr_Mat.Text <> "" Then
             'Exit if input error exists elsewhere on the form
-            If input_error Or Not IsDecimalNbr(txtB6_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtB6_Entry_Ovr_Mat.Text) Then Exit Sub
             ' A typed value is formatted but Tag is not updated. From then on Tag no longer
             ' matches the text, so later changes to the hours will not overwrite it.
             txtB6_Entry_Ovr_Mat.Text = Format(CDec(txtB6_Entry_Ovr_Mat.Text), "####0.00")

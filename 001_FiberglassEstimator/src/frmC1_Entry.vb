@@ -5,7 +5,7 @@
 ''' handler then calls C1_Entry_Totals, which sums labor, prices material and decides whether the
 ''' line may be added. Add and Reset need swEst to be True and a description present. Override
 ''' fields get their own parsing and material auto-fill. Validating handlers raise input_error,
-''' which the LostFocus handlers check before parsing.
+''' and the LostFocus handlers parse only text that is a number.
 ''' </summary>
 Public Class frmC1_Entry
 
@@ -16,8 +16,8 @@ Public Class frmC1_Entry
     ''' </summary>
     Private swEst As Boolean
     ''' <summary>
-    ''' Shared by all three numeric fields; whichever Validating handler ran last sets it, and each
-    ''' LostFocus handler skips parsing while it is True, and text that is not a number never reaches CDec.
+    ''' Shared by all three numeric fields; whichever Validating handler ran last sets it. Each
+    ''' LostFocus handler skips text that is not a number, so it never reaches CDec.
     ''' </summary>
     Private input_error As Boolean
 
@@ -357,7 +357,7 @@ Public Class frmC1_Entry
         If Me.txtC1_Entry_1.Text <> "" Then
             ' A bare ".", which CDec would reject, stops parsing here whether or not Validating
             ' has flagged it yet, and the label stays visible.
-            If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_1.Text) Then Exit Sub
+            If Not IsDecimalNbr(Me.txtC1_Entry_1.Text) Then Exit Sub
             Me.sq_ft = CDec(Me.txtC1_Entry_1.Text)
             If GlobalVar.varComplex = "V" Then
                 ' Below 1 sq ft the first-foot factor is scaled by the area. From 1 sq ft on, the
@@ -583,7 +583,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Ovr_Hrs.LostFocus
         If Me.txtC1_Entry_Ovr_Hrs.Text <> "" Then
-            If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Hrs.Text) Then Exit Sub
             Me.txtC1_Entry_Ovr_Hrs.Text = Format(CDec(Me.txtC1_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the last auto-filled material text. If Tag and the field are empty, or Tag still equals
             ' the field, the user has not typed their own amount, so it is recalculated as hours times
@@ -625,7 +625,7 @@ Public Class frmC1_Entry
 
     Private Sub txtC1_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC1_Entry_Ovr_Mat.LostFocus
         If Me.txtC1_Entry_Ovr_Mat.Text <> "" Then
-            If Me.input_error OrElse Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(Me.txtC1_Entry_Ovr_Mat.Text) Then Exit Sub
             Me.txtC1_Entry_Ovr_Mat.Text = Format(CDec(Me.txtC1_Entry_Ovr_Mat.Text), "####0.00")
         Else
             ' An emptied material override is refilled from the hours override, e.g. 2.50 hours

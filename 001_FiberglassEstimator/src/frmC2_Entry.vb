@@ -4,8 +4,8 @@
 ''' square-feet box loses focus it computes lhrs_low(0), then C2_Entry_Totals derives both totals
 ''' and sets swEst. ADD is enabled only when swEst is true and a description exists, a condition
 ''' checked both by the totals routine and by the description's TextChanged. The three numeric boxes
-''' share one input_error flag, set by their Validating handlers and checked by their LostFocus
-''' handlers before any text is converted. After adding, the form clears itself and opens the menu.
+''' share one input_error flag, set by their Validating handlers; their LostFocus handlers convert
+''' only text that is a number. After adding, the form clears itself and opens the menu.
 ''' </summary>
 Public Class frmC2_Entry
     ''' <summary>
@@ -220,7 +220,7 @@ Public Class frmC2_Entry
         If txtC2_Entry_1.Text <> "" Then
             ' After a rejected lone ".", conversion is skipped; the F5 hint also stays visible and
             ' the totals are not recomputed.
-            If input_error = True Or Not IsDecimalNbr(txtC2_Entry_1.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtC2_Entry_1.Text) Then Exit Sub
             sq_ft = txtC2_Entry_1.Text
             ' Below one square foot the first-foot factor is prorated; from one upward the first
             ' foot costs LHRS_FACTOR_BP_FIRST and each further foot LHRS_FACTOR_BP_ADDITIONAL.
@@ -285,8 +285,8 @@ Public Class frmC2_Entry
     '
     Private Sub txtC2_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC2_Entry_1.Validating
         If txtC2_Entry_1.Text <> "" Then
-            ' A lone "." is the one typed entry that cannot convert; cancelling keeps focus in the
-            ' box and input_error makes LostFocus skip its conversion.
+            ' A lone "." or pasted text cannot convert; cancelling keeps focus in the box, and
+            ' LostFocus skips its conversion.
             If Not IsDecimalNbr(txtC2_Entry_1.Text) Then
                 e.Cancel = True
                 input_error = True
@@ -309,7 +309,7 @@ Public Class frmC2_Entry
     '
     Private Sub txtC2_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC2_Entry_Ovr_Hrs.LostFocus
         If txtC2_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error = True Or Not IsDecimalNbr(txtC2_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtC2_Entry_Ovr_Hrs.Text) Then Exit Sub
             ' Normalises the override to two decimals; for example, "3.5" becomes "3.50".
             txtC2_Entry_Ovr_Hrs.Text = Format(CDec(txtC2_Entry_Ovr_Hrs.Text), "###0.00")
             ' Tag holds the material value last filled in automatically. If Tag is Nothing with an
@@ -351,7 +351,7 @@ Public Class frmC2_Entry
     '
     Private Sub txtC2_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC2_Entry_Ovr_Mat.LostFocus
         If txtC2_Entry_Ovr_Mat.Text <> "" Then
-            If input_error = True Or Not IsDecimalNbr(txtC2_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtC2_Entry_Ovr_Mat.Text) Then Exit Sub
             ' A typed figure is only reformatted and Tag is left alone, so it now differs from Tag
             ' and automatic refills stop.
             txtC2_Entry_Ovr_Mat.Text = Format(CDec(txtC2_Entry_Ovr_Mat.Text), "####0.00")

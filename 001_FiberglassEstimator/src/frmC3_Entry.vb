@@ -369,7 +369,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_1.LostFocus
         If txtC3_Entry_1.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or Not IsDecimalNbr(txtC3_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtC3_Entry_1.Text) Then
                 Exit Sub
             Else
                 ' CDec would fail on a lone "."; that entry exits above and is then rejected by
@@ -516,8 +516,8 @@ Public Class frmC3_Entry
     End Sub
 
     ''' <summary>
-    ''' Rejects a lone "." as the square-feet entry. Cancelling keeps focus in the box, and
-    ''' input_error stops the LostFocus handlers from parsing the value.
+    ''' Rejects a lone "." or other text that is not a number as the square-feet entry.
+    ''' Cancelling keeps focus in the box, and the LostFocus handlers do not parse such text.
     ''' </summary>
     Private Sub txtC3_Entry_1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtC3_Entry_1.Validating
         If txtC3_Entry_1.Text <> "" Then
@@ -609,7 +609,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Ovr_Hrs.LostFocus
         If txtC3_Entry_Ovr_Hrs.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or Not IsDecimalNbr(txtC3_Entry_Ovr_Hrs.Text) Then
+            If Not IsDecimalNbr(txtC3_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             ' For example, an entry of 3 becomes "3.00".
@@ -667,7 +667,7 @@ Public Class frmC3_Entry
     Private Sub txtC3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtC3_Entry_Ovr_Mat.LostFocus
         If txtC3_Entry_Ovr_Mat.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or Not IsDecimalNbr(txtC3_Entry_Ovr_Mat.Text) Then
+            If Not IsDecimalNbr(txtC3_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             txtC3_Entry_Ovr_Mat.Text = Format(CDec(txtC3_Entry_Ovr_Mat.Text), "####0.00")
@@ -717,7 +717,7 @@ Public Class frmC3_Entry
         Dim li_mc_SqFt As Integer
         If txtC3_Entry_2.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or Not IsDecimalNbr(txtC3_Entry_2.Text) Then
+            If Not IsDecimalNbr(txtC3_Entry_2.Text) Then
                 Exit Sub
             End If
             ' The count was checked by txtC3_Entry_2_Validating, so it is at least 1 here.
@@ -810,7 +810,7 @@ Public Class frmC3_Entry
         Dim li_sc_SqFt As Integer
         If txtC3_Entry_3.Text <> "" Then
             'Prevent the giving of a new number when the user clicks back into the form, after clicking outside of the form.
-            If input_error Or Not IsDecimalNbr(txtC3_Entry_3.Text) Then
+            If Not IsDecimalNbr(txtC3_Entry_3.Text) Then
                 Exit Sub
             End If
             li_mc_SqFt = CInt(txtC3_Entry_3.Text)

@@ -4,8 +4,8 @@
 ''' event handler recomputes its part of the hours into the lhrs_low string slots and then calls
 ''' D1_Entry_Totals, which sums them, fills the totals and sets swEst to decide whether Add may be
 ''' enabled. The labour factors are shared constants chosen by varComplex. The override boxes are
-''' only formatted and carried into the record, and input_error, set by the Validating handlers,
-''' stops the LostFocus handlers from converting text that is not a number.
+''' only formatted and carried into the record, and the LostFocus handlers convert only text that is
+''' a number.
 ''' </summary>
 Public Class frmD1_Entry
 
@@ -15,8 +15,8 @@ Public Class frmD1_Entry
     ''' </summary>
     Dim swEst As Boolean
     ''' <summary>
-    ''' Shared by all three numeric boxes: a Validating handler sets it when the text is not a number,
-    ''' and each LostFocus handler returns early while it is set, so CDec never sees that text.
+    ''' Shared by all three numeric boxes: a Validating handler sets it when the text is not a number;
+    ''' each LostFocus handler returns early on such text, so CDec never sees it.
     ''' </summary>
     Dim input_error As Boolean
     ''' <summary>
@@ -361,7 +361,7 @@ Public Class frmD1_Entry
     Private Sub txtD1_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_1.LostFocus
 
         If txtD1_Entry_1.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtD1_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtD1_Entry_1.Text) Then
                 Exit Sub
             End If
 
@@ -665,7 +665,7 @@ Public Class frmD1_Entry
     End Sub
     Private Sub txtD1_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_Ovr_Hrs.LostFocus
         If txtD1_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtD1_Entry_Ovr_Hrs.Text) Then
+            If Not IsDecimalNbr(txtD1_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             ' The material override follows the hours only while Tag and box are empty or Tag equals
@@ -708,7 +708,7 @@ Public Class frmD1_Entry
     End Sub
     Private Sub txtD1_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD1_Entry_Ovr_Mat.LostFocus
         If Me.txtD1_Entry_Ovr_Mat.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtD1_Entry_Ovr_Mat.Text) Then
+            If Not IsDecimalNbr(txtD1_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             ' A typed amount is only reformatted and Tag is left alone, so a different amount

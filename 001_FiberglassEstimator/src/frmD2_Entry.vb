@@ -4,7 +4,7 @@
 ''' estimate arrays at index wsSub. The LostFocus handler of each entry box and the CheckedChanged
 ''' handler of each checkbox fill their slots of lhrs_low and display them. Once all three boxes
 ''' hold text, these handlers call D2_Entry_Totals to sum the slots. The Validating handlers set
-''' input_error, which every LostFocus handler checks before it calculates. swEst records that a
+''' input_error, and every LostFocus handler calculates only from text that is a number. swEst records that a
 ''' total exists, so the description box can enable Add. Add stores the record with any manual hour
 ''' or material overrides as typed, marks the estimate changed, clears the form and opens the menu.
 ''' </summary>
@@ -486,7 +486,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtD2_Entry_1.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -615,7 +615,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_2.Text) Then
+            If Not IsDecimalNbr(txtD2_Entry_2.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -727,7 +727,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_3.Text) Then
+            If Not IsDecimalNbr(txtD2_Entry_3.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -920,8 +920,6 @@ Public Class frmD2_Entry
 
                 ' ---  Cancel Changes & deterine if correct ---
                 e.Cancel = True
-                ' While input_error is True the LostFocus handlers skip their calculations, until
-                ' a later Validating sets it back to False.
                 input_error = True
                 MessageBox.Show("Must enter a valid number", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
@@ -1078,7 +1076,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_Ovr_Hrs.Text) Then
+            If Not IsDecimalNbr(txtD2_Entry_Ovr_Hrs.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 
@@ -1173,7 +1171,7 @@ Public Class frmD2_Entry
 
             'If invalid input just leave if entered previous if valid but new invalid entry leave previous
             'valid entered otherwise NULL'
-            If input_error = True Or Not IsDecimalNbr(txtD2_Entry_Ovr_Mat.Text) Then
+            If Not IsDecimalNbr(txtD2_Entry_Ovr_Mat.Text) Then
 
                 'Validating Event will mark with error and not pass focus'
 

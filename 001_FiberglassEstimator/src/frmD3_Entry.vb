@@ -9,7 +9,7 @@ Public Class frmD3_Entry
     ''' <summary>
     ''' Shared by the Validating handlers of all three numeric boxes. It is set when a box holds
     ''' text that is not a number and cleared when a box is valid or empty. The LostFocus handlers
-    ''' skip their calculation while it is set or their text is not a number, so CDec never sees it.
+    ''' skip their calculation while their text is not a number, so CDec never sees it.
     ''' </summary>
     Private input_error As Boolean
     ''' <summary>
@@ -321,7 +321,7 @@ Public Class frmD3_Entry
         ' Calculate the estimate if square feet is entered.
         If txtD3_Entry_1.Text <> "" Then
             ' Skipped while the last validation failed, which leaves any previous hours in place.
-            If input_error Or Not IsDecimalNbr(txtD3_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtD3_Entry_1.Text) Then
                 Exit Sub
             End If
             sq_ft = CDec(txtD3_Entry_1.Text)
@@ -536,7 +536,7 @@ Public Class frmD3_Entry
     Private Sub txtD3_Entry_Ovr_Hrs_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD3_Entry_Ovr_Hrs.LostFocus
         ' Calculate the overridden estimate.
         If txtD3_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtD3_Entry_Ovr_Hrs.Text) Then
+            If Not IsDecimalNbr(txtD3_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             End If
             ' The override hours are normalised to two decimals, so "3" becomes "3.00".
@@ -591,7 +591,7 @@ Public Class frmD3_Entry
     Private Sub txtD3_Entry_Ovr_Mat_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtD3_Entry_Ovr_Mat.LostFocus
         ' Format the material cost.
         If txtD3_Entry_Ovr_Mat.Text <> "" Then
-            If input_error Or Not IsDecimalNbr(txtD3_Entry_Ovr_Mat.Text) Then
+            If Not IsDecimalNbr(txtD3_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             End If
             ' A typed material override is only reformatted to two decimals. Tag is left alone, so

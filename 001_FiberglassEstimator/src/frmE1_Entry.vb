@@ -239,9 +239,7 @@ Public Class frmE1_Entry
     ''' </summary>
     Private Sub txtE1_Entry_1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtE1_Entry_1.LostFocus
         If txtE1_Entry_1.Text <> "" Then
-            If input_error = True Then
-                Exit Sub
-            ElseIf Not IsDecimalNbr(txtE1_Entry_1.Text) Then
+            If Not IsDecimalNbr(txtE1_Entry_1.Text) Then
                 Exit Sub
             Else
                 sq_ft = txtE1_Entry_1.Text
@@ -305,8 +303,8 @@ Public Class frmE1_Entry
 
     ''' <summary>
     ''' A lone "." is rejected, and so is any other non-numeric text, such as pasted text that
-    ''' bypasses the KeyPress filter. Cancelling keeps focus in the box, and input_error makes
-    ''' LostFocus skip parsing.
+    ''' bypasses the KeyPress filter. Cancelling keeps focus in the box, and LostFocus skips
+    ''' parsing such text.
     ''' </summary>
     Private Sub txtE1_Entry_1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtE1_Entry_1.Validating
 
@@ -340,7 +338,7 @@ Public Class frmE1_Entry
     ''' </summary>
     Private Sub txtE1_Entry_Ovr_Hrs_LostFocus(sender As Object, e As System.EventArgs) Handles txtE1_Entry_Ovr_Hrs.LostFocus
         If txtE1_Entry_Ovr_Hrs.Text <> "" Then
-            If input_error = True Or Not IsDecimalNbr(txtE1_Entry_Ovr_Hrs.Text) Then
+            If Not IsDecimalNbr(txtE1_Entry_Ovr_Hrs.Text) Then
                 Exit Sub
             Else
                 txtE1_Entry_Ovr_Hrs.Text = Format(CDec(txtE1_Entry_Ovr_Hrs.Text), "###0.00")
@@ -390,7 +388,7 @@ Public Class frmE1_Entry
     ''' </summary>
     Private Sub txtE1_Entry_Ovr_Mat_LostFocus(sender As Object, e As System.EventArgs) Handles txtE1_Entry_Ovr_Mat.LostFocus
         If txtE1_Entry_Ovr_Mat.Text <> "" Then
-            If input_error = True Or Not IsDecimalNbr(txtE1_Entry_Ovr_Mat.Text) Then
+            If Not IsDecimalNbr(txtE1_Entry_Ovr_Mat.Text) Then
                 Exit Sub
             Else
                 txtE1_Entry_Ovr_Mat.Text = Format(CDec(txtE1_Entry_Ovr_Mat.Text), "####0.00")

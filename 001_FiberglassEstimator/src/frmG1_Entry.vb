@@ -5,14 +5,14 @@
 ''' that base. Every change ends in G1_Entry_Totals, which sums the slots, fills the hours and
 ''' material boxes and sets swEst. Add becomes usable only when swEst is True and the description is
 ''' not empty, a rule both G1_Entry_Totals and the description TextChanged handler enforce. The
-''' three Validating handlers share input_error, which the LostFocus handlers read so they skip
-''' recalculation after a rejected entry.
+''' three Validating handlers share input_error; the LostFocus handlers skip recalculation for
+''' text that is not a number.
 ''' </summary>
 Public Class frmG1_Entry
 
     ''' <summary>
     ''' Holds the result of whichever Validating handler ran last; it is True only after text that
-    ''' is not a number was rejected, and the LostFocus handlers then exit without computing.
+    ''' is not a number was rejected.
     ''' </summary>
     Dim input_error As Boolean
     ''' <summary>
@@ -627,7 +627,7 @@ Public Class frmG1_Entry
         ' check for null entry
         If txtG1_Entry_Ovr_Hrs.Text <> "" Then
             ' if invalid entry created by Validating routine, exit
-            If input_error Or Not IsDecimalNbr(txtG1_Entry_Ovr_Hrs.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtG1_Entry_Ovr_Hrs.Text) Then Exit Sub
 
             ' ensure controls are correct
             txtG1_Entry_Ovr_Hrs.Text = Format(CDec(txtG1_Entry_Ovr_Hrs.Text), "###0.00")
@@ -689,7 +689,7 @@ Public Class frmG1_Entry
         ' first check if data has been entered
         If txtG1_Entry_Ovr_Mat.Text <> "" Then
             ' if invalid entry created by Validating routine, exit
-            If input_error Or Not IsDecimalNbr(txtG1_Entry_Ovr_Mat.Text) Then Exit Sub
+            If Not IsDecimalNbr(txtG1_Entry_Ovr_Mat.Text) Then Exit Sub
             ' ensure controls are correct
             txtG1_Entry_Ovr_Mat.Text = Format(CDec(txtG1_Entry_Ovr_Mat.Text), "####0.00")
         Else
