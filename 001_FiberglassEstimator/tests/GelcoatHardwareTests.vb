@@ -41,7 +41,7 @@ Public Class GelcoatHardwareTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Raises a key event on a control as the keyboard does (OnKeyDown, OnKeyPress).</summary>
+    ''' <summary>Raises a key or focus event on a control as the keyboard and mouse do (OnKeyDown, OnKeyPress, OnLostFocus).</summary>
     Friend Shared Sub Key(ByVal c As Control, ByVal raiser As String, ByVal args As EventArgs)
         GetType(Control).GetMethod(raiser, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {args})
     End Sub
@@ -97,6 +97,12 @@ Public Class GelcoatHardwareTests
             Dim lostFocus As Exception = Record.Exception(Sub() Key(Find(f, box), "OnLostFocus", EventArgs.Empty))
             Assert.Equal({"Invalid Entry"}, TestEnv.AnswerDialogs(Sub() TypeIn(f, box, bad)))
             Assert.Same(Find(f, box), f.ActiveControl)
+            If bad = "." Then
+                ' Corrected and left by a mouse click, the square feet are worked out although the refusal came last.
+                Find(f, box).Text = "2"
+                Key(Find(f, box), "OnLostFocus", EventArgs.Empty)
+                Assert.EndsWith(" Hrs", Find(f, "txt" & f.Name.Substring(3) & "_Hrs1").Text)
+            End If
 
             Assert.Empty(TestEnv.AnswerDialogs(Sub() TypeIn(f, box, "")))
             Find(f, "txt" & f.Name.Substring(3) & "_Desc").Text = "Line"
