@@ -678,18 +678,8 @@ Public Class frmD2_Entry
             End Select
 
             ' --- Sand Buff if Bottom or Cabin, which depend on the sum slot ---
-            If txtD2_Entry_1.Text <> vbNullString Then
-                If cbxD2_Entry_Bottom.Checked = True Then
-                    lhrs_low(3) = Format(((CDec(lhrs_low(0)) + CDec(lhrs_low(2))) / 5) * 0.75, "###0.00")
-                    If CDec(lhrs_low(3)) < 0.5 Then lhrs_low(3) = "0.50"
-                    txtD2_Entry_Hrs4.Text = lhrs_low(3) & " Hrs"
-                End If
-                If cbxD2_Entry_Cabin.Checked = True Then
-                    lhrs_low(4) = Format(((CDec(lhrs_low(0)) + CDec(lhrs_low(2))) / 5) * 0.75, "###0.00")
-                    If CDec(lhrs_low(4)) < 0.5 Then lhrs_low(4) = "0.50"
-                    txtD2_Entry_Hrs5.Text = lhrs_low(4) & " Hrs"
-                End If
-            End If
+            If cbxD2_Entry_Bottom.Checked Then cbxD2_Entry_Bottom_CheckedChanged(sender, e)
+            If cbxD2_Entry_Cabin.Checked Then cbxD2_Entry_Cabin_CheckedChanged(sender, e)
 
         Else
 
