@@ -40,11 +40,12 @@ namespace Obretec.PDFOneCreate
 				current = Convert.ToChar(buffer[0]);
 				if (current == '>')
 				{
-					if (isHighDigit)
-						digits = current.ToString() + StringDecoder.StringDecryptor.Decrypt("", 716094133);
+					if (!isHighDigit)
+						target.WriteByte(Byte.Parse(digits + StringDecoder.StringDecryptor.Decrypt("", 716094133), System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture));
 				}
 				else if (buffer[0] == Convert.ToByte(' ') || buffer[0] == 9 || buffer[0] == 10 || buffer[0] == 13)
 				{
+					isHighDigit = !isHighDigit;
 				}
 				else if (hexDigits.IndexOf(current) == -1)
 				{
@@ -60,7 +61,7 @@ namespace Obretec.PDFOneCreate
 					target.WriteByte(Byte.Parse(digits, System.Globalization.NumberStyles.HexNumber, System.Globalization.CultureInfo.InvariantCulture));
 				}
 			}
-			while (length - 1 != source.Position || current == '>');
+			while (current != '>');
 		}
 	}
 }

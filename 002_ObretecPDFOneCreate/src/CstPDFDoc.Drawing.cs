@@ -133,6 +133,7 @@ namespace Obretec.PDFOneCreate
 			tempPage.Formatter.FirstLinePosition = PdfConverter.ConvertFromPoints(this.measurementUnit, (float)tempPage.CursorPosX);
 			
 			tempPage.start = true;				 
+			rectangleF = tempPage.ToPageRectangleInUnit(rectangleF, this.measurementUnit);
 			tempPage.DrawText(str, rectangleF, font, tempPage.Formatter, this.measurementUnit, this.pen, this.brush);
 			tempPage.start = false;
 			tempPage.start = false;
@@ -756,7 +757,7 @@ namespace Obretec.PDFOneCreate
 			tempPage.Pen = pen;
 			rectF = new RectangleF(rect.X, rect.Y, rect.Width, rect.Height);
 			tempPage.WriteArcPath(rectF, startAngle, sweepAngle, this.brush, pen, this.measurementUnit);
-			this.pen = (Pen)tempPen.Clone();
+			tempPage.Pen = (Pen)tempPen.Clone();
 		}
 
 		/// <summary> 

@@ -109,7 +109,7 @@ namespace Obretec.PDFOneCreate
     {
       if (pageMap == null)
         return 0;
-      return pageMap.IndexOf(objNumber);
+      return pageMap.IndexOf(objNumber)+1;
     }
 
     internal void AddToUnknownObjPool(CstPDFDoc doc, int oldObjNo)
@@ -126,6 +126,7 @@ namespace Obretec.PDFOneCreate
       {
         unknownObjPool[doc] = new Hashtable();
       }
+      ((Hashtable)unknownObjPool[doc])[oldObjNo] = oldObjNo;
     }
 
     internal void AddToDocObjMap(CstPDFDoc doc, int oldObjNo, int newObjNo)

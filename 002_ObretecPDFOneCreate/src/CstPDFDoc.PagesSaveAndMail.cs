@@ -309,7 +309,7 @@ namespace Obretec.PDFOneCreate
 						Match match = Regex.Match(text.Text, "@(name|Name|NAME|date|Date|DATE|pagenumber|PageNumber|PAGENUMBER|pagecount|PageCount|PAGECOUNT){1}@");
 						StringBuilder tempTextBuilder = new StringBuilder();
 						int oldIndex = 0;
-						if(match.Success)
+						if(match.Success && replaceVariableHandler != null)
 						{
 							tempTextBuilder.Append(text.Text.Substring(oldIndex, match.Index));
 							while(match.Success && replaceVariableHandler != null)

@@ -42,27 +42,27 @@ namespace Obretec.PDFOneCreate
 				{
 					if (((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Producer")] != null)
 					{
-						docInfo.SetProducer(((PdfString2)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Producer")]).StripMarkers());
+						docInfo.SetProducer(((PdfString2)reader.ResolveObject((PDFObject)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Producer")])).StripMarkers());
 					}
 					if (((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Title")] != null)
 					{
-						docInfo.Title = ((PdfString2)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Title")]).StripMarkers();
+						docInfo.Title = ((PdfString2)reader.ResolveObject((PDFObject)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Title")])).StripMarkers();
 					}
 					if (((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Subject")] != null)
 					{
-						docInfo.Subject = ((PdfString2)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Subject")]).StripMarkers();
+						docInfo.Subject = ((PdfString2)reader.ResolveObject((PDFObject)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Subject")])).StripMarkers();
 					}
 					if (((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Keywords")] != null)
 					{
-						docInfo.Keywords = ((PdfString2)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Keywords")]).StripMarkers();
+						docInfo.Keywords = ((PdfString2)reader.ResolveObject((PDFObject)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Keywords")])).StripMarkers();
 					}
 					if (((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Creator")] != null)
 					{
-						docInfo.Creator = ((PdfString2)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Creator")]).StripMarkers();
+						docInfo.Creator = ((PdfString2)reader.ResolveObject((PDFObject)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Creator")])).StripMarkers();
 					}
 					if (((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Author")] != null)
 					{
-						docInfo.Author = ((PdfString2)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Author")]).StripMarkers();
+						docInfo.Author = ((PdfString2)reader.ResolveObject((PDFObject)((PDFDictionary)reader.InfoDictionary).dict[new PDFName("Author")])).StripMarkers();
 					}
 				}
 			}

@@ -17,7 +17,7 @@ namespace Obretec.PDFOneCreate
 			{	
 				Hashtable catalogTable = catalog.Dict.GetTable();
 				
-				PDFName name = new PDFName(PdfConstants.DestsKey);
+				PDFName name = new PDFName(PdfConstants.VersionKey);
 				if(catalogTable[name] != null)
 				{	
 					PDFObject evalObj = (PDFObject)catalogTable[name];

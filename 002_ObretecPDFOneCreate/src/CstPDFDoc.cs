@@ -269,7 +269,7 @@ namespace Obretec.PDFOneCreate
 			page = pageTree.GetPage(currentPageNo);
 			if(str != null && str.Length != 0 && str.IndexOf("\r\n") != -1)
 			{
-				return;
+				throw new PDFException(PDFExceptionMsg.LineBreakInText);
 			}
 
 			PDFTextFormatter textFormatter = new PDFTextFormatter();
@@ -334,7 +334,7 @@ namespace Obretec.PDFOneCreate
 			page=pageTree.GetPage(currentPageNo);
 			if(str != null && str.Length != 0 && str.IndexOf("\r\n") != -1)
 			{
-				return;
+				throw new PDFException(PDFExceptionMsg.LineBreakInText);
 			}
 				
 			PDFTextFormatter textFormatter = new PDFTextFormatter();
@@ -401,7 +401,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 					     
@@ -436,7 +436,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 
@@ -469,7 +469,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 						
@@ -501,7 +501,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 				page.DrawText(str, page.ToPageRectangleInUnit(rectangle, this.measurementUnit), this.Font, textFormatter, this.measurementUnit, this.pen, this.brush);
@@ -529,7 +529,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 				page.DrawText(str, page.ToPageRectangleInUnit(rectangle, this.measurementUnit), font, textFormatter, this.measurementUnit, this.pen, this.brush);
@@ -555,7 +555,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 					 
@@ -583,7 +583,7 @@ namespace Obretec.PDFOneCreate
 				{
 					if(str.IndexOf("\r\n") != -1)
 					{
-						return;
+						throw new PDFException(PDFExceptionMsg.LineBreakInText);
 					}
 				}
 					

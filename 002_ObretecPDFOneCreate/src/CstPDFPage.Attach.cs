@@ -206,7 +206,7 @@ namespace Obretec.PDFOneCreate
 				if (fontResources == null)
 					ResourceDictionary.dict[fontName] = new PDFDictionary(new Hashtable());
 				else if (fontResources is XRefEntry)
-					ResourceDictionary.dict[fontName] = outputPDFDoc.reader.GetObject(fontResources.OriginalObjNo);
+					ResourceDictionary.dict[fontName] = Document.reader.GetObject(fontResources.OriginalObjNo);
 
 				Hashtable fontDict = ((PDFDictionary)ResourceDictionary.dict[fontName]).dict;
 				IDictionaryEnumerator fontEnum = GroupDictionary.dict.GetEnumerator();

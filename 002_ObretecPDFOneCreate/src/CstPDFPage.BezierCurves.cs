@@ -107,8 +107,8 @@ namespace Obretec.PDFOneCreate
                 // its current end.
                 ContentStream.Stream.Write(PdfConverter.StringToBytes(command), 0, command.Length);
 
-                // Starts the upper-left corner: move to the left side, radiusY below the top.
-                // Example: with x=0, y=0, width=100, height=50 and radiusX=radiusY=10, the move
+                // Draws the left side up to the upper-left corner, radiusY below the top.
+                // Example: with x=0, y=0, width=100, height=50 and radiusX=radiusY=10, the line
                 // goes to (0, 40).
                 MoveTo(x, y + height - radiusY, unit);
                 // The quarter arc lies inside a box 2*radiusX wide and 2*radiusY high whose left

@@ -293,12 +293,12 @@ namespace Obretec.PDFOneCreate
                 // Set color and Path line width.
                 BuildDrawCommand(false, true, FillBrush, pen, Style);
 
-                sData = string.Concat(" ", (startx + OffsetX).ToString("", PdfConstants.InvariantCulture), " ", (starty + OffsetY).ToString("", PdfConstants.InvariantCulture), "");
+                sData = string.Concat(" ", (startx + OffsetX).ToString("", PdfConstants.InvariantCulture), " ", (starty + OffsetY).ToString("", PdfConstants.InvariantCulture), " m");
                 ContentStream.Stream.Write(PdfConverter.StringToBytes(sData), 0, sData.Length);
 
                 MoveTo(endx, endy, measurementUnit);
 
-                sData += string.Concat(" ", constGsStroke);
+                sData = string.Concat(" ", constGsStroke);
                 ContentStream.Stream.Write(PdfConverter.StringToBytes(sData), 0, sData.Length);
 
                 WriteOperatorPrefix();

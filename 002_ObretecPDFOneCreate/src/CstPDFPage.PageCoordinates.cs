@@ -323,7 +323,7 @@ namespace Obretec.PDFOneCreate
                 t[1] = textLocationX.ToString("", PdfConstants.InvariantCulture);
                 t[2] = ' ';
                 t[3] = textLocationY.ToString("", PdfConstants.InvariantCulture);
-                t[4] = "";
+                t[4] = " l";
                 str = string.Concat(t);
 
                 this.ContentStream.Stream.Write(PdfConverter.StringToBytes(str),

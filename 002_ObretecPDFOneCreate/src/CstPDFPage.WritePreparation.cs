@@ -251,8 +251,8 @@ namespace Obretec.PDFOneCreate
 						else
 						{
 							cur.fontTable[fontName] = tmpVal;
-							CopyFontWidths((PDFTrueTypeFont)cur.fontTable[fontName],
-								curFont);
+							CopyFontWidths(curFont,
+								(PDFTrueTypeFont)key);
 						}
 						continue;
 					default:

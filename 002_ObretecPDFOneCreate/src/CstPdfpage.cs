@@ -253,7 +253,7 @@ namespace Obretec.PDFOneCreate
         /// <param name="height">Specify the Height of the page.</param>
         /// <param name="unit">Specify the unit of measurement used for Height and Width.</param>
         public CstPDFPage(float width, float height, PDFMeasurementUnit unit)
-            : this(PdfConverter.ConvertToPoints(unit, width), PdfConverter.ConvertToPoints(unit, height), unit, 0, 0, 0, 0, 0, 0)
+            : this(width, height, unit, 0, 0, 0, 0, 0, 0)
         {
         }
 

@@ -427,6 +427,11 @@ namespace Obretec.PDFOneCreate
                         file.Write(PdfConverter.StringToBytes(PdfConstants.LineBreak));
                         bytesWritten += 20;
                     }
+                    else
+                    {
+                        file.Write(PdfConverter.StringToBytes("0000000000 65535 f" + PdfConstants.LineBreak));
+                        bytesWritten += 20;
+                    }
                     start++;
                 }
 

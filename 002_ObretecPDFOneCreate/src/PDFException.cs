@@ -27,6 +27,7 @@ namespace Obretec.PDFOneCreate
 	internal class PDFExceptionMsg
 	{
 		internal const string SecurityViolationException = "The document's security settings do not allow this operation.";
+		internal const string LineBreakInText = "The text holds a line break, which WriteText does not write; write each line on its own.";
 	}
 
 	internal class PDFFontRepository

@@ -266,7 +266,7 @@ namespace Obretec.PDFOneCreate
 				}
 				case Rotation.Degrees90:
 				{
-					ImageStream.StreamDict.dict[new PDFName("Filter")] = new PDFName("JPXDecode");
+					ImageStream.StreamDict.dict[new PDFName("Filter")] = new PDFName("DCTDecode");
 
 					break;
 				}

@@ -140,7 +140,9 @@ namespace Obretec.PDFOneCreate
             if (System.String.Intern(StringDecoder.StringDecryptor.Decrypt(@"", 822438962)).Equals(filterName) ||
                 System.String.Intern(StringDecoder.StringDecryptor.Decrypt(@"", 1706968197)).Equals(filterName))
             {
-                AsciiHexCodec.DecodeHex(stream, stream);
+                Stream encoded = stream;
+                stream = new MemoryStream();
+                AsciiHexCodec.DecodeHex(encoded, stream);
                 return;
             }
 

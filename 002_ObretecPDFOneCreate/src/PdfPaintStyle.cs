@@ -135,7 +135,7 @@ namespace Obretec.PDFOneCreate
                         dashPattern = " ";
                         for (i = 0; i < pen.DashPattern.Length; i++)
                         {
-                            temp = (int)pen.DashPattern[i] * pen.Width;
+                            temp = pen.DashPattern[i] * pen.Width;
 
                             dashPattern += temp.ToString("f2", PdfConstants.InvariantCulture) + ' ';
                         }

@@ -438,7 +438,8 @@ namespace Obretec.PDFOneCreate
                 long length = 1024 <= available ? 1024 : available;
                 length = Math.Min(length, BufferedInput.Length - offset);
                 RawData = new byte[length];
-                BufferedInput.Read(RawData, (int)offset, RawData.Length);
+                BufferedInput.Position = offset;
+                BufferedInput.Read(RawData, 0, RawData.Length);
                 Text = Encoding.ASCII.GetString(RawData);
                 return FindTrailerDictionary(offset);
             }
@@ -490,7 +491,8 @@ namespace Obretec.PDFOneCreate
                 long length = 1024 <= available ? 1024 : available;
                 length = Math.Min(length, BufferedInput.Length - offset);
                 RawData = new byte[length];
-                BufferedInput.Read(RawData, (int)offset, RawData.Length);
+                BufferedInput.Position = offset;
+                BufferedInput.Read(RawData, 0, RawData.Length);
                 Text = Encoding.ASCII.GetString(RawData);
                 return FindTrailerDictionary(offset);
             }

@@ -73,8 +73,17 @@ namespace Obretec.PDFOneCreate
 				if (predictor == 2)
 				{
 					value = decodeParams.GetValue(new PDFName(StringDecoder.StringDecryptor.Decrypt("", 1745393913)));
+					int colors = 1;
 					if (value != null)
-						((PDFInteger) value).GetInt();
+						colors = (int) ((PDFInteger) value).GetInt();
+					// Each byte after the first pixel of a row was stored as its difference from
+					// the same component of the pixel to its left.
+					byte[] data = new byte[source.Length];
+					source.Read(data, 0, data.Length);
+					for (int index = 0; index < data.Length; index++)
+						if (index % (columns * colors) >= colors)
+							data[index] = (byte) (data[index] + data[index - colors]);
+					result.Write(data, 0, data.Length);
 				}
 				else
 				{

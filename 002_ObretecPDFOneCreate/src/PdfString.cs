@@ -309,15 +309,16 @@ namespace Obretec.PDFOneCreate
                 output.Write((byte)'(');
 
                 // Encryption runs before escaping, so any parenthesis or backslash bytes produced
-                // by EncryptObject are escaped afterwards. Both results replace Bytes, so after this
-                // call Bytes holds the encrypted and escaped form.
+                // by EncryptObject are escaped afterwards. Both results go to data and Bytes keeps
+                // the plain form, so a second write gives the same output.
+                byte[] data = Bytes;
                 if (writer.EncryptionState != null && writer.IsEncrypted)
-                    Bytes = writer.EncryptionState.EncryptObject(Bytes, writer.LastObjectNumber, 0);
+                    data = writer.EncryptionState.EncryptObject(data, writer.LastObjectNumber, 0);
 
-                Bytes = EscapeBytes(Bytes);
-                output.Write(Bytes);
+                data = EscapeBytes(data);
+                output.Write(data);
                 // count adds the escaped length, so the escape prefixes are included in the total.
-                count += Bytes.Length;
+                count += data.Length;
                 output.Write((byte)')');
             }
 

@@ -77,19 +77,32 @@ public class LibraryTests
         Array.Copy(doc.crossRefStream.Stream.ToArray(), entries, 16);
         Assert.Equal(new byte[] { 0, 0, 0xFF, 0xFF, 1, 15, 0, 0, 1, 100, 0, 0, 2, 2, 0, 0 }, entries);
 
+        // 7.5.4: the table has one 20-byte entry per counted object; a slot without an offset is free.
+        XRefTable table = new XRefTable(new ArrayList { 0L, -1L, 100L }, new ArrayList { 0, 0, 0 }, new ArrayList { false, true, true }, new PDFDictionary(new Hashtable()));
+        PdfWriter tableWriter = new PdfWriter(new MemoryStream());
+        table.WriteEntries(tableWriter, 0);
+        tableWriter.Writer.Flush();
+        Assert.Contains("0 3\r\n0000000000 65535 f\r\n0000000000 65535 f\r\n0000000100 00000 n\r\n", Encoding.ASCII.GetString(((MemoryStream)tableWriter.Writer.BaseStream).ToArray()));
+
         ObjectStreamBuilder builder = new ObjectStreamBuilder();
         builder.ObjectCount = 3;
         builder.SetStreamData(new MemoryStream());
         Assert.Equal(3, ((PDFInteger)builder.SourceStream.StreamDict.GetValue(new PDFName("N"))).GetInt());
     }
 
-    // C6 is 114 x 162 mm and SuperA/A+ 227 x 356 mm, in points.
+    // C6 is 114 x 162 mm and SuperA/A+ 227 x 356 mm, in points; a page 8.5 inches wide is 612.
     [Fact]
     public void PaperSizesInPoints()
     {
         Assert.Equal(114 * 2.8346457f, CstPDFPage.GetPaperWidth(System.Drawing.Printing.PaperKind.C6Envelope), 2);
         Assert.Equal(162 * 2.8346457f, CstPDFPage.GetPaperHeight(System.Drawing.Printing.PaperKind.C6Envelope), 2);
         Assert.Equal(356 * 2.8346457f, CstPDFPage.GetPaperHeight(System.Drawing.Printing.PaperKind.APlus), 2);
+        Assert.Equal(612f, new LetterInInches().PageWidth, 2);
+    }
+
+    class LetterInInches : CstPDFPage
+    {
+        public LetterInInches() : base(8.5f, 11f, PDFMeasurementUnit.Inches) { }
     }
 
     // A FlateDecode stream written by another zlib reads back, and the library's own output
@@ -135,6 +148,61 @@ public class LibraryTests
         float x = doc.GetPage(1).CursorPosX;
         doc.WriteText("Hello", new PDFFont(StdType1Font.Helvetica, 10));
         Assert.True(doc.GetPage(1).CursorPosX > x);
+
+        // Text with a line break is refused, not dropped in silence.
+        Assert.Throws<PDFException>(() => doc.WriteText("Hello\r\nWorld", 1, 1));
+    }
+
+    // A line-to carries its operator, and a custom dash keeps its fractions (8.4.3.6).
+    [Fact]
+    public void PathOperatorsInPageContent()
+    {
+        PDFPage page = new PDFPage(612, 792, PDFMeasurementUnit.Points);
+        page.MoveTo(10, 20, PDFMeasurementUnit.Points);
+        Assert.Equal(" 10 772 l", Encoding.ASCII.GetString(page.ContentStream.Stream.ToArray()));
+
+        System.Drawing.Pen pen = new System.Drawing.Pen(System.Drawing.Color.Black);
+        pen.DashPattern = new float[] { 0.5f, 3f };
+        Assert.Contains("[ 0.50 3.00 ] 0 d", page.BuildDrawCommand(false, true, null, pen, ToggleState.Off));
+    }
+
+    // An image saved as baseline JPEG is declared with the JPEG filter, DCTDecode.
+    [Fact]
+    public void JpegImageIsDeclaredDct()
+    {
+        PDFImage image = new PDFImage(new System.Drawing.Bitmap(4, 4), Rotation.Degrees90, ToggleState.Off);
+        image.ApplyCompression();
+        Assert.Equal("DCTDecode", ((PDFName)image.ImageStream.StreamDict.GetValue(new PDFName("Filter"))).name);
+    }
+
+    // A string object written twice, as a shared object is, comes out the same both times.
+    [Fact]
+    public void EncryptedLiteralStringWrittenTwiceIsTheSame()
+    {
+        PdfWriter writer = new PdfWriter(new MemoryStream());
+        writer.EncryptionState = new PdfEncryptor("f.pdf", "t", "owner", "user", PDFEncryptionLevel.Level40Bit, (PDFUserPermissions)0);
+        writer.IsEncrypted = true;
+        PdfString text = new PdfString("Hello");
+        text.Write(writer);
+        text.Write(writer);
+        writer.Writer.Flush();
+        byte[] written = ((MemoryStream)writer.Writer.BaseStream).ToArray();
+        Assert.Equal(written.Length / 2, Array.IndexOf(written, (byte)'(', 1));
+        Assert.Equal(Encoding.ASCII.GetString(written, 0, written.Length / 2), Encoding.ASCII.GetString(written, written.Length / 2, written.Length / 2));
+    }
+
+    // Objects of a read document: a pooled object number is recorded, so a reference cycle
+    // stops, and both page-number lookups count pages from one.
+    [Fact]
+    public void ObjectNumbersOfAReadDocument()
+    {
+        PDFDocument doc = TestDocument.Create();
+        doc.AddToUnknownObjPool(doc, 7);
+        Assert.True(((Hashtable)doc.unknownObjPool[doc]).ContainsKey(7));
+
+        doc.pageMap = new ArrayList { 10, 20 };
+        Assert.Equal(2, doc.GetPageNumberFromOldObjNum(new XRefEntry(0, 0, 20)));
+        Assert.Equal(2, doc.GetPageNumberFromOldObjNum(20));
     }
 
     // Only the plain parts of the file are asserted (header, xref table, trailer, startxref,
