@@ -29,7 +29,10 @@ Public Class EstimateInfoTests
         Dim main As mdiMain = Nothing
         ReferenceTests.StartWithEstimate(main)
         Dim docs As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-        Dim photo As String = Path.Combine(docs, "hull.jpg")
+        ' The photo has a folder of its own: Mono's file dialog makes thumbnails of the pictures in
+        ' the folder it lists on a thread that can deadlock with its Open button.
+        Dim photo As String = Path.Combine(docs, "photos", "hull.jpg")
+        Directory.CreateDirectory(Path.GetDirectoryName(photo))
         File.WriteAllText(photo, "")
         Try
             Dim k1 As frmK1_Entry = EstimateInfo(main)

@@ -75,9 +75,18 @@ Public Module TestEnv
         ' answer the dialog it was handed before the one it opens shows.
         Dim handled As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim answerer As New Timer With {.Interval = 100}
+        Dim waiting As Form = Nothing
         AddHandler answerer.Tick, Sub()
                                       Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Modal AndAlso w.Visible)
-                                      If f Is Nothing OrElse Not handled.Add(f) Then Return
+                                      If f Is Nothing OrElse handled.Contains(f) Then Return
+                                      ' A form is answered on the second tick that finds it on top: one
+                                      ' that closes itself from its Load after a message box is gone by
+                                      ' then, since Mono can fire a tick between the two.
+                                      If f IsNot waiting Then
+                                          waiting = f
+                                          Return
+                                      End If
+                                      handled.Add(f)
                                       Dim answer As Object = If(titles.Count < answers.Length, answers(titles.Count), DialogResult.Cancel)
                                       titles.Add(f.Text)
                                       If TypeOf answer Is Action(Of Form) Then
