@@ -103,10 +103,10 @@ namespace Obretec.PDFOneCreate
 			baseFonType2Entries[new PDFName(string.Intern("011f557a38538817eaf86ca5f5b94918"))] = new PDFName(string.Intern("dfae305e50a0f65b8ef852b3ffb6f393"));
 
 			Hashtable entries = new Hashtable();
-			entries[new PDFName(string.Intern("6b3cf49a7e81a8378ac0f90011b2ced6"))] = 0;
+			entries[new PDFName(string.Intern("6b3cf49a7e81a8378ac0f90011b2ced6"))] = new PDFInteger(0);
 			entries[new PDFName(string.Intern("3ca8080b8be098828756569991d4d3ed"))] = new PdfString2(string.Intern("0000000000000000000000000000"));
 			entries[new PDFName(string.Intern("2ac8054382c80263666fe75bb03973e1"))] = new PdfString2(string.Intern("02fb1158c8a28ad9392488cc469330fb"));
-			entries[new PDFName(string.Intern("60ed65003a7e4e33193b9a8c2ae8a6ec"))] = new PDFDictionary(entries);
+			baseFonType2Entries[new PDFName(string.Intern("60ed65003a7e4e33193b9a8c2ae8a6ec"))] = new PDFDictionary(entries);
 
 			baseFonType2Entries[new PDFName(string.Intern("e1e485f4dca1008f72d297c7fdcdbb0e"))] = new PDFInteger(1000);
 

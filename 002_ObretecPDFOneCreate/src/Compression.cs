@@ -72,6 +72,7 @@ namespace Obretec.PDFOneCreate
 					{
 						ResetDecodeTable();
 						width = 9;
+						maskIndex = 0;
 						continue;
 					}
 
@@ -113,13 +114,14 @@ namespace Obretec.PDFOneCreate
 					else if (tableCount == 4095)
 					{
 						ResetDecodeTable();
+						width = 9;
 						maskIndex = 0;
 					}
 				}
 			}
 
 			text = decoded.ToString();
-			output.Write(Encoding.ASCII.GetBytes(text), 0, text.Length);
+			output.Write(PdfConverter.StringToBytes(text), 0, text.Length);
 			output.Close();
 		}
 
@@ -179,7 +181,7 @@ namespace Obretec.PDFOneCreate
 			while (bits.Length > 0)
 			{
 				while (bits.Length % 8 != 0)
-					bits += "";
+					bits += "0";
 
 				writer.Write(System.Convert.ToByte(bits, 2));
 

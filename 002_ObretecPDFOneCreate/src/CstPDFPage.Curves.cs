@@ -37,6 +37,8 @@ namespace Obretec.PDFOneCreate
 					y1 -= BorderTop + BorderLeft;
 					x3 += MarginLeft;
 					y3 -= BorderTop + BorderLeft;
+					x2 += MarginLeft;
+					y2 -= BorderTop + BorderLeft;
 					WriteTransform();
 				}
 

@@ -276,7 +276,7 @@ namespace Obretec.PDFOneCreate
 			float start = (float) ((360 - angle) * 0.017453292519943295); /* 2 Pie/360 (1/57.29578 Degree)*/
 			float b, m, n, r;
 			b = (float) ((360 - angle2) * 0.017453292519943295);		
-			r = (float) (1 * (1 - Math.Cos((b - start) / 2)) / Math.Sin((b - start) / 2));
+			r = (float) (4.0 / 3 * (1 - Math.Cos((b - start) / 2)) / Math.Sin((b - start) / 2));
 			m = (float) Math.Sin(start);
 			n = (float) Math.Sin(b);
 			float k = (float) Math.Cos(start);

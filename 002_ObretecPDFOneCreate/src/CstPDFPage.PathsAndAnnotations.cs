@@ -53,6 +53,10 @@ namespace Obretec.PDFOneCreate
 					startY -= BorderTop+BorderLeft;
 					endX += MarginLeft;
 					endY -= BorderTop+BorderLeft;
+					ctrl1X += MarginLeft;
+					ctrl1Y -= BorderTop+BorderLeft;
+					ctrl2X += MarginLeft;
+					ctrl2Y -= BorderTop+BorderLeft;
 					WriteTransform();
 				}
 

@@ -188,7 +188,7 @@ namespace Obretec.PDFOneCreate
 
             if (n == null)
                 return false;
-            return n.GetHashCode() == GetHashCode();
+            return n.name == name;
         }
 
         public override PDFObject Clone()

@@ -28,6 +28,7 @@ namespace Obretec.PDFOneCreate
 	{
 		internal const string SecurityViolationException = "The document's security settings do not allow this operation.";
 		internal const string LineBreakInText = "The text holds a line break, which WriteText does not write; write each line on its own.";
+		internal const string TrailerNotFound = "The file ends before a trailer dictionary.";
 	}
 
 	internal class PDFFontRepository

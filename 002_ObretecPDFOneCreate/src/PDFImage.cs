@@ -125,6 +125,8 @@ namespace Obretec.PDFOneCreate
 							break;
 						}
 					}
+
+					bitmap.Dispose();
 				}
 				else
 				{
@@ -350,6 +352,8 @@ namespace Obretec.PDFOneCreate
 			image.ResourceName = ResourceName;
 
 			image.CompressionFormat = CompressionFormat;
+
+			image.ColorSpace = ColorSpace;
 
 			image.ImageStream = (PDFStream)(this.ImageStream.Clone());
 

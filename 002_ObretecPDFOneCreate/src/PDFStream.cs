@@ -94,14 +94,13 @@ namespace Obretec.PDFOneCreate
                         stream.Read(streamBuffer, 0, (int)stream.Length);
                         streamBuffer = writer.EncryptionState.EncryptObject(
                             streamBuffer, writer.LastObjectNumber, 0);
-
-                        stream.Position = 0;
-                        stream.Write(streamBuffer, 0, (int)stream.Length);
                     }
-
-                    streamBuffer = new byte[stream.Length];
-                    stream.Position = 0;
-                    stream.Read(streamBuffer, 0, (int)stream.Length);
+                    else
+                    {
+                        streamBuffer = new byte[stream.Length];
+                        stream.Position = 0;
+                        stream.Read(streamBuffer, 0, (int)stream.Length);
+                    }
                     myWriter.Write(streamBuffer, 0, (int)stream.Length);
                 }
 
@@ -149,14 +148,18 @@ namespace Obretec.PDFOneCreate
             if (System.String.Intern(StringDecoder.StringDecryptor.Decrypt(@"", 1359262918)).Equals(filterName) ||
                 System.String.Intern(StringDecoder.StringDecryptor.Decrypt(@"", 1213082257)).Equals(filterName))
             {
-                Ascii85Codec.Decode(stream, stream);
+                Stream encoded = stream;
+                stream = new MemoryStream();
+                Ascii85Codec.Decode(encoded, stream);
                 return;
             }
 
             if (System.String.Intern(StringDecoder.StringDecryptor.Decrypt(@"", 1773490146)).Equals(filterName) ||
                 System.String.Intern(StringDecoder.StringDecryptor.Decrypt(@"", 141452740)).Equals(filterName))
             {
-                RunLengthCodec.Decode(stream, stream);
+                Stream encoded = stream;
+                stream = new MemoryStream();
+                RunLengthCodec.Decode(encoded, stream);
                 return;
             }
 
@@ -164,7 +167,12 @@ namespace Obretec.PDFOneCreate
                 throw new PDFException(filterName + 
                     PdfConstants.ResourceStore.GetString(System.String.Intern(@" filter decoding is not supported.")));
 
-            LzwCodec.Decompress(stream, stream);
+            // The decoder closes its output, so the data is copied to a new stream.
+            MemoryStream decoded = new MemoryStream();
+            LzwCodec.Decompress(stream, decoded);
+            byte[] data = decoded.ToArray();
+            stream = new MemoryStream();
+            stream.Write(data, 0, data.Length);
         }
 
         public void Decompress()
@@ -204,6 +212,7 @@ namespace Obretec.PDFOneCreate
                     {
                         string filterName = ((PDFName)filters).GetString();
                         DecompressByName(filterName, -1);
+                        streamDict.dict.Remove(new PDFName(System.String.Intern(@"Filter")));
                         filters = null;
                     }
                     else

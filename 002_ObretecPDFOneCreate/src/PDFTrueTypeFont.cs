@@ -37,7 +37,7 @@ namespace Obretec.PDFOneCreate
                 myFontBaseName += "Italic";
             }
 
-            dictEntries[new PDFName(String.Intern("BaseFont"))] = new PDFName(String.Intern("/") + myFontBaseName);
+            dictEntries[new PDFName(String.Intern("BaseFont"))] = new PDFName(myFontBaseName);
             dictEntries[new PDFName(String.Intern("Name"))] = new PDFName(fontUtil.GetBaseFontName());
 
             if(ANSICharacters != false)

@@ -230,6 +230,8 @@ namespace Obretec.PDFOneCreate
 			{
 				node = new PageTreeNode();
 
+				currentNode = node;
+
 				r = node;
 			}
 			else

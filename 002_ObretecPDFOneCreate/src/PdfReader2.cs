@@ -288,7 +288,7 @@ namespace Obretec.PDFOneCreate
                 }
                 if (!lengthValid)
                 {
-                    Match endMatch = endStreamRegex.Match(sourceText);
+                    Match endMatch = endStreamRegex.Match(sourceText, dataStart);
                     int endIndex = endMatch.Groups[1].Index;
                     endIndex += endMatch.Groups[1].Value.Length - 9;
                     dataLength = endIndex - dataStart;
@@ -496,6 +496,9 @@ namespace Obretec.PDFOneCreate
                 Text = Encoding.ASCII.GetString(RawData);
                 return FindTrailerDictionary(offset);
             }
+
+            if (offset >= BufferedInput.Length)
+                throw new PDFException(PDFExceptionMsg.TrailerNotFound);
 
             try
             {
@@ -854,7 +857,7 @@ namespace Obretec.PDFOneCreate
 
                 long lastObject = 0;
                 int position = -1;
-                while (lastObject < objectCount - 1 && position < indexCount)
+                while (lastObject < objectCount - 1 && position < indexCount - 2)
                 {
                     int firstObject = index[++position];
                     int count = index[++position];
@@ -959,7 +962,7 @@ namespace Obretec.PDFOneCreate
             }
             catch
             {
-                available = length;
+                available = BufferedInput.Length;
             }
 
             int size = length <= available ? length : (int)available;
@@ -1023,7 +1026,7 @@ namespace Obretec.PDFOneCreate
         {
             if (encryptDictionary != null)
             {
-                encryptDictionary = LoadObject(encryptDictionary.OriginalObjNo);
+                encryptDictionary = ResolveObject(encryptDictionary);
                 document.originDocEncrypted = true;
 
                 byte[] ownerEntry = null;
@@ -1398,7 +1401,7 @@ namespace Obretec.PDFOneCreate
             };
             objectHeaderRegex = new Regex(string.Concat(headerParts), RegexOptions.IgnoreCase);
 
-            endStreamRegex = new Regex(string.Intern("endstream ") + TokenSeparator, RegexOptions.IgnoreCase | RegexOptions.RightToLeft);
+            endStreamRegex = new Regex(string.Intern("endstream ") + TokenSeparator, RegexOptions.IgnoreCase);
         }
 
         private class ParseMarker : PDFObject

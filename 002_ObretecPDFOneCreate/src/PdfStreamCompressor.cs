@@ -58,7 +58,7 @@ namespace Obretec.PDFOneCreate
 				return source;
 			source.Position = 0;
 			System.IO.Stream result = new System.IO.MemoryStream();
-			int predictor = 0;
+			int predictor = 1;
 			int columns = 1;
 			try
 			{
@@ -70,12 +70,12 @@ namespace Obretec.PDFOneCreate
 				value = decodeParams.GetValue(new PDFName(StringDecoder.StringDecryptor.Decrypt("", 547057342)));
 				if (value != null)
 					columns = (int) ((PDFInteger) value).GetInt();
+				value = decodeParams.GetValue(new PDFName(StringDecoder.StringDecryptor.Decrypt("", 1745393913)));
+				int colors = 1;
+				if (value != null)
+					colors = (int) ((PDFInteger) value).GetInt();
 				if (predictor == 2)
 				{
-					value = decodeParams.GetValue(new PDFName(StringDecoder.StringDecryptor.Decrypt("", 1745393913)));
-					int colors = 1;
-					if (value != null)
-						colors = (int) ((PDFInteger) value).GetInt();
 					// Each byte after the first pixel of a row was stored as its difference from
 					// the same component of the pixel to its left.
 					byte[] data = new byte[source.Length];
@@ -87,6 +87,14 @@ namespace Obretec.PDFOneCreate
 				}
 				else
 				{
+					// A PNG row holds columns * colors components of BitsPerComponent bits; the
+					// left neighbour of a byte is the same byte of the pixel before it.
+					value = decodeParams.GetValue(new PDFName(PdfConstants.BitsPerComponentKey));
+					int bits = 8;
+					if (value != null)
+						bits = (int) ((PDFInteger) value).GetInt();
+					int pixelBytes = Math.Max(1, colors * bits / 8);
+					columns = (columns * colors * bits + 7) / 8;
 					if (columns < 1 || columns > source.Length)
 						throw new PDFException(PdfConstants.ResourceStore.GetString(StringDecoder.StringDecryptor.Decrypt("", 640683773)));
 					int[] current = new int[columns];
@@ -103,10 +111,10 @@ namespace Obretec.PDFOneCreate
 							case 1:
 								for (int index = 1; index < row.Length; index++)
 								{
-									current[index - 1] = index == 1 ? row[index] : row[index] + current[index - 2];
+									current[index - 1] = (index <= pixelBytes ? row[index] : row[index] + current[index - 1 - pixelBytes]) % 256 & 255;
 									result.WriteByte((byte) (current[index - 1] % 256 & 255));
 								}
-								previous = current;
+								Array.Copy(current, previous, columns);
 								break;
 							case 2:
 								for (int index = 1; index < row.Length; index++)
@@ -114,26 +122,26 @@ namespace Obretec.PDFOneCreate
 									current[index - 1] = (row[index] + previous[index - 1]) % 256 & 255;
 									result.WriteByte((byte) current[index - 1]);
 								}
-								previous = current;
+								Array.Copy(current, previous, columns);
 								break;
 							case 3:
 								for (int index = 1; index < row.Length; index++)
 								{
-									current[index - 1] = (row[index] + (int) Math.Floor((previous[index - 1] + (index == 1 ? 0 : current[index - 2])) / 2d)) % 256 & 255;
+									current[index - 1] = (row[index] + (int) Math.Floor((previous[index - 1] + (index <= pixelBytes ? 0 : current[index - 1 - pixelBytes])) / 2d)) % 256 & 255;
 									result.WriteByte((byte) current[index - 1]);
 								}
-								previous = current;
+								Array.Copy(current, previous, columns);
 								break;
 							case 4:
 								for (int index = 1; index < row.Length; index++)
 								{
-									int left = index == 1 ? 0 : current[index - 2];
+									int left = index <= pixelBytes ? 0 : current[index - 1 - pixelBytes];
 									int above = previous[index - 1];
-									int aboveLeft = index == 1 ? 0 : previous[index - 2];
-									current[index - 1] = row[index] + PaethPredictor(left & 255, above & 255, aboveLeft & 255);
+									int aboveLeft = index <= pixelBytes ? 0 : previous[index - 1 - pixelBytes];
+									current[index - 1] = (row[index] + PaethPredictor(left & 255, above & 255, aboveLeft & 255)) % 256 & 255;
 									result.WriteByte((byte) current[index - 1]);
 								}
-								previous = current;
+								Array.Copy(current, previous, columns);
 								break;
 							default:
 								throw new PDFException(PdfConstants.ResourceStore.GetString(StringDecoder.StringDecryptor.Decrypt("", 549432202)));

@@ -130,6 +130,22 @@ public class LibraryTests
         doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
         Assert.Equal(2, doc.GetPageCount());
         Assert.Equal(1, doc.CurrentPageNo);
+
+        // A first page placed at index 1, then one appended.
+        doc = TestDocument.Create();
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points), 1);
+        doc.AddPage(new PDFPage(612, 792, PDFMeasurementUnit.Points));
+        Assert.Equal(2, doc.GetPageCount());
+    }
+
+    // Names are keys by their text: "Aa" and "BB" share a hash code but are two entries.
+    [Fact]
+    public void NamesThatShareAHashCodeAreDifferentKeys()
+    {
+        Hashtable dict = new Hashtable();
+        dict[new PDFName("Aa")] = new PDFInteger(1);
+        dict[new PDFName("BB")] = new PDFInteger(2);
+        Assert.Equal(2, dict.Count);
     }
 
     // The library writes the string of a text object itself; the operators and the font
@@ -164,20 +180,31 @@ public class LibraryTests
         System.Drawing.Pen pen = new System.Drawing.Pen(System.Drawing.Color.Black);
         pen.DashPattern = new float[] { 0.5f, 3f };
         Assert.Contains("[ 0.50 3.00 ] 0 d", page.BuildDrawCommand(false, true, null, pen, ToggleState.Off));
+
+        // A quarter circle of radius 100 from (200, 100) to (100, 0): each control point lies
+        // 4/3 tan(22.5 degrees) * 100 = 55.2285 along the tangent.
+        page = new PDFPage(612, 792, PDFMeasurementUnit.Points);
+        page.AppendArc(0, 0, 200, 200, 0, 90, PDFMeasurementUnit.Points);
+        Assert.Contains(" 200.0000 747.2285 155.2285 792.0000 100.0000 792.0000", Encoding.ASCII.GetString(page.ContentStream.Stream.ToArray()));
     }
 
-    // An image saved as baseline JPEG is declared with the JPEG filter, DCTDecode.
+    // An image saved as baseline JPEG is declared with the JPEG filter, DCTDecode, and a
+    // clone of a CMYK image stays CMYK.
     [Fact]
-    public void JpegImageIsDeclaredDct()
+    public void ImagesDeclareTheirFilterAndColourSpace()
     {
         PDFImage image = new PDFImage(new System.Drawing.Bitmap(4, 4), Rotation.Degrees90, ToggleState.Off);
         image.ApplyCompression();
         Assert.Equal("DCTDecode", ((PDFName)image.ImageStream.StreamDict.GetValue(new PDFName("Filter"))).name);
+
+        image = new PDFImage(new System.Drawing.Bitmap(4, 4), Rotation.Degrees0, ToggleState.On).Clone();
+        image.ApplyCompression();
+        Assert.Equal("DeviceCMYK", ((PDFName)image.ImageStream.StreamDict.GetValue(new PDFName("ColorSpace"))).name);
     }
 
-    // A string object written twice, as a shared object is, comes out the same both times.
+    // A string or stream object written twice, as a shared object is, comes out the same both times.
     [Fact]
-    public void EncryptedLiteralStringWrittenTwiceIsTheSame()
+    public void EncryptedObjectsWrittenTwiceAreTheSame()
     {
         PdfWriter writer = new PdfWriter(new MemoryStream());
         writer.EncryptionState = new PdfEncryptor("f.pdf", "t", "owner", "user", PDFEncryptionLevel.Level40Bit, (PDFUserPermissions)0);
@@ -189,6 +216,61 @@ public class LibraryTests
         byte[] written = ((MemoryStream)writer.Writer.BaseStream).ToArray();
         Assert.Equal(written.Length / 2, Array.IndexOf(written, (byte)'(', 1));
         Assert.Equal(Encoding.ASCII.GetString(written, 0, written.Length / 2), Encoding.ASCII.GetString(written, written.Length / 2, written.Length / 2));
+
+        ((MemoryStream)writer.Writer.BaseStream).SetLength(0);
+        PDFStream stream = new PDFStream();
+        stream.Stream.Write(Encoding.ASCII.GetBytes("Hello"), 0, 5);
+        stream.Write(writer);
+        stream.Write(writer);
+        writer.Writer.Flush();
+        written = ((MemoryStream)writer.Writer.BaseStream).ToArray();
+        Assert.Equal(Encoding.ASCII.GetString(written, 0, written.Length / 2), Encoding.ASCII.GetString(written, written.Length / 2, written.Length / 2));
+    }
+
+    // LZW (PDF 1.7 7.4.4): codes start at 9 bits and widen at 511, 1023 and 2047 table entries.
+    [Fact]
+    public void LzwStreamsDecode()
+    {
+        // Bytes of every value round-trip through the library's own coder.
+        byte[] data = { 0x41, 0xC8, 0xFF, 0x41, 0xC8, 0xFF, 0x80 };
+        MemoryStream packed = new MemoryStream();
+        LzwCodec.Compress(data, packed);
+        MemoryStream plain = new MemoryStream();
+        LzwCodec.Decompress(new MemoryStream(packed.ToArray()), plain);
+        Assert.Equal(data, plain.ToArray());
+
+        // A clear code after the codes widened to 10 bits: the next codes are 9 bits again.
+        var codes = new System.Collections.Generic.List<int[]>();
+        for (int j = 1; j <= 254; j++)
+            codes.Add(new[] { 'A', 9 });
+        codes.Add(new[] { 256, 10 });
+        codes.AddRange(new[] { new[] { 'C', 9 }, new[] { 'A', 9 }, new[] { 257, 9 } });
+        plain = new MemoryStream();
+        LzwCodec.Decompress(PackCodes(codes), plain);
+        Assert.Equal(new string('A', 254) + "CA", Encoding.ASCII.GetString(plain.ToArray()));
+
+        // The table full at 4095 entries starts over, with 9-bit codes.
+        codes.Clear();
+        for (int j = 1; j <= 3838; j++)
+            codes.Add(new[] { 'A', j <= 254 ? 9 : j <= 766 ? 10 : j <= 1790 ? 11 : 12 });
+        codes.AddRange(new[] { new[] { 'B', 9 }, new[] { 257, 9 } });
+        plain = new MemoryStream();
+        LzwCodec.Decompress(PackCodes(codes), plain);
+        Assert.Equal(new string('A', 3838) + "B", Encoding.ASCII.GetString(plain.ToArray()));
+    }
+
+    // Each code, written high bit first in its width; the last byte is padded with zeros.
+    static MemoryStream PackCodes(System.Collections.Generic.List<int[]> codes)
+    {
+        StringBuilder bits = new StringBuilder();
+        foreach (int[] code in codes)
+            bits.Append(Convert.ToString(code[0], 2).PadLeft(code[1], '0'));
+        while (bits.Length % 8 != 0)
+            bits.Append('0');
+        byte[] data = new byte[bits.Length / 8];
+        for (int i = 0; i < data.Length; i++)
+            data[i] = Convert.ToByte(bits.ToString(i * 8, 8), 2);
+        return new MemoryStream(data);
     }
 
     // Objects of a read document: a pooled object number is recorded, so a reference cycle
